@@ -1,0 +1,4 @@
+Partial Class frmPlayEditor
+    Inherits System.Windows.Forms.Form
+
+End Class

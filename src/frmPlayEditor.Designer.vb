@@ -1,0 +1,199 @@
+Partial Class frmPlayEditor
+    Inherits System.Windows.Forms.Form
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    'Form overrides dispose to clean up the component list.
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtOffPlayer1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtOffRating1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtDefPlayer1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefRating2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer4 As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer5 As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer6 As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer7 As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer8 As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer9 As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer10 As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating20 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer20 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating20 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer20 As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating19 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer19 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating19 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer19 As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating18 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer18 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating18 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer18 As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating17 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer17 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating17 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer17 As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating16 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer16 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating16 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer16 As System.Windows.Forms.TextBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating15 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer15 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating15 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer15 As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating14 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer14 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating14 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer14 As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating13 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer13 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating13 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer13 As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer12 As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txtDefRating11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefPlayer11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffRating11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPlayer11 As System.Windows.Forms.TextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents txtDescription As System.Windows.Forms.TextBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents picIllustration As System.Windows.Forms.PictureBox
+    Friend WithEvents lblIllustrationPath As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents txtBallCarrier20 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier19 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier18 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier17 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier16 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier15 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier14 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier13 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier12 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier11 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier10 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier9 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier8 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier7 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier6 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier5 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBallCarrier1 As System.Windows.Forms.TextBox
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents cmdFileEnd As System.Windows.Forms.Button
+    Friend WithEvents cmdFileBegin As System.Windows.Forms.Button
+    Friend WithEvents HScrollBar1 As System.Windows.Forms.HScrollBar
+    Friend WithEvents cmdNext As System.Windows.Forms.Button
+    Friend WithEvents cmdPrev As System.Windows.Forms.Button
+    Friend WithEvents lblRecord As System.Windows.Forms.Label
+    Friend WithEvents txtPlayType As System.Windows.Forms.TextBox
+    Friend WithEvents txtLine1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLocFB2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLocFB1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLocFL2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLocSE2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLocQB2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents txtLocTE1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLocFL1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLocSE1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLocQB1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents txtLocHB2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtLocHB1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents txtMotionLoc As System.Windows.Forms.TextBox
+    Friend WithEvents txtMotionMan As System.Windows.Forms.TextBox
+    Friend WithEvents txtLocTE2 As System.Windows.Forms.TextBox
+    Friend WithEvents chkAllowEditing As System.Windows.Forms.CheckBox
+    Friend WithEvents mnuFile As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuXMLPlayFile As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuExit As System.Windows.Forms.MenuItem
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblFormation As System.Windows.Forms.Label
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
+End Class
