@@ -2,33 +2,6 @@ Option Strict Off
 Option Explicit On
 Partial Public Class frmNameImporter
 	Inherits System.Windows.Forms.Form
-    Private SSNum As Integer
-    Private SSFile As String
-    Friend WithEvents mnuOpenFile As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuExit As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuSelectAll As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuSelectNone As System.Windows.Forms.MenuItem
-    Friend WithEvents mnuTransfer As System.Windows.Forms.MenuItem
-    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents List1 As System.Windows.Forms.CheckedListBox
-    Friend WithEvents List2 As System.Windows.Forms.CheckedListBox
-    Friend WithEvents List3 As System.Windows.Forms.CheckedListBox
-    Friend WithEvents List4 As System.Windows.Forms.CheckedListBox
-    Friend WithEvents List5 As System.Windows.Forms.CheckedListBox
-    Friend WithEvents List6 As System.Windows.Forms.CheckedListBox
-    Friend WithEvents List7 As System.Windows.Forms.CheckedListBox
-    Friend WithEvents txtSeason As System.Windows.Forms.TextBox
-    Friend WithEvents chkFirstName As System.Windows.Forms.CheckBox
-    Friend WithEvents chkLastName As System.Windows.Forms.CheckBox
-    Friend WithEvents chkPosition As System.Windows.Forms.CheckBox
-    Friend WithEvents chkUniform As System.Windows.Forms.CheckBox
-    Friend WithEvents chkBirth As System.Windows.Forms.CheckBox
-    Friend WithEvents chkNFL As System.Windows.Forms.CheckBox
-    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
-    Friend WithEvents List8 As System.Windows.Forms.CheckedListBox
-    Friend WithEvents txtGames As System.Windows.Forms.TextBox
-    Friend WithEvents chkInjury As System.Windows.Forms.CheckBox
-    Friend WithEvents List9 As System.Windows.Forms.CheckedListBox
     Private Sub mnuSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSelectAll.Click
         Dim J As Integer
         For J = 0 To List1.Items.Count - 1

@@ -1,18 +1,6 @@
 Partial Public Class frmNameImporter
     Inherits System.Windows.Forms.Form
 
-    Dim StatsCount As Short
-    Dim Records As Short
-    Dim StatsNumber() As Short
-    Dim StatsFound() As Boolean
-    Dim PlayerList() As String
-    Dim PlayerListInitials() As String
-    Dim PlayerRetroList() As String
-    Dim TeamStatsFound As Boolean
-
-    Friend WithEvents ProgressBar1 As System.Windows.Forms.ToolStripProgressBar
-    Friend WithEvents txtFoundLabels As System.Windows.Forms.TextBox
-    Friend WithEvents txLblFileName As System.Windows.Forms.ToolStripLabel
 
     Sub OpenCSVUniversal()
 

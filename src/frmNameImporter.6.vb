@@ -2,8 +2,6 @@ Partial Public Class frmNameImporter
     Inherits System.Windows.Forms.Form
 
 #Region "Declarations - partial"
-    Private TempNames() As String
-    Friend WithEvents mnuOpenCSVUniversal As System.Windows.Forms.MenuItem
 #End Region
 
 #Region "Toolbar Button Control"

@@ -1,0 +1,164 @@
+Option Strict Off
+Option Explicit On
+''' <summary>
+''' The main window: picks the season folder and the league, opens the random-access files that
+''' the screens read through their *Num, *Len, *File and *LastRecord globals, and opens each screen.
+''' </summary>
+Public Class Form1
+    Inherits System.Windows.Forms.Form
+    ' Team record numbers behind the entries of cboTeam.
+    Private TeamRecords As New List(Of Integer)
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        cboSeasonFolder.Items.Clear()
+        For Each Folder As String In IO.Directory.GetDirectories(Application.StartupPath & "\Data")
+            cboSeasonFolder.Items.Add(IO.Path.GetFileName(Folder))
+        Next
+        If cboSeasonFolder.Items.Count > 0 Then cboSeasonFolder.SelectedIndex = cboSeasonFolder.Items.Count - 1
+    End Sub
+
+    ''' <summary>
+    ''' Opens one random-access file by FreeFile and returns its number; the number of whole records
+    ''' comes back in LastRecord.
+    ''' </summary>
+    Private Function OpenRandom(ByVal FileName As String, ByVal RecordLen As Integer, ByRef LastRecord As Integer) As Integer
+        Dim Num As Integer = FreeFile()
+        FileOpen(Num, FileName, OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Shared, RecordLen)
+        LastRecord = CInt(LOF(Num) \ RecordLen)
+        Return Num
+    End Function
+
+    Private Sub cboSeasonFolder_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSeasonFolder.SelectedIndexChanged
+        Dim Last As Integer
+        FileClose()
+        ' The screens cut the season out of the last four characters before the closing backslash.
+        FilePath = Application.StartupPath & "\Data\" & cboSeasonFolder.Text & "\"
+        LeagueLen = Len(League)
+        LeagueFile = FilePath & "LEAGUE.DAT"
+        LeagueNum = OpenRandom(LeagueFile, LeagueLen, LeagueLastRecord)
+        PlayerLen = Len(Player)
+        PlayerFile = FilePath & "PLAYERS.DAT"
+        PlayerNum = OpenRandom(PlayerFile, PlayerLen, PlayerLastRecord)
+        UpdateLen = Len(Updat)
+        UpdateFile = FilePath & "UPDATE.DAT"
+        UpdateNum = OpenRandom(UpdateFile, UpdateLen, Last)
+        UpdateLastRecord = Last
+        If UpdateLastRecord > 0 Then FileGet(UpdateNum, Updat, 1)
+        SchedLen = Len(Sched)
+        SchedFile = FilePath & "SCHEDULE.DAT"
+        SchedNum = OpenRandom(SchedFile, SchedLen, Last)
+        SchedLast = Last
+        CoachLen = Len(Coach)
+        CoachFile = FilePath & "COACH.DAT"
+        CoachNum = OpenRandom(CoachFile, CoachLen, CoachLastRecord)
+        PlayLen = Len(Pla)
+        PlayFile = FilePath & "PLAYS.DAT"
+        PlayNum = OpenRandom(PlayFile, PlayLen, PlayLastRecord)
+        PlayByPlayLen = Len(PlaByPla)
+        PlayByPlayFile = FilePath & "PBP.DAT"
+        PlayByPlayNum = OpenRandom(PlayByPlayFile, PlayByPlayLen, Last)
+        PlayByPlayLastRecord = Last
+        TeamNum = 0
+        GameOptionNum = 0
+        cboLeague.Items.Clear()
+        For x As Integer = 1 To LeagueLastRecord
+            FileGet(LeagueNum, League, x)
+            cboLeague.Items.Add(x & "  " & League.LeagueName.Trim)
+        Next
+        If cboLeague.Items.Count > 0 Then cboLeague.SelectedIndex = 0
+    End Sub
+
+    Private Sub cboLeague_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboLeague.SelectedIndexChanged
+        Dim Last As Integer
+        LeagueCurrentRecord = cboLeague.SelectedIndex + 1
+        FileGet(LeagueNum, League, LeagueCurrentRecord)
+        txtLeagueName.Text = League.LeagueName.Trim
+        txtSeason.Text = League.Season.Trim
+        txtWebAddress.Text = League.WebAddress.Trim
+        ' Each league has its own team file of 56 records and its own game options file.
+        If TeamNum <> 0 Then FileClose(TeamNum)
+        If GameOptionNum <> 0 Then FileClose(GameOptionNum)
+        TeamLen = Len(Team)
+        TeamFile = FilePath & "TEAM" & LeagueCurrentRecord & ".DAT"
+        TeamNum = OpenRandom(TeamFile, TeamLen, TeamLastRecord)
+        GameOptionLen = Len(GameOption)
+        GameOptionFile = FilePath & "GAMEOPTS" & LeagueCurrentRecord & ".DAT"
+        GameOptionNum = OpenRandom(GameOptionFile, GameOptionLen, Last)
+        GameOptionLast = Last
+        cboTeam.Items.Clear()
+        TeamRecords.Clear()
+        For x As Integer = 1 To TeamLastRecord
+            FileGet(TeamNum, Team, x)
+            If Team.TeamName.Trim <> "" Then
+                cboTeam.Items.Add(Team.TeamName.Trim)
+                TeamRecords.Add(x)
+            End If
+        Next
+        If cboTeam.Items.Count > 0 Then cboTeam.SelectedIndex = 0
+    End Sub
+
+    Private Sub cboTeam_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboTeam.SelectedIndexChanged
+        TeamCurrentRecord = TeamRecords(cboTeam.SelectedIndex)
+        FileGet(TeamNum, Team, TeamCurrentRecord)
+    End Sub
+
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        FileGet(LeagueNum, League, LeagueCurrentRecord)
+        League.LeagueName = txtLeagueName.Text
+        League.Season = txtSeason.Text
+        League.WebAddress = txtWebAddress.Text
+        FilePut(LeagueNum, League, LeagueCurrentRecord)
+        cboLeague.Items(LeagueCurrentRecord - 1) = LeagueCurrentRecord & "  " & League.LeagueName.Trim
+    End Sub
+
+    ''' <summary>
+    ''' Shows a screen modally, then reads the current league and team back, since the screens
+    ''' may have written them.
+    ''' </summary>
+    Private Sub ShowScreen(ByVal Screen As Form)
+        Screen.ShowDialog()
+        Screen.Dispose()
+        FileGet(LeagueNum, League, LeagueCurrentRecord)
+        FileGet(TeamNum, Team, TeamCurrentRecord)
+    End Sub
+
+    Private Sub mnuSalary_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSalary.Click
+        ShowScreen(New frmSalary)
+    End Sub
+
+    Private Sub mnuSchedule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSchedule.Click
+        ShowScreen(New frmSchedule)
+    End Sub
+
+    Private Sub mnuRestPlayers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRestPlayers.Click
+        ShowScreen(New frmRestPlayers)
+    End Sub
+
+    Private Sub mnuCoachOld_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCoachOld.Click
+        ShowScreen(New frmCoachOld1)
+    End Sub
+
+    Private Sub mnuPlayByPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPlayByPlay.Click
+        ShowScreen(New frmPlayByPlay)
+    End Sub
+
+    Private Sub mnuPlayEditor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPlayEditor.Click
+        ShowScreen(New frmPlayEditor)
+    End Sub
+
+    Private Sub mnuNameImporter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNameImporter.Click
+        ShowScreen(New frmNameImporter)
+    End Sub
+
+    Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        FileClose()
+    End Sub
+End Class
