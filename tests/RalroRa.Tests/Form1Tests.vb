@@ -1,0 +1,32 @@
+Option Strict Off
+Option Explicit On
+<Collection("Forms")>
+Public Class Form1Tests
+    <Fact>
+    Public Sub OpensEachScreenFromItsMenuOnTheShippedData()
+        Dim Main As Form1 = StartForm1()
+        Assert.Equal("2007", Mid(FilePath, Len(FilePath) - 4, 4))
+        Assert.Equal("Classic", Main.txtLeagueName.Text)
+        Assert.Equal(1, TeamCurrentRecord)
+        WhileShown(Of frmSalary)(Main.mnuSalary, Sub(f) Assert.True(f.Visible))
+        WhileShown(Of frmSchedule)(Main.mnuSchedule, Sub(f) Assert.Equal(56, f.List1.Items.Count))
+        WhileShown(Of frmRestPlayers)(Main.mnuRestPlayers, Sub(f) Assert.True(f.Visible))
+        WhileShown(Of frmCoachOld1)(Main.mnuCoachOld, Sub(f) Assert.True(f.Visible))
+        WhileShown(Of frmPlayByPlay)(Main.mnuPlayByPlay, Sub(f) Assert.True(f.Visible))
+        WhileShown(Of frmPlayEditor)(Main.mnuPlayEditor, Sub(f) Assert.True(f.Visible))
+        WhileShown(Of frmNameImporter)(Main.mnuNameImporter, Sub(f) Assert.True(f.Visible))
+        Main.Close()
+    End Sub
+
+    <Fact>
+    Public Sub SavesTheLeaguesSeasonAndDownloadSite()
+        Dim Main As Form1 = StartForm1()
+        Main.txtSeason.Text = "2008"
+        Main.txtWebAddress.Text = "http://127.0.0.1:8080/"
+        Main.btnSave.PerformClick()
+        Dim League As LeagueInfo = ReadRecord(Of LeagueInfo)(LeagueFile, 1)
+        Assert.Equal("2008", League.Season)
+        Assert.Equal("http://127.0.0.1:8080/", League.WebAddress.Trim)
+        Main.Close()
+    End Sub
+End Class

@@ -1,0 +1,80 @@
+Option Strict Off
+Option Explicit On
+Imports System.Linq
+Imports System.Runtime.ExceptionServices
+''' <summary>
+''' Test helper: lays the shipped data afresh beside the runner, starts Form1 as Main does, and
+''' works a screen while it is shown modally from one of Form1's menu items.
+''' </summary>
+Friend Module Shipped
+    Private Failure As Exception
+
+    Public Function StartForm1() As Form1
+        ' A test that failed may have left its windows, and so the program's files, open.
+        For Each Open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
+            Open.Close()
+        Next
+        Dim Source As String = IO.Path.GetFullPath(IO.Path.Combine(Application.StartupPath, "..", "..", "..", "..", "..", "src", "Data"))
+        For Each SourceFile As String In IO.Directory.GetFiles(Source, "*", IO.SearchOption.AllDirectories)
+            Dim Target As String = IO.Path.Combine(Application.StartupPath, "Data", SourceFile.Substring(Source.Length + 1))
+            IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Target))
+            IO.File.Copy(SourceFile, Target, True)
+        Next
+        Dim Main As New Form1
+        Main.Show()
+        Application.DoEvents()
+        Return Main
+    End Function
+
+    ''' <summary>
+    ''' Clicks the menu item and runs the action on the first open form of type T, then closes it.
+    ''' An exception anywhere in the screen fails the test.
+    ''' </summary>
+    Public Sub WhileShown(Of T As Form)(ByVal Item As MenuItem, ByVal Action As Action(Of T))
+        Dim Seen As Boolean = False
+        Dim Tick As New Timer With {.Interval = 100}
+        Failure = Nothing
+        AddHandler Application.ThreadException, AddressOf Caught
+        AddHandler Tick.Tick, Sub()
+                                  For Each Open As Form In Application.OpenForms
+                                      If TypeOf Open Is T Then
+                                          Tick.Stop()
+                                          Seen = True
+                                          Try
+                                              Action(DirectCast(Open, T))
+                                          Catch ex As Exception
+                                              Failure = ex
+                                          End Try
+                                          Open.Close()
+                                          Exit For
+                                      End If
+                                  Next
+                              End Sub
+        Tick.Start()
+        Item.PerformClick()
+        Tick.Dispose()
+        RemoveHandler Application.ThreadException, AddressOf Caught
+        If Failure IsNot Nothing Then ExceptionDispatchInfo.Capture(Failure).Throw()
+        Assert.True(Seen, GetType(T).Name & " was not shown")
+    End Sub
+
+    Private Sub Caught(ByVal sender As Object, ByVal e As Threading.ThreadExceptionEventArgs)
+        Failure = e.Exception
+    End Sub
+
+    ''' <summary>
+    ''' Reads one record of a file the program holds open, as the screens left it; Visual Basic's
+    ''' file numbers belong to each assembly, so the test opens the file under its own.
+    ''' </summary>
+    Public Function ReadRecord(Of T As Structure)(ByVal FileName As String, ByVal Record As Integer) As T
+        Dim Value As T
+        Dim Num As Integer = FreeFile()
+        FileOpen(Num, FileName, OpenMode.Random, OpenAccess.Read, OpenShare.Shared, Len(Value))
+        Try
+            FileGet(Num, Value, Record)
+        Finally
+            FileClose(Num)
+        End Try
+        Return Value
+    End Function
+End Module
