@@ -24,9 +24,9 @@ Public Class Form1Tests
         Main.txtSeason.Text = "2008"
         Main.txtWebAddress.Text = "http://127.0.0.1:8080/"
         Main.btnSave.PerformClick()
+        Main.Close()
         Dim League As LeagueInfo = ReadRecord(Of LeagueInfo)(LeagueFile, 1)
         Assert.Equal("2008", League.Season)
         Assert.Equal("http://127.0.0.1:8080/", League.WebAddress.Trim)
-        Main.Close()
     End Sub
 End Class

@@ -8,23 +8,41 @@ Imports System.Runtime.ExceptionServices
 ''' </summary>
 Friend Module Shipped
     Private Failure As Exception
+    ' Message boxes the screens showed since the last StartForm1; each is answered by closing it.
+    Public Messages As Integer
+    Private WithEvents Dismisser As New Timer With {.Interval = 100}
 
-    Public Function StartForm1() As Form1
+    Private Sub Dismisser_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Dismisser.Tick
+        For Each Open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
+            If Open.GetType.Name = "MessageBoxForm" Then
+                Messages += 1
+                Open.Close()
+            End If
+        Next
+    End Sub
+
+    Public Function StartForm1(Optional ByVal FreshData As Boolean = True) As Form1
         ' A test that failed may have left its windows, and so the program's files, open.
         For Each Open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
             Open.Close()
         Next
+        If FreshData Then CopyShippedData()
+        Messages = 0
+        Dismisser.Start()
+        Dim Main As New Form1
+        Main.Show()
+        Application.DoEvents()
+        Return Main
+    End Function
+
+    Private Sub CopyShippedData()
         Dim Source As String = IO.Path.GetFullPath(IO.Path.Combine(Application.StartupPath, "..", "..", "..", "..", "..", "src", "Data"))
         For Each SourceFile As String In IO.Directory.GetFiles(Source, "*", IO.SearchOption.AllDirectories)
             Dim Target As String = IO.Path.Combine(Application.StartupPath, "Data", SourceFile.Substring(Source.Length + 1))
             IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Target))
             IO.File.Copy(SourceFile, Target, True)
         Next
-        Dim Main As New Form1
-        Main.Show()
-        Application.DoEvents()
-        Return Main
-    End Function
+    End Sub
 
     ''' <summary>
     ''' Clicks the menu item and runs the action on the first open form of type T, then closes it.
@@ -63,8 +81,7 @@ Friend Module Shipped
     End Sub
 
     ''' <summary>
-    ''' Reads one record of a file the program holds open, as the screens left it; Visual Basic's
-    ''' file numbers belong to each assembly, so the test opens the file under its own.
+    ''' Reads one record of a data file as the screens left it, once Form1 has closed it.
     ''' </summary>
     Public Function ReadRecord(Of T As Structure)(ByVal FileName As String, ByVal Record As Integer) As T
         Dim Value As T
