@@ -24,6 +24,7 @@ Partial Class Form1
     Friend WithEvents mnuPlayByPlay As System.Windows.Forms.MenuItem
     Friend WithEvents mnuPlayEditor As System.Windows.Forms.MenuItem
     Friend WithEvents mnuNameImporter As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDraft As System.Windows.Forms.MenuItem
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
@@ -54,6 +55,7 @@ Partial Class Form1
         Me.mnuPlayByPlay = New System.Windows.Forms.MenuItem
         Me.mnuPlayEditor = New System.Windows.Forms.MenuItem
         Me.mnuNameImporter = New System.Windows.Forms.MenuItem
+        Me.mnuDraft = New System.Windows.Forms.MenuItem
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
@@ -89,7 +91,7 @@ Partial Class Form1
         'mnuScreens
         '
         Me.mnuScreens.Index = 1
-        Me.mnuScreens.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuSalary, Me.mnuSchedule, Me.mnuRestPlayers, Me.mnuCoachOld, Me.mnuPlayByPlay, Me.mnuPlayEditor, Me.mnuNameImporter})
+        Me.mnuScreens.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuSalary, Me.mnuSchedule, Me.mnuRestPlayers, Me.mnuCoachOld, Me.mnuPlayByPlay, Me.mnuPlayEditor, Me.mnuNameImporter, Me.mnuDraft})
         Me.mnuScreens.Text = "&League"
         '
         'mnuSalary
@@ -126,6 +128,11 @@ Partial Class Form1
         '
         Me.mnuNameImporter.Index = 6
         Me.mnuNameImporter.Text = "&Import Players"
+        '
+        'mnuDraft
+        '
+        Me.mnuDraft.Index = 7
+        Me.mnuDraft.Text = "Rosters and &Draft"
         '
         'TableLayoutPanel1
         '

@@ -154,6 +154,10 @@ Public Class Form1
         ShowScreen(New frmNameImporter)
     End Sub
 
+    Private Sub mnuDraft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDraft.Click
+        ShowScreen(New frmDraft)
+    End Sub
+
     Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click
         Me.Close()
     End Sub

@@ -123,7 +123,7 @@ Partial Public Class frmDraft
         mnuPrintDepthChart.PerformClick()
     End Sub
 
-    Private Sub cboSwitch_SelectedIndexChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSwitch.SelectedIndexChanged
+    Private Sub cboSwitch_SelectedIndexChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' SelectedIndex starts at 0 while team records start at 1, so index 0 shows team 1. No
         ' selection (-1) gives record 0.
         TeamCurrentRecord = cboSwitch.SelectedIndex + 1

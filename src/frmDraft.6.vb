@@ -306,7 +306,7 @@ TheNext:
     Private Sub List2_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles List2.DoubleClick
         RemoveMan()
     End Sub
-    Private Sub cboSwitch_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboSwitch_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboSwitch.SelectedIndexChanged
         ' Save the edits of the team being left before TeamCurrentRecord moves to the new one.
         ' Doing it in the other order would write them into the wrong record.
         FileGet(TeamNum, Team, TeamCurrentRecord)

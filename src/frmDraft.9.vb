@@ -180,9 +180,7 @@ Partial Public Class frmDraft
 
     '_________Print Roster
     Public Function PrepareRosterText(ByVal theTeam As Short) As String
-        ' This txt is local and hides the form-level txt, so building the text here leaves that
-        ' field alone.
-        Dim txt As String
+        ' The roster is added to the form-level txt, which the callers show, print or save.
         Dim x, x2 As Short
         Try
 

@@ -5,6 +5,38 @@ Partial Public Class frmDraft
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
+    Public Sub New()
+        MyBase.New()
+        InitializeComponent()
+        ' One ranking slot for each player record, read by RankTop5, PlayerRanker and ShowTop5.
+        ReDim Top5(PlayerLastRecord), Top5Pos(PlayerLastRecord), Top5Num(PlayerLastRecord), Top5Original(PlayerLastRecord)
+        PrintPageSettings = New System.Drawing.Printing.PageSettings
+        FillAlphaOrder()
+    End Sub
+
+    ''' <summary>
+    ''' The player file is kept in last-name order: AlphaOrder(1..26) holds the first record whose
+    ''' last name starts with A..Z; a letter that starts no name takes the next letter's record.
+    ''' </summary>
+    Private Sub FillAlphaOrder()
+        Dim i, Letter As Short
+        Dim NextStart As Short = PlayerLastRecord
+        For Letter = 1 To 26
+            AlphaOrder(Letter) = 0
+        Next
+        For i = 1 To PlayerLastRecord
+            FileGet(PlayerNum, Player, i)
+            Letter = Asc(UCase(Mid(Player.LastName, 1, 1))) - 64
+            If Letter >= 1 And Letter <= 26 Then
+                If AlphaOrder(Letter) = 0 Then AlphaOrder(Letter) = i
+            End If
+        Next
+        For Letter = 26 To 1 Step -1
+            If AlphaOrder(Letter) = 0 Then AlphaOrder(Letter) = NextStart
+            NextStart = AlphaOrder(Letter)
+        Next
+    End Sub
+
     ''' <summary>
     ''' Each control is declared WithEvents, so a Handles clause in this class binds to the field by
     ''' its name. Renaming or removing a field breaks those handlers at compile time. Assigning a

@@ -15,6 +15,7 @@ Public Class Form1Tests
         WhileShown(Of frmPlayByPlay)(Main.mnuPlayByPlay, Sub(f) Assert.True(f.Visible))
         WhileShown(Of frmPlayEditor)(Main.mnuPlayEditor, Sub(f) Assert.True(f.Visible))
         WhileShown(Of frmNameImporter)(Main.mnuNameImporter, Sub(f) Assert.True(f.Visible))
+        WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f) Assert.Equal("Bears", f.lblCurrentTeam.Text))
         Main.Close()
     End Sub
 

@@ -55,7 +55,8 @@ Friend Module Shipped
         AddHandler Application.ThreadException, AddressOf Caught
         AddHandler Tick.Tick, Sub()
                                   For Each Open As Form In Application.OpenForms
-                                      If TypeOf Open Is T Then
+                                      ' A screen whose Load lets events run (a progress bar) is worked once Load is done.
+                                      If TypeOf Open Is T AndAlso Not InLoad() Then
                                           Tick.Stop()
                                           Seen = True
                                           Try
@@ -75,6 +76,10 @@ Friend Module Shipped
         If Failure IsNot Nothing Then ExceptionDispatchInfo.Capture(Failure).Throw()
         Assert.True(Seen, GetType(T).Name & " was not shown")
     End Sub
+
+    Private Function InLoad() As Boolean
+        Return New Diagnostics.StackTrace().GetFrames().Any(Function(Frame) Frame.GetMethod().Name = "OnLoad")
+    End Function
 
     Private Sub Caught(ByVal sender As Object, ByVal e As Threading.ThreadExceptionEventArgs)
         Failure = e.Exception
