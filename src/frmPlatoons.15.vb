@@ -376,6 +376,7 @@ Partial Public Class frmPlatoons
     Private Sub btnFireCoach_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFireCoach.Click
         Dim frmCoach As New frmCoach
         frmCoach.ShowDialog()
+        ShowTeam(TeamCurrentRecord)
 
     End Sub
 

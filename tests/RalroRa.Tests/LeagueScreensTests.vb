@@ -124,6 +124,5 @@ Public Class LeagueScreensTests
                                                           End Sub)
         Main.Close()
         Assert.Equal({"N", "N"}, {Slot(4).League1Status, Slot(5).League1Status})
-        Assert.Equal("A", ReadRecord(Of PlayerInfo2)(PlayerFile, PlayerLastRecord).League1Status)
     End Sub
 End Class

@@ -12,14 +12,25 @@ Friend Module Shipped
     Public Messages As Integer
     Private WithEvents Dismisser As New Timer With {.Interval = 100}
 
+    ' How message boxes and file dialogs are answered: Yes or OK take the box's button of that
+    ' result and accept a file dialog; Cancel or No close them.
+    Public Answer As DialogResult = DialogResult.Yes
+
     Private Sub Dismisser_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Dismisser.Tick
         For Each Open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
             If Open.GetType.Name = "MessageBoxForm" Then
                 Messages += 1
-                Open.Close()
+                Dim Choice As Button = AllControls(Open).OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = Answer OrElse (Answer = DialogResult.Yes AndAlso b.DialogResult = DialogResult.OK))
+                If Choice Is Nothing Then Open.Close() Else Choice.PerformClick()
+            ElseIf Open.GetType.FullName.Contains("CommonDialog") Then
+                If (Answer = DialogResult.Yes Or Answer = DialogResult.OK) AndAlso Open.AcceptButton IsNot Nothing Then Open.AcceptButton.PerformClick() Else Open.Close()
             End If
         Next
     End Sub
+
+    Private Function AllControls(ByVal Parent As Control) As IEnumerable(Of Control)
+        Return Parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
 
     Public Function StartForm1(Optional ByVal FreshData As Boolean = True) As Form1
         ' A test that failed may have left its windows, and so the program's files, open.
@@ -28,6 +39,7 @@ Friend Module Shipped
         Next
         If FreshData Then CopyShippedData()
         Messages = 0
+        Answer = DialogResult.Yes
         Dismisser.Start()
         Dim Main As New Form1
         Main.Show()
@@ -37,6 +49,7 @@ Friend Module Shipped
 
     Private Sub CopyShippedData()
         Dim Source As String = IO.Path.GetFullPath(IO.Path.Combine(Application.StartupPath, "..", "..", "..", "..", "..", "src", "Data"))
+        If IO.Directory.Exists(IO.Path.Combine(Application.StartupPath, "Data")) Then IO.Directory.Delete(IO.Path.Combine(Application.StartupPath, "Data"), True)
         For Each SourceFile As String In IO.Directory.GetFiles(Source, "*", IO.SearchOption.AllDirectories)
             Dim Target As String = IO.Path.Combine(Application.StartupPath, "Data", SourceFile.Substring(Source.Length + 1))
             IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Target))
