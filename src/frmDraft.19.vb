@@ -36,6 +36,12 @@ Partial Public Class frmDraft
         SaveText(FilePath & "ROST" & LTrim(LeagueCurrentRecord) & "ALL.CSV", "CSV|*.CSV")
     End Sub
 
+    ' The position filter lists the pool and the top five anew.
+    Private Sub combo2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles combo2.SelectedIndexChanged
+        ShowPlayers()
+        ShowTop5()
+    End Sub
+
     ''' <summary>
     ''' The player's status in the current league: "A" is free, "N" signed.
     ''' </summary>
