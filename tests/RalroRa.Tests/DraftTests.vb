@@ -36,4 +36,113 @@ Public Class DraftTests
                                                   Assert.Equal("Lions", f.lblCurrentTeam.Text)
                                               End Sub)
     End Sub
+
+    <Fact>
+    Public Sub DraftsByHandWithTheLinkedCardAndRefusesASignedPlayer()
+        Dim Main As Form1 = StartForm1()
+        WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f)
+                                                  f.txtSearch.Text = "Linked"
+                                                  f.cmdSearch.PerformClick()
+                                                  f.List1.SelectedIndex = 0
+                                                  f.cmdAdd.PerformClick()
+                                                  ' A player already signed is refused.
+                                                  f.List1.SelectedIndex = 0
+                                                  f.cmdAdd.PerformClick()
+                                              End Sub)
+        Main.Close()
+        Dim Cards = Enumerable.Range(1, PlayerLastRecord).Where(Function(r) ReadRecord(Of PlayerInfo2)(PlayerFile, r).LastName.Trim = "Linked").ToList()
+        Assert.Equal({"N", "N"}, Cards.Select(Function(r) Status(r)))
+        Assert.Equal(49, TeamRecord(1).Players.Count(Function(p) p <> 0))
+        Assert.True(Cards.All(Function(r) TeamRecord(1).Players.Contains(CShort(r))))
+        ' One box that the second card comes too, one that he is not available.
+        Assert.Equal(2, Messages)
+    End Sub
+
+    <Fact>
+    Public Sub AutoDraftsAndRandomDraftsTheFreeAgents()
+        Dim Main As Form1 = StartForm1()
+        WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f) f.cmdAutoDraft.PerformClick())
+        Main.Close()
+        Dim Left As Integer = FreeAgents().Count
+        Assert.True(Left < 40)
+        Main = StartForm1(False)
+        WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f) f.mnuRandomDraft.PerformClick())
+        Main.Close()
+        Assert.Empty(FreeAgents())
+        Assert.Equal(228, Enumerable.Range(1, 4).Sum(Function(t) TeamRecord(t).Players.Count(Function(p) p <> 0)))
+    End Sub
+
+    <Fact>
+    Public Sub ReleasesAndTradesPlayersThenPlacesThemOnTheirProTeams()
+        Dim Main As Form1 = StartForm1()
+        Dim First As Short = TeamRecord(1).Players(1)
+        ' After a release the roster is kept in record order, so the lowest record is traded.
+        Dim Second As Short = TeamRecord(1).Players.Where(Function(p) p <> 0 And p <> First).Min()
+        WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f)
+                                                  f.List2.SelectedIndex = 0
+                                                  f.cmdRemove.PerformClick()
+                                                  f.List2.SelectedIndex = 0
+                                                  f.cmdTrade.PerformClick()
+                                                  f.cboTrade.SelectedIndex = 1
+                                              End Sub)
+        Main.Close()
+        Assert.Equal("A", Status(First))
+        Assert.DoesNotContain(First, TeamRecord(1).Players)
+        Assert.Contains(Second, TeamRecord(2).Players)
+        Assert.Equal(45, TeamRecord(1).Players.Count(Function(p) p <> 0))
+        Main = StartForm1(False)
+        WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f) f.mnuReleaseAllPlayers.PerformClick())
+        Main.Close()
+        Assert.All(TeamRecord(1).Players, Sub(p) Assert.Equal(0S, p))
+        Main = StartForm1(False)
+        WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f) f.mnuReleaseAllPlayersLeague.PerformClick())
+        Main.Close()
+        Assert.Equal(228, FreeAgents().Count)
+        Main = StartForm1(False)
+        WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f) f.Button2.PerformClick())
+        Main.Close()
+        ' Every player with a pro team is back on it; the free agents have none.
+        Assert.Equal(40, FreeAgents().Count)
+        Assert.Equal(47, TeamRecord(1).Players.Count(Function(p) p <> 0))
+    End Sub
+
+    <Fact>
+    Public Sub SavesTeamSettingsAndHelmet()
+        Dim Main As Form1 = StartForm1()
+        WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f)
+                                                  f.txtStadium.Text = "Wrigley"
+                                                  f.txtTeamInitials.Text = "CHB"
+                                                  f.cboTurf.SelectedIndex = 1
+                                                  f.cboWind.SelectedIndex = 2
+                                                  f.btnSave.PerformClick()
+                                                  WhileShown(Of frmHelmet)(f.Button1, Sub(h)
+                                                                                          h.lstHelmets.SelectedIndex = h.lstHelmets.FindStringExact("helmet3.bmp")
+                                                                                          h.btnOK.PerformClick()
+                                                                                      End Sub)
+                                              End Sub)
+        Main.Close()
+        Dim Bears As NTeamInfo = TeamRecord(1)
+        Assert.Equal({"Wrigley", "CHB", "helmet3.bmp"}, {Bears.Stadium.Trim, Bears.TeamInitials, Bears.Helmet.Trim})
+        Assert.Equal({1S, 2S}, {Bears.Turf, Bears.Wind})
+    End Sub
+
+    <Fact>
+    Public Sub ShowsThePlayerCardAndEditsThePlayer()
+        Dim Main As Form1 = StartForm1()
+        Dim First As Short = TeamRecord(1).Players(1)
+        WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f)
+                                                  f.List2.SelectedIndex = 0
+                                                  WhileShown(Of frmDisplayPlayer)(f.cmdDisplay, Sub(d) Assert.Contains(ReadRecord(Of PlayerInfo2)(PlayerFile, First).LastName.Trim, d.txtCard.Text))
+                                                  f.List2.SelectedIndex = 0
+                                                  WhileShown(Of frmPlayerEditor)(f.btnEdit, Sub(d)
+                                                                                               d.txtLastName.Text = "Payton"
+                                                                                               d.grdRatings.Rows(0).Cells(3).Value = 12
+                                                                                               d.btnSave.PerformClick()
+                                                                                           End Sub)
+                                              End Sub)
+        Main.Close()
+        Dim P As PlayerInfo2 = ReadRecord(Of PlayerInfo2)(PlayerFile, First)
+        Assert.Equal("Payton", P.LastName.Trim)
+        Assert.Equal(12S, P.RatingA(3))
+    End Sub
 End Class

@@ -20,7 +20,7 @@ Friend Module Shipped
         For Each Open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
             If Open.GetType.Name = "MessageBoxForm" Then
                 Messages += 1
-                Dim Choice As Button = AllControls(Open).OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = Answer OrElse (Answer = DialogResult.Yes AndAlso b.DialogResult = DialogResult.OK))
+                Dim Choice As Button = AllControls(Open).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = Answer.ToString OrElse (Answer = DialogResult.Yes AndAlso b.Text = "OK"))
                 If Choice Is Nothing Then Open.Close() Else Choice.PerformClick()
             ElseIf Open.GetType.FullName.Contains("CommonDialog") Then
                 If (Answer = DialogResult.Yes Or Answer = DialogResult.OK) AndAlso Open.AcceptButton IsNot Nothing Then Open.AcceptButton.PerformClick() Else Open.Close()
@@ -58,10 +58,10 @@ Friend Module Shipped
     End Sub
 
     ''' <summary>
-    ''' Clicks the menu item and runs the action on the first open form of type T, then closes it.
+    ''' Clicks the menu item or button and runs the action on the first open form of type T, then closes it.
     ''' An exception anywhere in the screen fails the test.
     ''' </summary>
-    Public Sub WhileShown(Of T As Form)(ByVal Item As MenuItem, ByVal Action As Action(Of T))
+    Public Sub WhileShown(Of T As Form)(ByVal Item As Object, ByVal Action As Action(Of T))
         Dim Seen As Boolean = False
         Dim Tick As New Timer With {.Interval = 100}
         Failure = Nothing
