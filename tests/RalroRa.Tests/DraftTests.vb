@@ -145,4 +145,21 @@ Public Class DraftTests
         Assert.Equal("Payton", P.LastName.Trim)
         Assert.Equal(12S, P.RatingA(3))
     End Sub
+
+    <Fact>
+    Public Sub PreviewsAndPrintsRostersPlatoonsAndDepthChart()
+        Dim Main As Form1 = StartForm1()
+        WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f)
+                                                  f.mnuPrintSetup.PerformClick()
+                                                  For Each Item As MenuItem In {f.mnuPrintRosterPreview, f.mnuPrintRostersAllPreview}
+                                                      WhileShown(Of PrintPreviewDialog)(Item, Sub(p) Assert.True(p.Visible))
+                                                  Next
+                                                  ' These go to the printer (a PDF printer here) through the print dialog.
+                                                  f.mnuPrintPlatoonsTeam.PerformClick()
+                                                  f.mnuPrintDepthChart.PerformClick()
+                                              End Sub)
+        ' A failed print shows its message in a box.
+        Assert.Equal(0, Messages)
+    End Sub
+
 End Class
