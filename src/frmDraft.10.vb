@@ -85,9 +85,7 @@ Partial Public Class frmDraft
         temp = FilePath & "ROST" & LTrim(LeagueBritero.LeagueCurrentRecord) & Trim(TeamBritero.Team.TeamInitials) & ".TXT"
         SaveFileDialog1.FileName = temp
         SaveFileDialog1.Filter = "TXT|*.TXT"
-        SaveFileDialog1.ShowDialog()
-        ' The dialog result is not checked. On Cancel, FileName keeps the suggested path and the
-        ' file is still written there.
+        If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         temp = SaveFileDialog1.FileName
 
         ' OpenMode.Output creates the file or truncates an existing one.
@@ -126,7 +124,7 @@ Partial Public Class frmDraft
         FileName = FilePath & "ROST" & LTrim(LeagueBritero.LeagueCurrentRecord) & "ALL.TXT"
         SaveFileDialog1.FileName = FileName
         SaveFileDialog1.Filter = "TXT|*.TXT"
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         FileName = SaveFileDialog1.FileName
 
 
@@ -297,7 +295,7 @@ Partial Public Class frmDraft
         FileName = FilePath & "ROST" & LTrim(LeagueBritero.LeagueCurrentRecord) & Trim(TeamBritero.Team.TeamInitials) & ".HTM"
         SaveFileDialog1.FileName = FileName
         SaveFileDialog1.Filter = "HTML|*.HTM"
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         FileName = SaveFileDialog1.FileName
 
         FileOpen(FN, FileName, OpenMode.Output)
@@ -370,12 +368,12 @@ Partial Public Class frmDraft
         FileName = FilePath & "ROST" & LTrim(LeagueBritero.LeagueCurrentRecord) & Trim(TeamBritero.Team.TeamInitials) & ".HTM"
         SaveFileDialog1.FileName = FileName
         SaveFileDialog1.Filter = "HTML|*.HTM"
-        SaveFileDialog1.ShowDialog()
+        Me.Cursor = Cursors.Default
+        If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         FileName = SaveFileDialog1.FileName
         FileOpen(FN, FileName, OpenMode.Output)
         Print(FN, txt1.Text)
         FileClose(FN)
-        Me.Cursor = Cursors.Default
     End Sub
 
 End Class

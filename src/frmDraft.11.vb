@@ -133,7 +133,7 @@ Partial Public Class frmDraft
 
         SaveFileDialog1.FileName = FName
         SaveFileDialog1.Filter = "XML|*.XML"
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         FName = SaveFileDialog1.FileName
 
@@ -354,7 +354,7 @@ Partial Public Class frmDraft
 
         SaveFileDialog1.FileName = FName
         SaveFileDialog1.Filter = "HTML|*.HTM"
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         FName = SaveFileDialog1.FileName
 
@@ -425,7 +425,7 @@ Partial Public Class frmDraft
 
         SaveFileDialog1.FileName = FName
         SaveFileDialog1.Filter = "HTML|*.HTM"
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         FName = SaveFileDialog1.FileName
 

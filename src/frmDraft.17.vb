@@ -175,7 +175,7 @@ Partial Public Class frmDraft
         FileName = FilePath & "LEAGUE" & Trim(Str(LeagueCurrentRecord)) & "_" & yr & "_" & League.LeagueName.Trim & ".XPL"
         SaveFileDialog1.FileName = FileName
         SaveFileDialog1.Filter = "XPL|*.XPL"
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         FileName = SaveFileDialog1.FileName
         FileOpen(Lin, FileName, OpenMode.Output, OpenAccess.Write)
 
@@ -347,7 +347,7 @@ Partial Public Class frmDraft
         IEPlatoonFile = "PLAT_ALL_LG" & Str(LeagueCurrentRecord) & ".PLT"
 
         SaveFileDialog1.FileName = IEPlatoonFile
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         IEPlatoonFile = SaveFileDialog1.FileName
 
         If IEPlatoonNum <> 0 Then FileClose(IEPlatoonNum)

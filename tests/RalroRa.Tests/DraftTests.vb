@@ -162,4 +162,53 @@ Public Class DraftTests
         Assert.Equal(0, Messages)
     End Sub
 
+
+    Private Function Written(ByVal Name As String) As String
+        Return IO.File.ReadAllText(FilePath.Replace("\", "/") & Name)
+    End Function
+
+    <Fact>
+    Public Sub ExportsTextCsvHtmlAndXmlFiles()
+        Dim Main As Form1 = StartForm1()
+        WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f)
+                                                  For Each Item As MenuItem In {f.mnuTextRoster, f.mnuTextRostersAll, f.mnuTextRookiesAlphabetical, f.mnuTextRookiesPosition,
+                                                                                f.mnuTextRookiesDraft, f.mnuTextRookiesDraftComma, f.mnuTextFileRookiesWRankings, f.mnuCSVRoster,
+                                                                                f.mnuCSVRosterAll, f.mnuHTMLRosterTeam, f.mnuDepthChartTeam, f.mnuDepthChartAll,
+                                                                                f.mnuHTMLAllPlayers, f.mnuHTMLRookies, f.mnuXMLRoster}
+                                                      Item.PerformClick()
+                                                  Next
+                                              End Sub)
+        Main.Close()
+        Dim Roster As String = Written("ROST1CHI.TXT")
+        Dim Bear As PlayerInfo2 = ReadRecord(Of PlayerInfo2)(PlayerFile, TeamRecord(1).Players(1))
+        Assert.Contains(Bear.LastName, Roster)
+        Assert.Contains("Lions Roster", Written("ROST1ALL.TXT"))
+        ' 48 lines: the heading and 47 players; all rosters: four teams.
+        Assert.Equal(48, Written("ROST1CHI.CSV").Trim.Split(vbLf).Length)
+        Assert.Equal(4 * 48, Written("ROST1ALL.CSV").Trim.Split(vbLf).Length)
+        Assert.Contains(Bear.LastName.Trim & " " & Bear.FirstName.Trim, Written("ROST1CHI.HTM"))
+        Assert.Contains("<PLAYERDATA>", Written("ROST1CHI.XML"))
+        Assert.Contains("Depth", Written("DPTH1CHI.HTM"))
+        Assert.True(Written("DPTH_LG_1.HTM").Length > Written("DPTH1CHI.HTM").Length)
+        ' Every player of the file is listed, and the free agents as such.
+        Assert.Equal(228 + 1, Written("PLAYERS1.HTM").Split({"<tr>"}, StringSplitOptions.None).Length - 1)
+        Assert.Equal(40, Written("PLAYERS1.HTM").Split({"Free Agent"}, StringSplitOptions.None).Length - 1)
+        Assert.Equal(20, Written("ROOKFA1.HTM").Split({"Rookie</td>"}, StringSplitOptions.None).Length - 1)
+        For Each Rookies As String In {"ROOKIE140.TXT", "ROOKPS1.TXT", "ROOKDR1.TXT", "ROOKDR1Comma.TXT"}
+            Assert.Contains("Linked", Written(Rookies))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub WritesNoFileWhenTheSaveDialogIsCancelled()
+        Dim Main As Form1 = StartForm1()
+        WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f)
+                                                  Answer = DialogResult.Cancel
+                                                  f.mnuTextRoster.PerformClick()
+                                                  f.mnuHTMLRosterAll.PerformClick()
+                                                  f.mnuCSVRoster.PerformClick()
+                                              End Sub)
+        Main.Close()
+        Assert.Empty(IO.Directory.GetFiles(FilePath.Replace("\", "/"), "ROST*"))
+    End Sub
 End Class
