@@ -147,7 +147,7 @@ EndLoopTop:
 		
 		'Open the File Used for Save
 		OpenFileDialog1.Filter = "Platoon Files|*.PLT"
-		OpenFileDialog1.ShowDialog()
+		If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 		IEPlatoonBritero.IEPlatoonFile = OpenFileDialog1.FileName
 		
 		'Open the File

@@ -211,4 +211,36 @@ Public Class DraftTests
         Main.Close()
         Assert.Empty(IO.Directory.GetFiles(FilePath.Replace("\", "/"), "ROST*"))
     End Sub
+
+    <Fact>
+    Public Sub ExportsAndImportsTheTeamsAsPlatoonAndXmlFiles()
+        Dim Main As Form1 = StartForm1()
+        Dim Bears() As Short = TeamRecord(1).Players
+        Dim Saved As New Dictionary(Of String, String)
+        Dim Release = Sub(f As frmDraft)
+                          f.mnuReleaseAllPlayers.PerformClick()
+                          Assert.Equal(47, FreeAgents().Count - 40)
+                      End Sub
+        Dim Import = Sub(f As frmDraft, Item As MenuItem, Name As String)
+                         Release(f)
+                         f.OpenFileDialog1.FileName = Saved(Name)
+                         Item.PerformClick()
+                         Assert.Equal(40, FreeAgents().Count)
+                     End Sub
+        WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f)
+                                                  f.mnuExportTeamsPLT.PerformClick()
+                                                  Saved("PLT") = IO.Path.GetFullPath(f.SaveFileDialog1.FileName)
+                                                  f.mnuExportTeamsXML.PerformClick()
+                                                  Saved("XPL") = IO.Path.GetFullPath(f.SaveFileDialog1.FileName)
+                                                  Import(f, f.mnuImportAllFromPlatoon, "PLT")
+                                                  Import(f, f.mnuImportAllFromXML, "XPL")
+                                                  ' Just this team, through the platoons screen's own file.
+                                                  f.mnuExportRoster.PerformClick()
+                                                  Release(f)
+                                                  OpenName = "PLAT_CHILG 1.PLT"
+                                                  f.mnuImportRoster.PerformClick()
+                                              End Sub)
+        Main.Close()
+        Assert.Equal(Bears.Where(Function(p) p <> 0).OrderBy(Function(p) p), TeamRecord(1).Players.Where(Function(p) p <> 0).OrderBy(Function(p) p))
+    End Sub
 End Class

@@ -15,14 +15,21 @@ Friend Module Shipped
     ' How message boxes and file dialogs are answered: Yes or OK take the box's button of that
     ' result and accept a file dialog; Cancel or No close them.
     Public Answer As DialogResult = DialogResult.Yes
+    Public OpenName As String
 
     Private Sub Dismisser_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Dismisser.Tick
         For Each Open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
+            If Environment.GetEnvironmentVariable("TESTDEBUG") <> "" Then Console.WriteLine("open " & Open.GetType.FullName & " " & Open.Text)
             If Open.GetType.Name = "MessageBoxForm" Then
                 Messages += 1
                 Dim Choice As Button = AllControls(Open).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = Answer.ToString OrElse (Answer = DialogResult.Yes AndAlso b.Text = "OK"))
                 If Choice Is Nothing Then Open.Close() Else Choice.PerformClick()
             ElseIf Open.GetType.FullName.Contains("CommonDialog") Then
+                ' The file name box: OpenName is typed into it, and a bare name is saved in the season
+                ' folder, as a user would choose them.
+                Dim Name As ComboBox = AllControls(Open).OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                If Name IsNot Nothing AndAlso OpenName <> "" AndAlso Open.Text = "Open" Then Name.Text = OpenName
+                If Name IsNot Nothing AndAlso Name.Text <> "" AndAlso Not IO.Path.IsPathRooted(Name.Text) Then Name.Text = IO.Path.GetFullPath(FilePath.Replace("\", "/") & Name.Text)
                 If (Answer = DialogResult.Yes Or Answer = DialogResult.OK) AndAlso Open.AcceptButton IsNot Nothing Then Open.AcceptButton.PerformClick() Else Open.Close()
             End If
         Next
@@ -40,6 +47,7 @@ Friend Module Shipped
         If FreshData Then CopyShippedData()
         Messages = 0
         Answer = DialogResult.Yes
+        OpenName = ""
         Dismisser.Start()
         Dim Main As New Form1
         Main.Show()
