@@ -25,6 +25,7 @@ Partial Class Form1
     Friend WithEvents mnuPlayEditor As System.Windows.Forms.MenuItem
     Friend WithEvents mnuNameImporter As System.Windows.Forms.MenuItem
     Friend WithEvents mnuDraft As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuPlatoons As System.Windows.Forms.MenuItem
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
@@ -56,6 +57,7 @@ Partial Class Form1
         Me.mnuPlayEditor = New System.Windows.Forms.MenuItem
         Me.mnuNameImporter = New System.Windows.Forms.MenuItem
         Me.mnuDraft = New System.Windows.Forms.MenuItem
+        Me.mnuPlatoons = New System.Windows.Forms.MenuItem
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
@@ -91,7 +93,7 @@ Partial Class Form1
         'mnuScreens
         '
         Me.mnuScreens.Index = 1
-        Me.mnuScreens.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuSalary, Me.mnuSchedule, Me.mnuRestPlayers, Me.mnuCoachOld, Me.mnuPlayByPlay, Me.mnuPlayEditor, Me.mnuNameImporter, Me.mnuDraft})
+        Me.mnuScreens.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuSalary, Me.mnuSchedule, Me.mnuRestPlayers, Me.mnuCoachOld, Me.mnuPlayByPlay, Me.mnuPlayEditor, Me.mnuNameImporter, Me.mnuDraft, Me.mnuPlatoons})
         Me.mnuScreens.Text = "&League"
         '
         'mnuSalary
@@ -133,6 +135,11 @@ Partial Class Form1
         '
         Me.mnuDraft.Index = 7
         Me.mnuDraft.Text = "Rosters and &Draft"
+        '
+        'mnuPlatoons
+        '
+        Me.mnuPlatoons.Index = 8
+        Me.mnuPlatoons.Text = "Pla&toons"
         '
         'TableLayoutPanel1
         '

@@ -64,6 +64,8 @@ Public Class Form1
         PlayByPlayLastRecord = Last
         TeamNum = 0
         GameOptionNum = 0
+        TeamStatsNum = 0
+        StatsCompNum = 0
         cboLeague.Items.Clear()
         For x As Integer = 1 To LeagueLastRecord
             FileGet(LeagueNum, League, x)
@@ -82,6 +84,8 @@ Public Class Form1
         ' Each league has its own team file of 56 records and its own game options file.
         If TeamNum <> 0 Then FileClose(TeamNum)
         If GameOptionNum <> 0 Then FileClose(GameOptionNum)
+        If TeamStatsNum <> 0 Then FileClose(TeamStatsNum)
+        If StatsCompNum <> 0 Then FileClose(StatsCompNum)
         TeamLen = Len(Team)
         TeamFile = FilePath & "TEAM" & LeagueCurrentRecord & ".DAT"
         TeamNum = OpenRandom(TeamFile, TeamLen, TeamLastRecord)
@@ -89,6 +93,15 @@ Public Class Form1
         GameOptionFile = FilePath & "GAMEOPTS" & LeagueCurrentRecord & ".DAT"
         GameOptionNum = OpenRandom(GameOptionFile, GameOptionLen, Last)
         GameOptionLast = Last
+        ' The league's team and player stats, which the league exchange reads and rebuilds.
+        TeamStatsLen = Len(TeamStats)
+        TeamStatsFile = FilePath & "TEAMSTATS" & LeagueCurrentRecord & ".DAT"
+        TeamStatsNum = OpenRandom(TeamStatsFile, TeamStatsLen, Last)
+        TeamStatsLast = Last
+        StatsCompLen = Len(StatsComp)
+        StatsCompFile = FilePath & "PLAYERSTATS" & LeagueCurrentRecord & ".DAT"
+        StatsCompNum = OpenRandom(StatsCompFile, StatsCompLen, Last)
+        StatsCompLast = Last
         cboTeam.Items.Clear()
         TeamRecords.Clear()
         For x As Integer = 1 To TeamLastRecord
@@ -156,6 +169,10 @@ Public Class Form1
 
     Private Sub mnuDraft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDraft.Click
         ShowScreen(New frmDraft)
+    End Sub
+
+    Private Sub mnuPlatoons_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPlatoons.Click
+        ShowScreen(New frmPlatoons)
     End Sub
 
     Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click

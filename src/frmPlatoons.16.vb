@@ -256,7 +256,7 @@ Partial Public Class frmPlatoons
     ExportAll(tbTxt, ProgressBar1, TextBox1, SaveFileDialog1)
     Cursor = Cursors.Default
   End Sub
-  Private Sub cboSwitch_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+  Private Sub cboSwitch_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSwitch.SelectedIndexChanged
     ' The list is 0-based and team records are 1-based: index 0 selects team 1.
     TeamCurrentRecord = cboSwitch.SelectedIndex + 1
     lblCurrentTeamNumber.Text = TeamCurrentRecord
@@ -301,7 +301,7 @@ Partial Public Class frmPlatoons
       Player.TeamStats(i + 21) = 0
       Player.PFFStats(i) = 0
       Player.PFFStats2(i) = 0
-      Player.FutureStats3(i) = 0
+      If i <= UBound(Player.FutureStats3) Then Player.FutureStats3(i) = 0
     Next i
     Player.KRRating = " "
     Player.KRLetter = " "

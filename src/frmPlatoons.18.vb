@@ -96,8 +96,8 @@ Partial Public Class frmPlatoons
                 LN &= "  <PLAYERS>" & vbCrLf
                 For PlayerCount = 1 To 100
                     If Team.Players(PlayerCount) <> 0 Then
-                        FileGet(PlayerNum, Player, Team.Players(PlayerCount))
-                        LN &= "      <PLAYERNUMBER>" & Player.CodeNumber.Trim & "</PLAYERNUMBER>" & vbCrLf
+                        ' The player's record number, which the web import reads back.
+                        LN &= "      <PLAYERNUMBER>" & Str(Team.Players(PlayerCount)) & "</PLAYERNUMBER>" & vbCrLf
                     Else
                         ' Str gives a leading space for non-negative numbers, so an empty slot is
                         ' written as " 0" inside the tag.
@@ -446,7 +446,7 @@ Partial Public Class frmPlatoons
         mnuExit.PerformClick()
     End Sub
 
-    Private Sub cboSwitch_SelectedIndexChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboSwitch.SelectedIndexChanged
+    Private Sub cboSwitch_SelectedIndexChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The combo index starts at 0, but team records are numbered from 1.
         TeamCurrentRecord = cboSwitch.SelectedIndex + 1
 

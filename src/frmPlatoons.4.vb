@@ -33,11 +33,11 @@ Partial Public Class frmPlatoons
         If Team.InitialDefense = 0 Then
             cDefs(1) = "#1 odd" : cDefs(2) = "#1 odd" : cDefs(3) = "#3 odd"
             FileGet(PlayerNum, Player, Team.DPackage1(3))
-            If Val(Player.RatingB) > 3 Then cDefs(1) = "#9 odd"
+            If Val(Player.RatingB(0)) > 3 Then cDefs(1) = "#9 odd"
             FileGet(PlayerNum, Player, Team.DPackage1(4))
-            If Val(Player.RatingB) > 3 Then cDefs(2) = "#5 odd"
+            If Val(Player.RatingB(0)) > 3 Then cDefs(2) = "#5 odd"
             FileGet(PlayerNum, Player, Team.DPackage1(6))
-            If Val(Player.RatingB) > 3 Then cDefs(3) = "#4 odd"
+            If Val(Player.RatingB(0)) > 3 Then cDefs(3) = "#4 odd"
             ' There is one entry per row. Rows 0 to 2 carry the d12 rolls 10 to 12 with the chosen
             ' calls. Rows 3 and 7 carry the Short and Long labels.
             F1(0) = ",, 10 , " & cDefs(1) : F1(1) = ",, 11 , " & cDefs(2) : F1(2) = ",, 12 , " & cDefs(3) : F1(3) = " ,,, Short"
@@ -46,11 +46,11 @@ Partial Public Class frmPlatoons
         Else
             cDefs(1) = "#1 odd" : cDefs(2) = "#1 odd" : cDefs(3) = "#7 odd"
             FileGet(PlayerNum, Player, Team.DPackage1(4))
-            If Val(Player.RatingB) > 3 Then cDefs(1) = "#5 even"
+            If Val(Player.RatingB(0)) > 3 Then cDefs(1) = "#5 even"
             FileGet(PlayerNum, Player, Team.DPackage1(5))
-            If Val(Player.RatingB) > 3 Then cDefs(2) = "#2 even"
+            If Val(Player.RatingB(0)) > 3 Then cDefs(2) = "#2 even"
             FileGet(PlayerNum, Player, Team.DPackage1(6))
-            If Val(Player.RatingB) > 3 Then cDefs(3) = "#6 even"
+            If Val(Player.RatingB(0)) > 3 Then cDefs(3) = "#6 even"
             F1(0) = ",, 10 , " & cDefs(1) : F1(1) = ",, 11 , " & cDefs(2) : F1(2) = ",, 12 , " & cDefs(3) : F1(3) = " ,,, Short"
             F1(4) = ",, 10 , #1" : F1(5) = ",, 11 , #2" : F1(6) = ",, 12 , #3" : F1(7) = " ,,, Long"
             F1(8) = ",, 10 , #1" : F1(9) = ",, 11 , #4" : F1(10) = ",, 12 , #3"

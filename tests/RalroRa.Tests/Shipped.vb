@@ -19,7 +19,7 @@ Friend Module Shipped
 
     Private Sub Dismisser_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Dismisser.Tick
         For Each Open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
-            If Environment.GetEnvironmentVariable("TESTDEBUG") <> "" Then Console.WriteLine("open " & Open.GetType.FullName & " " & Open.Text)
+            If Environment.GetEnvironmentVariable("TESTDEBUG") <> "" Then Console.WriteLine("open " & Open.GetType.FullName & " " & Open.Text & " " & CStr(Open.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Open)))
             If Open.GetType.Name = "MessageBoxForm" Then
                 Messages += 1
                 Dim Choice As Button = AllControls(Open).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = Answer.ToString OrElse (Answer = DialogResult.Yes AndAlso b.Text = "OK"))
@@ -96,6 +96,11 @@ Friend Module Shipped
         RemoveHandler Application.ThreadException, AddressOf Caught
         If Failure IsNot Nothing Then ExceptionDispatchInfo.Capture(Failure).Throw()
         Assert.True(Seen, GetType(T).Name & " was not shown")
+    End Sub
+
+    ''' <summary>Raises a control's event as the user's mouse would, e.g. Raise(lbl, "OnDoubleClick").</summary>
+    Public Sub Raise(ByVal Target As Control, ByVal Handler As String, Optional ByVal Args As EventArgs = Nothing)
+        GetType(Control).GetMethod(Handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, {If(Args, EventArgs.Empty)})
     End Sub
 
     Private Function InLoad() As Boolean

@@ -1,0 +1,54 @@
+Option Strict Off
+Option Explicit On
+Imports System.Linq
+''' <summary>
+''' The platoons screen, opened from Form1's menu. Team 1 ships with its roster in slot order:
+''' slots 1-3 QB, 4-7 RB, 8-13 WR, 14-16 TE, 17-25 OL, 26-32 DL, 33-38 LB, 39-45 DB, 46 K, 47 P.
+''' </summary>
+<Collection("Forms")>
+Public Class PlatoonsTests
+    Private Function Bears() As NTeamInfo
+        Return ReadRecord(Of NTeamInfo)(TeamFile, 1)
+    End Function
+
+    <Fact>
+    Public Sub PutsPlayersIntoSlotsAndRefusesIneligibleOnes()
+        Dim Main As Form1 = StartForm1()
+        Dim Roster() As Short = Bears().Players
+        WhileShown(Of frmPlatoons)(Main.mnuPlatoons, Sub(f)
+                                                        Assert.Equal("Not Hired", f.lblCoach.Text)
+                                                        f.btnOffProSet.PerformClick()
+                                                        f.List1.SelectedIndex = 0
+                                                        f.btnEnter0.PerformClick()
+                                                        ' A back twice on one platoon, and a punter at centre, are refused.
+                                                        f.List1.SelectedIndex = 3
+                                                        f.btnEnter4.PerformClick()
+                                                        f.List1.SelectedIndex = 3
+                                                        f.btnEnter5.PerformClick()
+                                                        f.List1.SelectedIndex = 46
+                                                        f.btnEnter8.PerformClick()
+                                                        ' A guard by drag and drop, a receiver by double-click into the first open slot.
+                                                        f.List1.SelectedIndex = 19
+                                                        Dim Drop As New DataObject(DataFormats.Text, " 20")
+                                                        Raise(f.lblPlatoon7, "OnDragDrop", New DragEventArgs(Drop, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+                                                        f.List1.SelectedIndex = 7
+                                                        Raise(f.List1, "OnDoubleClick")
+                                                        ' Forward the QB to the other offense packages, then take him off this one.
+                                                        f.btnForward.PerformClick()
+                                                        Raise(f.lblPlatoon0, "OnDoubleClick")
+                                                        f.btnDef434.PerformClick()
+                                                        f.List1.SelectedIndex = 28
+                                                        f.btnEnter0.PerformClick()
+                                                        f.cboOffense.SelectedIndex = 2
+                                                        f.cboSwitch.SelectedIndex = 1
+                                                        Assert.Equal("2", f.lblCurrentTeamNumber.Text)
+                                                    End Sub)
+        Main.Close()
+        Assert.Equal(2, Messages)
+        Dim Team As NTeamInfo = Bears()
+        Assert.Equal({0S, Roster(8), Roster(4), 0S, Roster(20)}, {Team.OPackage1(0), Team.OPackage1(1), Team.OPackage1(4), Team.OPackage1(5), Team.OPackage1(7)})
+        Assert.Equal({Roster(1), Roster(1), Roster(1), Roster(1)}, {Team.OPackage2(0), Team.OPackage3(0), Team.OPackage4(0), Team.OPackage5(0)})
+        Assert.Equal(Roster(29), Team.DPackage2(0))
+        Assert.Equal(2S, Team.InitialOffense)
+    End Sub
+End Class
