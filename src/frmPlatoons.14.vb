@@ -247,8 +247,8 @@ Partial Public Class frmPlatoons
                     Team.DPackage4(2) = BestPlayer("DE", 2)
                 Case 5
                     Team.DPackage5(0) = BestPlayer("DE", 1)
-                    Team.DPackage5(1) = BestPlayer("D2", 1)
-                    Team.DPackage5(3) = BestPlayer("D2", 2)
+                    Team.DPackage5(1) = BestPlayer("DT", 1)
+                    Team.DPackage5(3) = BestPlayer("DT", 2)
                     Team.DPackage5(2) = BestPlayer("DE", 2)
                 Case 6
                     Team.DBackups(0) = BestPlayer("DE", 3)

@@ -51,4 +51,27 @@ Public Class PlatoonsTests
         Assert.Equal(Roster(29), Team.DPackage2(0))
         Assert.Equal(2S, Team.InitialOffense)
     End Sub
+
+    <Fact>
+    Public Sub AutoFillsPlatoonsAndSubsAndChecksThem()
+        Dim Main As Form1 = StartForm1()
+        WhileShown(Of frmPlatoons)(Main.mnuPlatoons, Sub(f)
+                                                        f.btnCheck.PerformClick()
+                                                        f.btnAutoFill.PerformClick()
+                                                        f.btnAutoFillSubs.PerformClick()
+                                                        f.btnCheck.PerformClick()
+                                                        f.btnCheckAll.PerformClick()
+                                                    End Sub)
+        Main.Close()
+        Assert.Equal("The Pro Set platoon is incomplete.", MessageTexts(0))
+        Assert.Contains(MessageTexts, Function(m) m.StartsWith("All critical platoons"))
+        ' Check All finds the other three teams still empty.
+        Assert.Contains(MessageTexts, Function(m) m.StartsWith("0 on Pro Set") And m.Contains("on Lions"))
+        Dim Team As NTeamInfo = Bears()
+        For Each Package() As Short In {Team.OPackage1, Team.OPackage5, Team.DPackage1, Team.KOPackage, Team.FieldGoal}
+            Assert.DoesNotContain(0S, Package)
+            Assert.All(Package, Sub(p) Assert.Contains(p, Team.Players))
+        Next
+        Assert.NotEqual(0S, Team.OBackups(0))
+    End Sub
 End Class

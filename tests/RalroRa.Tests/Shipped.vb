@@ -10,6 +10,7 @@ Friend Module Shipped
     Private Failure As Exception
     ' Message boxes the screens showed since the last StartForm1; each is answered by closing it.
     Public Messages As Integer
+    Public MessageTexts As New List(Of String)
     Private WithEvents Dismisser As New Timer With {.Interval = 100}
 
     ' How message boxes and file dialogs are answered: Yes or OK take the box's button of that
@@ -19,9 +20,9 @@ Friend Module Shipped
 
     Private Sub Dismisser_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Dismisser.Tick
         For Each Open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
-            If Environment.GetEnvironmentVariable("TESTDEBUG") <> "" Then Console.WriteLine("open " & Open.GetType.FullName & " " & Open.Text & " " & CStr(Open.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(Open)))
             If Open.GetType.Name = "MessageBoxForm" Then
                 Messages += 1
+                MessageTexts.Add(CStr(Open.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Open)))
                 Dim Choice As Button = AllControls(Open).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = Answer.ToString OrElse (Answer = DialogResult.Yes AndAlso b.Text = "OK"))
                 If Choice Is Nothing Then Open.Close() Else Choice.PerformClick()
             ElseIf Open.GetType.FullName.Contains("CommonDialog") Then
@@ -46,6 +47,7 @@ Friend Module Shipped
         Next
         If FreshData Then CopyShippedData()
         Messages = 0
+        MessageTexts.Clear()
         Answer = DialogResult.Yes
         OpenName = ""
         Dismisser.Start()
