@@ -74,4 +74,70 @@ Public Class PlatoonsTests
         Next
         Assert.NotEqual(0S, Team.OBackups(0))
     End Sub
+
+    <Fact>
+    Public Sub ShowsAndEditsAPlayerAndHiresAndFiresTheCoach()
+        Dim Main As Form1 = StartForm1()
+        Dim Quarterback As Short = Bears().Players(1)
+        WhileShown(Of frmPlatoons)(Main.mnuPlatoons, Sub(f)
+                                                        f.List1.SelectedIndex = -1
+                                                        f.btnDisplay.PerformClick()
+                                                        f.List1.SelectedIndex = 0
+                                                        WhileShown(Of frmDisplayPlayer)(f.btnDisplay, Sub(d) Assert.Contains("QB", d.txtCard.Text))
+                                                        f.List1.SelectedIndex = 0
+                                                        WhileShown(Of frmPlayerEditor)(f.btnEdit, Sub(d)
+                                                                                                     d.txtAge.Text = "31"
+                                                                                                     d.btnSave.PerformClick()
+                                                                                                 End Sub)
+                                                        WhileShown(Of frmCoach)(f.btnFireCoach, Sub(c)
+                                                                                                   c.lstCoaches.SelectedIndex = 0
+                                                                                                   c.btnHire.PerformClick()
+                                                                                               End Sub)
+                                                        Assert.Equal("Halas.XCO", f.lblCoach.Text)
+                                                        Assert.Equal("Halas.XCO", Bears().Coach.Trim)
+                                                        WhileShown(Of frmCoach)(f.btnFireCoach, Sub(c) c.btnFire.PerformClick())
+                                                        Assert.Equal("Not Hired", f.lblCoach.Text)
+                                                    End Sub)
+        Main.Close()
+        Assert.Equal({"Select a player, first."}, MessageTexts)
+        Assert.Equal("31", ReadRecord(Of PlayerInfo2)(PlayerFile, Quarterback).Age)
+    End Sub
+
+    <Fact>
+    Public Sub ExportsAndImportsTheTeamAndTheLeagueAndReadsStarters()
+        Dim Main As Form1 = StartForm1()
+        Dim Filled As NTeamInfo
+        Dim Roster() As Short = Bears().Players
+        Dim Starters As String = IO.Path.GetFullPath(FilePath.Replace("\", "/") & "STARTERS.CSV")
+        Dim Name = Function(Slot As Integer) As String
+                       Dim P As PlayerInfo2 = ReadRecord(Of PlayerInfo2)(PlayerFile, Roster(Slot))
+                       Return P.LastName.Trim & "," & P.FirstName.Trim & ",CHI,"
+                   End Function
+        IO.File.WriteAllText(Starters, "Last,First,Team,Pos Start" & vbCrLf & Name(2) & "QB" & vbCrLf & Name(17) & "LT" & vbCrLf & Name(40) & "FS" & vbCrLf)
+        WhileShown(Of frmPlatoons)(Main.mnuPlatoons, Sub(f)
+                                                        f.btnAutoFill.PerformClick()
+                                                        Filled = Bears()
+                                                        ' One team as .PLT: export, empty, import.
+                                                        f.mnuExportTeam.PerformClick()
+                                                        f.mnuEmptyAllPlatoons.PerformClick()
+                                                        Assert.All(Bears().OPackage1, Sub(p) Assert.Equal(0S, p))
+                                                        OpenName = "PLAT_CHILG 1.PLT"
+                                                        f.mnuImportTeam.PerformClick()
+                                                        Assert.Equal(Filled.OPackage1, Bears().OPackage1)
+                                                        ' The whole league as .XPL: export, change, import.
+                                                        f.mnuExportAll.PerformClick()
+                                                        f.mnuEmptyAllPlatoons.PerformClick()
+                                                        OpenName = "LEAGUE1_2007_Classic.XPL"
+                                                        f.mnuImportAll.PerformClick()
+                                                        Assert.Equal(Filled.DPackage1, Bears().DPackage1)
+                                                        Assert.Equal(Filled.Players, Bears().Players)
+                                                        ' Starters from a CSV file.
+                                                        OpenName = Starters
+                                                        f.mnuImportStartersCSV.PerformClick()
+                                                    End Sub)
+        Main.Close()
+        Dim Team As NTeamInfo = Bears()
+        ' Fewer than four linebackers: the defense starters go to the 4-3 (DPackage2).
+        Assert.Equal({Roster(2), Roster(17), Roster(40)}, {Team.OPackage1(0), Team.OPackage1(6), Team.DPackage2(10)})
+    End Sub
 End Class

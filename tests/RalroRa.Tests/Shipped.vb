@@ -20,16 +20,18 @@ Friend Module Shipped
 
     Private Sub Dismisser_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Dismisser.Tick
         For Each Open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
+            If Environment.GetEnvironmentVariable("TESTDEBUG") <> "" Then Console.WriteLine("open " & Open.GetType.FullName & " " & Open.Text)
             If Open.GetType.Name = "MessageBoxForm" Then
                 Messages += 1
                 MessageTexts.Add(CStr(Open.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Open)))
+                If Environment.GetEnvironmentVariable("TESTDEBUG") <> "" Then Console.WriteLine("message " & MessageTexts.Last)
                 Dim Choice As Button = AllControls(Open).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = Answer.ToString OrElse (Answer = DialogResult.Yes AndAlso b.Text = "OK"))
                 If Choice Is Nothing Then Open.Close() Else Choice.PerformClick()
             ElseIf Open.GetType.FullName.Contains("CommonDialog") Then
                 ' The file name box: OpenName is typed into it, and a bare name is saved in the season
                 ' folder, as a user would choose them.
                 Dim Name As ComboBox = AllControls(Open).OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-                If Name IsNot Nothing AndAlso OpenName <> "" AndAlso Open.Text = "Open" Then Name.Text = OpenName
+                If Name IsNot Nothing AndAlso OpenName <> "" AndAlso Not Open.Text.StartsWith("Save") Then Name.Text = OpenName
                 If Name IsNot Nothing AndAlso Name.Text <> "" AndAlso Not IO.Path.IsPathRooted(Name.Text) Then Name.Text = IO.Path.GetFullPath(FilePath.Replace("\", "/") & Name.Text)
                 If (Answer = DialogResult.Yes Or Answer = DialogResult.OK) AndAlso Open.AcceptButton IsNot Nothing Then Open.AcceptButton.PerformClick() Else Open.Close()
             End If
