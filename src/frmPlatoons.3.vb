@@ -69,11 +69,8 @@ Partial Public Class frmPlatoons
 
         SaveFileDialog1.Filter = "Text File|*.TXT"
         SaveFileDialog1.FileName = SaveName
-        ' If the dialog is cancelled, the default name built above is kept and the report is still
-        ' written there.
-        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            SaveName = SaveFileDialog1.FileName
-        End If
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
+        SaveName = SaveFileDialog1.FileName
 
         ' Output mode replaces any existing file of this name.
         FileOpen(tx, SaveName, OpenMode.Output, OpenAccess.Write)

@@ -19,9 +19,8 @@ Partial Public Class frmPlatoons
         Dim OutFileName As String = FilePath & "PLAT" & LTrim(LeagueCurrentRecord) & Trim(Team.TeamInitials) & ".TXT"
         SaveFileDialog1.Filter = "Text File|*.TXT"
         SaveFileDialog1.FileName = OutFileName
-        ' If the dialog is cancelled, the default path is kept and the file is still written
-        ' there.
-        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then OutFileName = SaveFileDialog1.FileName
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
+        OutFileName = SaveFileDialog1.FileName
         ' Output mode creates the file, or empties it if it already exists.
         FileOpen(TxtFile, OutFileName, OpenMode.Output, OpenAccess.Write)
         ' Team is re-read here, so every package read below uses this record. The default file
@@ -172,7 +171,7 @@ Partial Public Class frmPlatoons
                         Str1 = F3(ASC) & " " & N1(ASC) & " " & Trim(Mid(Player.FirstName, 1, 1)) & "." & Player.LastName & " , "
                         Str1 = Str1 & Player.KCRating & Player.KCLetter & ","
                     Else
-                        Str1 = N1(ASC) & " " & Trim(Mid(Player.FirstName, 1, 1)) & "." & Player.LastName
+                        Str1 = N1(ASC) & " " & Trim(Mid(Player.FirstName, 1, 1)) & "." & Trim(Player.LastName)
                     End If
                 Else
                     Str1 = Space(20)
@@ -185,20 +184,20 @@ Partial Public Class frmPlatoons
                         ' columns share this line with the return team.
                         Str2 = Str2 & Player.KRRating & Player.KRLetter & F1(ASC)
                     Else
-                        Str2 = N2(ASC) & " " & Trim(Mid(Player.FirstName, 1, 1)) & "." & Player.LastName
+                        Str2 = N2(ASC) & " " & Trim(Mid(Player.FirstName, 1, 1)) & "." & Trim(Player.LastName)
                     End If
                 Else
                     Str2 = Space(20)
                 End If
                 If P3(ASC) <> Nothing Then
                     FileGet(PlayerNum, Player, P3(ASC))
-                    Str3 = N3(ASC) & " " & Trim(Mid(Player.FirstName, 1, 1)) & "." & Player.LastName
+                    Str3 = N3(ASC) & " " & Trim(Mid(Player.FirstName, 1, 1)) & "." & Trim(Player.LastName)
                 Else
                     Str3 = Space(20)
                 End If
                 If P4(ASC) <> Nothing Then
                     FileGet(PlayerNum, Player, P4(ASC))
-                    Str4 = F2(ASC) & " " & Trim(Mid(Player.FirstName, 1, 1)) & "." & Player.LastName
+                    Str4 = F2(ASC) & " " & Trim(Mid(Player.FirstName, 1, 1)) & "." & Trim(Player.LastName)
                     ' Special subs (3) and field goal (4) get no rating suffix. Kickoff (5) never
                     ' reaches this code because P4 is empty.
                     Select Case Ty
@@ -252,7 +251,8 @@ Partial Public Class frmPlatoons
         Dim OutFileName As String = FilePath & "ROST" & LTrim(LeagueCurrentRecord) & Trim(Team.TeamInitials) & ".TXT"
         SaveFileDialog1.Filter = "Text File|*.TXT"
         SaveFileDialog1.FileName = OutFileName
-        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then OutFileName = SaveFileDialog1.FileName
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Text2.Visible = False : Exit Sub
+        OutFileName = SaveFileDialog1.FileName
         FileOpen(TxtFile, OutFileName, OpenMode.Output, OpenAccess.Write)
         Print(TxtFile, Text2.Text)
         FileClose(TxtFile)

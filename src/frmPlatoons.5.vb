@@ -33,7 +33,7 @@ Partial Public Class frmPlatoons
         theFile = GlobalBritero.FilePath & "ROST" & LTrim(CStr(LeagueBritero.LeagueCurrentRecord)) & "ALL.TXT"
         SaveFileDialog1.FileName = theFile
         SaveFileDialog1.Filter = "TXT|*.TXT"
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then ProgressBar1.Value = 0 : Exit Sub
         theFile = SaveFileDialog1.FileName
         ' Output mode replaces any existing file of that name.
         FileOpen(CInt(thePrintout), theFile, OpenMode.Output, OpenAccess.Write, OpenShare.Default)

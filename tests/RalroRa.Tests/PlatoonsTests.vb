@@ -174,4 +174,33 @@ Public Class PlatoonsTests
             Server.Stop()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub WritesTextReportsAndNoneWhenCancelled()
+        Dim Main As Form1 = StartForm1()
+        Dim Folder As String = FilePath.Replace("\", "/")
+        ' The default file names carry the initials of the team record read last, so the reports
+        ' are found by their prefix.
+        Dim Report = Function(Prefix As String) IO.File.ReadAllText(IO.Directory.GetFiles(Folder, Prefix & "*.TXT").Single)
+        Dim Numbers As String = ""
+        WhileShown(Of frmPlatoons)(Main.mnuPlatoons, Sub(f)
+                                                        f.btnAutoFill.PerformClick()
+                                                        Answer = DialogResult.Cancel
+                                                        For Each Item As MenuItem In {f.mnuTextPlatoonsNumbers, f.mnuTextPlatoonsPositions, f.mnuTextRosterTeam, f.mnuTextRosterAll}
+                                                            Item.PerformClick()
+                                                        Next
+                                                        Assert.Empty(IO.Directory.GetFiles(Folder, "*.TXT"))
+                                                        Answer = DialogResult.Yes
+                                                        f.mnuTextPlatoonsNumbers.PerformClick()
+                                                        Numbers = Report("PLAT")
+                                                        IO.File.Delete(IO.Directory.GetFiles(Folder, "PLAT*.TXT").Single)
+                                                        f.mnuTextPlatoonsPositions.PerformClick()
+                                                        f.mnuTextRosterAll.PerformClick()
+                                                        f.mnuHelp.PerformClick()
+                                                    End Sub)
+        Main.Close()
+        Assert.StartsWith("Bears 07 Platoons", Numbers)
+        Assert.NotEqual(Numbers, Report("PLAT"))
+        Assert.Contains("Lions", IO.File.ReadAllText(Folder & "ROST1ALL.TXT"))
+    End Sub
 End Class
