@@ -26,6 +26,7 @@ Partial Public Class frmCoachOld1
             ImportNum = FreeFile()
             FileOpen(ImportNum, CoachFile, OpenMode.Random, OpenAccess.ReadWrite, OpenShare.Default, CoachLen)
             FileGet(ImportNum, Coach, 1)
+            FileClose(ImportNum)
 
             If Coach.LeagueForThisTeam <> LeagueCurrentRecord Then
                 MsgBox("This file was made for team " & Trim(Coach.TeamName) & " in league " & Trim(Coach.LeagueName) & ".")

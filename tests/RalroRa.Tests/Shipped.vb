@@ -17,6 +17,8 @@ Friend Module Shipped
     ' result and accept a file dialog; Cancel or No close them.
     Public Answer As DialogResult = DialogResult.Yes
     Public OpenName As String
+    ' What the user types into the next input boxes, in turn.
+    Public Typed As New Queue(Of String)
 
     Private Sub Dismisser_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Dismisser.Tick
         For Each Open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
@@ -27,6 +29,14 @@ Friend Module Shipped
                 If Environment.GetEnvironmentVariable("TESTDEBUG") <> "" Then Console.WriteLine("message " & MessageTexts.Last)
                 Dim Choice As Button = AllControls(Open).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = Answer.ToString OrElse (Answer = DialogResult.Yes AndAlso b.Text = "OK"))
                 If Choice Is Nothing Then Open.Close() Else Choice.PerformClick()
+            ElseIf Open.GetType() Is GetType(Form) AndAlso AllControls(Open).OfType(Of TextBox).Any() Then
+                ' The runtime's input box: the next typed text and OK, or Cancel when none is left.
+                If Typed.Count = 0 Then
+                    Open.Close()
+                Else
+                    AllControls(Open).OfType(Of TextBox).First().Text = Typed.Dequeue()
+                    AllControls(Open).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
+                End If
             ElseIf Open.GetType.FullName.Contains("CommonDialog") Then
                 ' The file name box: OpenName is typed into it, and a bare name is saved in the season
                 ' folder, as a user would choose them.
@@ -52,6 +62,7 @@ Friend Module Shipped
         MessageTexts.Clear()
         Answer = DialogResult.Yes
         OpenName = ""
+        Typed.Clear()
         Dismisser.Start()
         Dim Main As New Form1
         Main.Show()
