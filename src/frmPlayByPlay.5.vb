@@ -182,10 +182,10 @@ Partial Public Class frmPlayByPlay
 
         FilePut(PlayByPlayNum, PlaByPla, PlayByPlayCurrentRecord)
 
+        Me.HScrollBar1.Maximum = PlayByPlayLastRecord
         ShowPBP()
 
         Me.lblRecord.Text = PlayByPlayCurrentRecord.ToString
-        Me.HScrollBar1.Maximum = PlayByPlayLastRecord
         Me.HScrollBar1.Value = PlayByPlayCurrentRecord
 
         Me.Cursor = Cursors.Default

@@ -17,6 +17,8 @@ Friend Module Shipped
     ' result and accept a file dialog; Cancel or No close them.
     Public Answer As DialogResult = DialogResult.Yes
     Public OpenName As String
+    ' Where a bare file name is saved; the season folder when Nothing.
+    Public SaveFolder As String
     ' What the user types into the next input boxes, in turn.
     Public Typed As New Queue(Of String)
 
@@ -38,11 +40,12 @@ Friend Module Shipped
                     AllControls(Open).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
                 End If
             ElseIf Open.GetType.FullName.Contains("CommonDialog") Then
-                ' The file name box: OpenName is typed into it, and a bare name is saved in the season
-                ' folder, as a user would choose them.
+                ' The file name box: OpenName is typed into it, and a bare name is saved in SaveFolder,
+                ' as a user would choose them.
                 Dim Name As ComboBox = AllControls(Open).OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+
                 If Name IsNot Nothing AndAlso OpenName <> "" AndAlso Not Open.Text.StartsWith("Save") Then Name.Text = OpenName
-                If Name IsNot Nothing AndAlso Name.Text <> "" AndAlso Not IO.Path.IsPathRooted(Name.Text) Then Name.Text = IO.Path.GetFullPath(FilePath.Replace("\", "/") & Name.Text)
+                If Name IsNot Nothing AndAlso Name.Text <> "" AndAlso Not IO.Path.IsPathRooted(Name.Text) Then Name.Text = IO.Path.Combine(If(SaveFolder, IO.Path.GetFullPath(FilePath.Replace("\", "/"))), Name.Text)
                 If (Answer = DialogResult.Yes Or Answer = DialogResult.OK) AndAlso Open.AcceptButton IsNot Nothing Then Open.AcceptButton.PerformClick() Else Open.Close()
             End If
         Next
@@ -62,6 +65,7 @@ Friend Module Shipped
         MessageTexts.Clear()
         Answer = DialogResult.Yes
         OpenName = ""
+        SaveFolder = Nothing
         Typed.Clear()
         Dismisser.Start()
         Dim Main As New Form1

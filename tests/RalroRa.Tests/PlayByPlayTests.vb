@@ -1,0 +1,91 @@
+Option Strict Off
+Option Explicit On
+Imports System.Linq
+''' <summary>
+''' The play-by-play template editor, opened from Form1's menu. Five templates ship.
+''' </summary>
+<Collection("Forms")>
+Public Class PlayByPlayTests
+    Private Function Template(ByVal Record As Integer) As PlayByPlayType
+        Return ReadRecord(Of PlayByPlayType)(PlayByPlayFile, Record)
+    End Function
+
+    <Fact>
+    Public Sub BrowsesSearchesAddsEditsAndTestsTemplates()
+        Dim Main As Form1 = StartForm1()
+        WhileShown(Of frmPlayByPlay)(Main.mnuPlayByPlay, Sub(f)
+                                                             f.btnFileEnd.PerformClick()
+                                                             Assert.Equal("5", f.lblRecord.Text)
+                                                             f.btnPrev.PerformClick()
+                                                             f.btnFileBegin.PerformClick()
+                                                             f.txtSearch.Text = "sacked"
+                                                             f.btnSearch.PerformClick()
+                                                             Assert.Contains("sacked", f.txtPBP.Text)
+                                                             ' The sample names fill the template's codes.
+                                                             f.btnTest.PerformClick()
+                                                             Assert.Equal("QUARTERBACK drops back... he is sacked by MIDDLE LB!", f.txtTest.Text.Trim)
+                                                             ' New needs the contributor's initials.
+                                                             f.txtContributor.Text = ""
+                                                             f.btnNew.PerformClick()
+                                                             f.txtContributor.Text = "ABC"
+                                                             f.btnNew.PerformClick()
+                                                             f.txtPBP.Text = "BC slips and falls at the YX."
+                                                             f.SaveToolStripButton.PerformClick()
+                                                             f.btnNext.PerformClick()
+                                                             f.btnFileBegin.PerformClick()
+                                                             f.txtContributor.Text = "XY"
+                                                             f.btnIdentifier.PerformClick()
+                                                         End Sub)
+        Main.Close()
+        Assert.Equal({"Please enter your initials in the Contributor text box.", "End of File Encountered"}, MessageTexts)
+        Dim Added As PlayByPlayType = Template(6)
+        Assert.Equal("BC slips and falls at the YX.", Added.PlayByPlayText.Trim)
+        Assert.StartsWith("ABC", Added.Identifier)
+        Assert.StartsWith("XY1", Template(1).Identifier)
+        Assert.Equal(14, Template(1).Identifier.Trim.Length)
+    End Sub
+
+    <Fact>
+    Public Sub WritesAndMergesXmlTemplatesAndReadsThemFromTheWeb()
+        Dim Main As Form1 = StartForm1()
+        Dim XmlFile As String = IO.Path.Combine(Application.StartupPath, "NewPBP1.XPB")
+        If IO.File.Exists(XmlFile) Then IO.File.Delete(XmlFile)
+        Dim Site As String = IO.Path.Combine(IO.Path.GetTempPath(), "RalroRaPBP")
+        IO.Directory.CreateDirectory(IO.Path.Combine(Site, "Downloads"))
+        Dim Server As New WebServer.WebServer(Site)
+        Server.Start()
+        Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & Server.Port)
+        Try
+            WhileShown(Of frmPlayByPlay)(Main.mnuPlayByPlay, Sub(f)
+                                                                 ' A new XML file holds the current template; Export adds the next one.
+                                                                 SaveFolder = Application.StartupPath
+                                                                 f.mnuXMLNew.PerformClick()
+                                                                 f.btnNext.PerformClick()
+                                                                 f.btnExport.PerformClick()
+                                                                 ' Exporting it again updates it in place.
+                                                                 f.btnExport.PerformClick()
+                                                                 OpenName = XmlFile
+                                                                 f.mnuXMLOpen.PerformClick()
+                                                                 f.btnXMLLast.PerformClick()
+                                                                 Assert.Equal("2", f.lblXML.Text)
+                                                                 ' A template already in the file is not merged twice.
+                                                                 f.btnImport.PerformClick()
+                                                                 ' The web's file carries one template the file lacks.
+                                                                 IO.File.WriteAllText(IO.Path.Combine(Site, "Downloads", "XMLPBP.XML"), IO.File.ReadAllText(XmlFile).Replace(Template(2).Identifier.Trim, "WEB00000000001"))
+                                                                 f.mnuXMLView.PerformClick()
+                                                                 f.btnXMLLast.PerformClick()
+                                                                 f.btnImport.PerformClick()
+                                                             End Sub)
+            Main.Close()
+        Finally
+            Environment.SetEnvironmentVariable("http_proxy", Nothing)
+            Server.Stop()
+        End Try
+        Assert.Equal({"This record is already in the open XML file. Updating record.", "This record is already in the PBP database."}, MessageTexts)
+        Dim Written As New Xml.XmlDocument
+        Written.Load(XmlFile)
+        Assert.Equal(2, Written.SelectNodes("/PBPDATA/PBP").Count)
+        Assert.Equal("WEB00000000001", Template(6).Identifier.Trim)
+        Assert.Equal(Template(2).PlayByPlayText, Template(6).PlayByPlayText)
+    End Sub
+End Class
