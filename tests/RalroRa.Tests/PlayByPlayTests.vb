@@ -30,6 +30,19 @@ Public Class PlayByPlayTests
                                                              f.txtContributor.Text = "ABC"
                                                              f.btnNew.PerformClick()
                                                              f.txtPBP.Text = "BC slips and falls at the YX."
+                                                             ' Cut and undo, then copy and paste over the selection.
+                                                             f.txtPBP.Select(0, 3)
+                                                             f.mnuCut.PerformClick()
+                                                             Assert.Equal("slips and falls at the YX.", f.txtPBP.Text)
+                                                             f.mnuUndo.PerformClick()
+                                                             Assert.Equal("BC slips and falls at the YX.", f.txtPBP.Text)
+                                                             f.txtPBP.Select(0, 2)
+                                                             f.mnuCopy.PerformClick()
+                                                             f.txtPBP.Select(f.txtPBP.Text.Length - 3, 2)
+                                                             f.txtPBP.Focus()
+                                                             f.mnuPaste.PerformClick()
+                                                             Assert.Equal("BC slips and falls at the BC.", f.txtPBP.Text)
+                                                             f.txtPBP.Text = "BC slips and falls at the YX."
                                                              f.SaveToolStripButton.PerformClick()
                                                              f.btnNext.PerformClick()
                                                              f.btnFileBegin.PerformClick()
