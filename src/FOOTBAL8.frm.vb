@@ -36,7 +36,7 @@ Partial Public Class frmPlayEditor
 		' The dialog opens in the folder the program started from, with PLAYFILE.XML offered as
 		' the name.
 		SaveFileDialog1.InitialDirectory = Application.StartupPath
-		SaveFileDialog1.ShowDialog()
+		If SaveFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
 		Name = SaveFileDialog1.FileName
 		' Output mode creates the chosen file or replaces what it held.
 		FileOpen(FileNumber, Name, OpenMode.Output, OpenAccess.Write)

@@ -7,6 +7,22 @@ Partial Public Class frmPlayEditor
 #End Region
 
 
+    ''' <summary>
+    ''' The Plays folder under the executable's folder, spelt with this system's path separator so
+    ''' that it compares with the dialog's file names and opens with Image.FromFile.
+    ''' </summary>
+    Private ReadOnly Property PlaysFolder() As String
+        Get
+            Return (Application.StartupPath & "\Plays\").Replace("\", IO.Path.DirectorySeparatorChar)
+        End Get
+    End Property
+
+    ' The play's picture is shown full size in its own window.
+    Private Sub picIllustration_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles picIllustration.DoubleClick
+        Dim Viewer As New frmDisplayPlay(PlaysFolder & lblIllustrationPath.Text.Trim)
+        Viewer.ShowDialog()
+    End Sub
+
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' The dialog starts in the Plays folder under the executable's folder. The same folder is
         ' required by the check below and assumed by ShowPlay when it reloads the image.
@@ -19,7 +35,7 @@ Partial Public Class frmPlayEditor
             ' This is a plain string prefix test on the chosen path against the startup path plus
             ' "\Plays\". Any file in that folder or below it passes. A path that reaches the same
             ' folder by a different spelling does not.
-            If Mid(OpenFileDialog1.FileName, 1, Len(Application.StartupPath & "\Plays\")) <> Application.StartupPath & "\Plays\" Then
+            If Mid(OpenFileDialog1.FileName, 1, Len(PlaysFolder)) <> PlaysFolder Then
                 ' Leaving here keeps the previous picture and file name on the form unchanged.
                 MsgBox("The file MUST reside in the same folder as the player file (the folder is " & Application.StartupPath & "\Plays).")
                 Exit Sub
@@ -192,7 +208,7 @@ Partial Public Class frmPlayEditor
             sIllustration = Application.StartupPath & "\Plays\" & PlayBritero.Pla.Illustration.Trim
             ' The stored name is treated as relative to the Plays folder under the startup path,
             ' matching what the illustration button saves.
-            picIllustration.BackgroundImage = Image.FromFile(Application.StartupPath & "\Plays\" & PlayBritero.Pla.Illustration.Trim)
+            picIllustration.BackgroundImage = Image.FromFile(PlaysFolder & PlayBritero.Pla.Illustration.Trim)
         Catch e As Exception
             picIllustration.BackgroundImage = Nothing
         End Try

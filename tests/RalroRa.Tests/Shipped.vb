@@ -85,10 +85,10 @@ Friend Module Shipped
     End Sub
 
     ''' <summary>
-    ''' Clicks the menu item or button and runs the action on the first open form of type T, then closes it.
+    ''' Clicks the menu item or button (or raises its Handler) and runs the action on the first open form of type T, then closes it.
     ''' An exception anywhere in the screen fails the test.
     ''' </summary>
-    Public Sub WhileShown(Of T As Form)(ByVal Item As Object, ByVal Action As Action(Of T))
+    Public Sub WhileShown(Of T As Form)(ByVal Item As Object, ByVal Action As Action(Of T), Optional ByVal Handler As String = "")
         Dim Seen As Boolean = False
         Dim Tick As New Timer With {.Interval = 100}
         Failure = Nothing
@@ -110,7 +110,7 @@ Friend Module Shipped
                                   Next
                               End Sub
         Tick.Start()
-        Item.PerformClick()
+        If Handler = "" Then Item.PerformClick() Else Raise(Item, Handler)
         Tick.Dispose()
         RemoveHandler Application.ThreadException, AddressOf Caught
         If Failure IsNot Nothing Then ExceptionDispatchInfo.Capture(Failure).Throw()
