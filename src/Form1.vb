@@ -8,6 +8,8 @@ Public Class Form1
     Inherits System.Windows.Forms.Form
     ' Team record numbers behind the entries of cboTeam.
     Private TeamRecords As New List(Of Integer)
+    ' League record numbers behind the entries of cboLeague; a league with no name is not set up.
+    Private LeagueRecords As New List(Of Integer)
 
     Public Sub New()
         InitializeComponent()
@@ -43,6 +45,8 @@ Public Class Form1
         PlayerLen = Len(Player)
         PlayerFile = FilePath & "PLAYERS.DAT"
         PlayerNum = OpenRandom(PlayerFile, PlayerLen, PlayerLastRecord)
+        ' The screens build on the Player record in memory; a plain read sizes its arrays.
+        If PlayerLastRecord > 0 Then FileGet(PlayerNum, Player, 1)
         UpdateLen = Len(Updat)
         UpdateFile = FilePath & "UPDATE.DAT"
         UpdateNum = OpenRandom(UpdateFile, UpdateLen, Last)
@@ -67,16 +71,20 @@ Public Class Form1
         TeamStatsNum = 0
         StatsCompNum = 0
         cboLeague.Items.Clear()
+        LeagueRecords.Clear()
         For x As Integer = 1 To LeagueLastRecord
             FileGet(LeagueNum, League, x)
-            cboLeague.Items.Add(x & "  " & League.LeagueName.Trim)
+            If League.LeagueName.Trim(" "c, Chr(0)) <> "" Then
+                cboLeague.Items.Add(x & "  " & League.LeagueName.Trim)
+                LeagueRecords.Add(x)
+            End If
         Next
         If cboLeague.Items.Count > 0 Then cboLeague.SelectedIndex = 0
     End Sub
 
     Private Sub cboLeague_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboLeague.SelectedIndexChanged
         Dim Last As Integer
-        LeagueCurrentRecord = cboLeague.SelectedIndex + 1
+        LeagueCurrentRecord = LeagueRecords(cboLeague.SelectedIndex)
         FileGet(LeagueNum, League, LeagueCurrentRecord)
         txtLeagueName.Text = League.LeagueName.Trim
         txtSeason.Text = League.Season.Trim
@@ -125,7 +133,7 @@ Public Class Form1
         League.Season = txtSeason.Text
         League.WebAddress = txtWebAddress.Text
         FilePut(LeagueNum, League, LeagueCurrentRecord)
-        cboLeague.Items(LeagueCurrentRecord - 1) = LeagueCurrentRecord & "  " & League.LeagueName.Trim
+        cboLeague.Items(cboLeague.SelectedIndex) = LeagueCurrentRecord & "  " & League.LeagueName.Trim
     End Sub
 
     ''' <summary>

@@ -42,15 +42,16 @@ Partial Public Class frmNameImporter
     Private Sub mnuSelectNone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSelectNone.Click
         Dim J As Integer
         For J = 0 To List1.Items.Count - 1
+            ' Only the columns that were read have items, as in Select All.
             List1.SetItemChecked(J, False)
-            List2.SetItemChecked(J, False)
-            List3.SetItemChecked(J, False)
-            List4.SetItemChecked(J, False)
-            List5.SetItemChecked(J, False)
-            List6.SetItemChecked(J, False)
-            List7.SetItemChecked(J, False)
-            List8.SetItemChecked(J, False)
-            List9.SetItemChecked(J, False)
+            If chkFirstName.Checked = True Then List2.SetItemChecked(J, False)
+            If chkPosition.Checked = True Then List3.SetItemChecked(J, False)
+            If chkLastName.Checked = True Then List4.SetItemChecked(J, False)
+            If chkNFL.Checked = True Then List5.SetItemChecked(J, False)
+            If chkUniform.Checked = True Then List6.SetItemChecked(J, False)
+            If chkBirth.Checked = True Then List7.SetItemChecked(J, False)
+            If chkPosition.Checked = True Then List8.SetItemChecked(J, False)
+            If chkInjury.Checked = True Then List9.SetItemChecked(J, False)
         Next J
     End Sub
 
@@ -114,61 +115,61 @@ Partial Public Class frmNameImporter
                 Player.RatingD(0) = 0
                 Player.RatingE(0) = 0
                 Player.RatingX(0) = 0
-                Player.RatingA(2) = CType(" ", Short)
-                Player.RatingA(3) = CType(" ", Short)
-                Player.RatingA(4) = CType(" ", Short)
-                Player.RatingA(5) = CType(" ", Short)
-                Player.RatingA(6) = CType(" ", Short)
-                Player.RatingA(7) = CType(" ", Short)
-                Player.RatingA(8) = CType(" ", Short)
-                Player.RatingA(9) = CType(" ", Short)
-                Player.RatingA(10) = CType(" ", Short)
-                Player.RatingA(11) = CType(" ", Short)
-                Player.RatingA(12) = CType(" ", Short)
-                Player.RatingB(2) = CType(" ", Short)
-                Player.RatingB(3) = CType(" ", Short)
-                Player.RatingB(4) = CType(" ", Short)
-                Player.RatingB(5) = CType(" ", Short)
-                Player.RatingB(6) = CType(" ", Short)
-                Player.RatingB(7) = CType(" ", Short)
-                Player.RatingB(8) = CType(" ", Short)
-                Player.RatingB(9) = CType(" ", Short)
-                Player.RatingB(10) = CType(" ", Short)
-                Player.RatingB(11) = CType(" ", Short)
-                Player.RatingB(12) = CType(" ", Short)
-                Player.RatingC(2) = CType(" ", Short)
-                Player.RatingC(3) = CType(" ", Short)
-                Player.RatingC(4) = CType(" ", Short)
-                Player.RatingC(5) = CType(" ", Short)
-                Player.RatingC(6) = CType(" ", Short)
-                Player.RatingC(7) = CType(" ", Short)
-                Player.RatingC(8) = CType(" ", Short)
-                Player.RatingC(9) = CType(" ", Short)
-                Player.RatingC(10) = CType(" ", Short)
-                Player.RatingC(11) = CType(" ", Short)
-                Player.RatingC(12) = CType(" ", Short)
-                Player.RatingD(2) = CType(" ", Short)
-                Player.RatingD(3) = CType(" ", Short)
-                Player.RatingD(4) = CType(" ", Short)
-                Player.RatingD(5) = CType(" ", Short)
-                Player.RatingD(6) = CType(" ", Short)
-                Player.RatingD(7) = CType(" ", Short)
-                Player.RatingD(8) = CType(" ", Short)
-                Player.RatingD(9) = CType(" ", Short)
-                Player.RatingD(10) = CType(" ", Short)
-                Player.RatingD(11) = CType(" ", Short)
-                Player.RatingD(12) = CType(" ", Short)
-                Player.RatingE(2) = CType(" ", Short)
-                Player.RatingE(3) = CType(" ", Short)
-                Player.RatingE(4) = CType(" ", Short)
-                Player.RatingE(5) = CType(" ", Short)
-                Player.RatingE(6) = CType(" ", Short)
-                Player.RatingE(7) = CType(" ", Short)
-                Player.RatingE(8) = CType(" ", Short)
-                Player.RatingE(9) = CType(" ", Short)
-                Player.RatingE(10) = CType(" ", Short)
-                Player.RatingE(11) = CType(" ", Short)
-                Player.RatingE(12) = CType(" ", Short)
+                Player.RatingA(2) = 0
+                Player.RatingA(3) = 0
+                Player.RatingA(4) = 0
+                Player.RatingA(5) = 0
+                Player.RatingA(6) = 0
+                Player.RatingA(7) = 0
+                Player.RatingA(8) = 0
+                Player.RatingA(9) = 0
+                Player.RatingA(10) = 0
+                Player.RatingA(11) = 0
+                Player.RatingA(12) = 0
+                Player.RatingB(2) = 0
+                Player.RatingB(3) = 0
+                Player.RatingB(4) = 0
+                Player.RatingB(5) = 0
+                Player.RatingB(6) = 0
+                Player.RatingB(7) = 0
+                Player.RatingB(8) = 0
+                Player.RatingB(9) = 0
+                Player.RatingB(10) = 0
+                Player.RatingB(11) = 0
+                Player.RatingB(12) = 0
+                Player.RatingC(2) = 0
+                Player.RatingC(3) = 0
+                Player.RatingC(4) = 0
+                Player.RatingC(5) = 0
+                Player.RatingC(6) = 0
+                Player.RatingC(7) = 0
+                Player.RatingC(8) = 0
+                Player.RatingC(9) = 0
+                Player.RatingC(10) = 0
+                Player.RatingC(11) = 0
+                Player.RatingC(12) = 0
+                Player.RatingD(2) = 0
+                Player.RatingD(3) = 0
+                Player.RatingD(4) = 0
+                Player.RatingD(5) = 0
+                Player.RatingD(6) = 0
+                Player.RatingD(7) = 0
+                Player.RatingD(8) = 0
+                Player.RatingD(9) = 0
+                Player.RatingD(10) = 0
+                Player.RatingD(11) = 0
+                Player.RatingD(12) = 0
+                Player.RatingE(2) = 0
+                Player.RatingE(3) = 0
+                Player.RatingE(4) = 0
+                Player.RatingE(5) = 0
+                Player.RatingE(6) = 0
+                Player.RatingE(7) = 0
+                Player.RatingE(8) = 0
+                Player.RatingE(9) = 0
+                Player.RatingE(10) = 0
+                Player.RatingE(11) = 0
+                Player.RatingE(12) = 0
                 Player.KRRating = " "
                 Player.KRLetter = " "
                 Player.KRLong = " "

@@ -1,0 +1,39 @@
+Option Strict Off
+Option Explicit On
+''' <summary>
+''' The name importer, opened from Form1's menu, on the shipped short CSV ROOKIES.CSV
+''' (uniform, last, first, position, birth year, team).
+''' </summary>
+<Collection("Forms")>
+Public Class NameImporterTests
+    <Fact>
+    Public Sub TransfersTheCheckedRowsAsNewPlayersAndTheSeasonIntoTheLeagues()
+        Dim Main As Form1 = StartForm1()
+        WhileShown(Of frmNameImporter)(Main.mnuNameImporter, Sub(f)
+                                                                 For Each Box As CheckBox In {f.chkUniform, f.chkLastName, f.chkFirstName, f.chkPosition, f.chkBirth, f.chkNFL}
+                                                                     Box.Checked = True
+                                                                 Next
+                                                                 ' The season comes first, since the ages are counted from it.
+                                                                 f.txtSeason.Text = ""
+                                                                 f.mnuOpenCSVShort.PerformClick()
+                                                                 f.txtSeason.Text = "2008"
+                                                                 OpenName = "ROOKIES.CSV"
+                                                                 f.mnuOpenCSVShort.PerformClick()
+                                                                 Assert.Equal(3, f.List1.Items.Count)
+                                                                 f.mnuSelectAll.PerformClick()
+                                                                 Assert.Equal(3, f.List1.CheckedItems.Count)
+                                                                 f.mnuSelectNone.PerformClick()
+                                                                 f.List1.SetItemChecked(0, True)
+                                                                 f.List1.SetItemChecked(2, True)
+                                                                 f.mnuTransfer.PerformClick()
+                                                             End Sub)
+        Main.Close()
+        Assert.Equal("Input the season into the season text box.", MessageTexts(0))
+        Dim Allen As PlayerInfo2 = ReadRecord(Of PlayerInfo2)(PlayerFile, 229)
+        Dim Carver As PlayerInfo2 = ReadRecord(Of PlayerInfo2)(PlayerFile, 230)
+        Assert.Equal({"Allen", "Chris", "QB", "23", "CHI", "A"}, {Allen.LastName.Trim, Allen.FirstName.Trim, Allen.Position1.Trim, Allen.Age.Trim, Allen.NFLTeam.Trim, Allen.League1Status})
+        Assert.Equal("Carver", Carver.LastName.Trim)
+        Assert.Equal(230 * 6030, New IO.FileInfo(PlayerFile.Replace("\\", "/")).Length)
+        Assert.All({1, 2, 3, 4, 5}, Sub(r) Assert.Equal("2008", ReadRecord(Of LeagueInfo)(LeagueFile, r).Season))
+    End Sub
+End Class
