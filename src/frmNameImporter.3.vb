@@ -271,7 +271,14 @@ Partial Public Class frmNameImporter
                             StatsNumber(Count) = FindStatsNumberValue(myFields(Count))
                         End If
                     Next
+                    ' The row's last and first name, made unique by NameSetup, identify a player
+                    ' that the import adds.
+                    TempNames(Records) = ""
+                    For Count = 1 To StatsCount
+                        If StatsNumber(Count) = 1 Or StatsNumber(Count) = 2 Then TempNames(Records) &= myFields(Count).Trim
+                    Next
                 Loop
+                NameSetup()
 
             Catch
                 MsgBox("File is corrupt on line " & Records.ToString & ".")

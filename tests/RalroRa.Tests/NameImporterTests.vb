@@ -36,4 +36,28 @@ Public Class NameImporterTests
         Assert.Equal(230 * 6030, New IO.FileInfo(PlayerFile.Replace("\\", "/")).Length)
         Assert.All({1, 2, 3, 4, 5}, Sub(r) Assert.Equal("2008", ReadRecord(Of LeagueInfo)(LeagueFile, r).Season))
     End Sub
+
+    <Fact>
+    Public Sub ImportsAUniversalStatsFileAddingUnknownPlayersUnderTheirOwnIds()
+        Dim Main As Form1 = StartForm1()
+        Dim Quarterback As PlayerInfo2 = ReadRecord(Of PlayerInfo2)(PlayerFile, ReadRecord(Of NTeamInfo)(TeamFile, 1).Players(1))
+        Dim Stats As String = IO.Path.Combine(IO.Path.GetFullPath(FilePath.Replace("\", "/")), "QB.CSV")
+        IO.File.WriteAllText(Stats, "LAST,FIRST,TEAM,G,GS" & vbCrLf & Quarterback.LastName.Trim & "," & Quarterback.FirstName.Trim & ",CHI,15,14" & vbCrLf & IO.File.ReadAllText(Stats.Replace("QB.CSV", "STATS.CSV")).Split({vbCrLf}, 2, StringSplitOptions.None)(1))
+        WhileShown(Of frmNameImporter)(Main.mnuNameImporter, Sub(f)
+                                                                 f.txtGames.Text = "16"
+                                                                 OpenName = Stats
+                                                                 f.mnuOpenCSVUniversal.PerformClick()
+                                                                 f.chkAddNewPlayers.Checked = True
+                                                                 f.tbBtnImport.PerformClick()
+                                                             End Sub)
+        Main.Close()
+        Dim Updated As PlayerInfo2 = ReadRecord(Of PlayerInfo2)(PlayerFile, ReadRecord(Of NTeamInfo)(TeamFile, 1).Players(1))
+        Assert.Equal({15S, 14S}, {Updated.GeneralStats(1), Updated.GeneralStats(2)})
+        ' Two new players of one name get IDs told apart by NameSetup's counter.
+        Dim First As PlayerInfo2 = ReadRecord(Of PlayerInfo2)(PlayerFile, 229)
+        Dim Second As PlayerInfo2 = ReadRecord(Of PlayerInfo2)(PlayerFile, 230)
+        Assert.Equal({"Newman", "Newman"}, {First.LastName.Trim, Second.LastName.Trim})
+        Assert.NotEqual(First.RetroID, Second.RetroID)
+        Assert.StartsWith("NEWMAN", First.RetroID)
+    End Sub
 End Class
