@@ -143,36 +143,24 @@ Public Class PlatoonsTests
 
     <Fact>
     Public Sub ExportsForTheWebAndImportsFromTheWebServer()
-        Dim Site As String = IO.Path.Combine(IO.Path.GetTempPath(), "RalroRaWeb")
-        If IO.Directory.Exists(Site) Then IO.Directory.Delete(Site, True)
-        IO.Directory.CreateDirectory(IO.Path.Combine(Site, "Downloads"))
         ' The fix-file host has no fixes for this season.
-        IO.File.WriteAllText(IO.Path.Combine(Site, "Downloads", "FixFile2007.XML"), "<FIXFILE><YEAR>2007</YEAR></FIXFILE>")
-        Dim Server As New WebServer.WebServer(Site)
-        Server.Start()
-        ' The fixed host is reached through the HTTP proxy setting, the league's site by its address.
-        Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & Server.Port)
-        Try
-            Dim Main As Form1 = StartForm1()
-            Main.txtWebAddress.Text = "127.0.0.1:" & Server.Port
-            Main.btnSave.PerformClick()
-            Dim Filled As NTeamInfo
-            WhileShown(Of frmPlatoons)(Main.mnuPlatoons, Sub(f)
-                                                            f.btnAutoFill.PerformClick()
-                                                            Filled = Bears()
-                                                            f.mnuExportXMLPlatoons.PerformClick()
-                                                            IO.File.Copy(IO.Path.GetFullPath(f.SaveFileDialog1.FileName), IO.Path.Combine(Site, "XMLLeagueFix2007Classic.XML"))
-                                                            f.mnuEmptyAllPlatoons.PerformClick()
-                                                            f.mnuImportWeb.PerformClick()
-                                                        End Sub)
-            Main.Close()
-            Assert.Contains("No fixes have been documented for this season.", MessageTexts)
-            Assert.Equal(Filled.OPackage1, Bears().OPackage1)
-            Assert.Equal(Filled.Players, Bears().Players)
-        Finally
-            Environment.SetEnvironmentVariable("http_proxy", Nothing)
-            Server.Stop()
-        End Try
+        IO.File.WriteAllText(IO.Path.Combine(Site(), "Downloads", "FixFile2007.XML"), "<FIXFILE><YEAR>2007</YEAR></FIXFILE>")
+        Dim Main As Form1 = StartForm1()
+        Main.txtWebAddress.Text = SiteAddress()
+        Main.btnSave.PerformClick()
+        Dim Filled As NTeamInfo
+        WhileShown(Of frmPlatoons)(Main.mnuPlatoons, Sub(f)
+                                                        f.btnAutoFill.PerformClick()
+                                                        Filled = Bears()
+                                                        f.mnuExportXMLPlatoons.PerformClick()
+                                                        IO.File.Copy(IO.Path.GetFullPath(f.SaveFileDialog1.FileName), IO.Path.Combine(Site(), "XMLLeagueFix2007Classic.XML"), True)
+                                                        f.mnuEmptyAllPlatoons.PerformClick()
+                                                        f.mnuImportWeb.PerformClick()
+                                                    End Sub)
+        Main.Close()
+        Assert.Contains("No fixes have been documented for this season.", MessageTexts)
+        Assert.Equal(Filled.OPackage1, Bears().OPackage1)
+        Assert.Equal(Filled.Players, Bears().Players)
     End Sub
 
     <Fact>

@@ -63,37 +63,27 @@ Public Class PlayByPlayTests
         Dim Main As Form1 = StartForm1()
         Dim XmlFile As String = IO.Path.Combine(Application.StartupPath, "NewPBP1.XPB")
         If IO.File.Exists(XmlFile) Then IO.File.Delete(XmlFile)
-        Dim Site As String = IO.Path.Combine(IO.Path.GetTempPath(), "RalroRaPBP")
-        IO.Directory.CreateDirectory(IO.Path.Combine(Site, "Downloads"))
-        Dim Server As New WebServer.WebServer(Site)
-        Server.Start()
-        Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & Server.Port)
-        Try
-            WhileShown(Of frmPlayByPlay)(Main.mnuPlayByPlay, Sub(f)
-                                                                 ' A new XML file holds the current template; Export adds the next one.
-                                                                 SaveFolder = Application.StartupPath
-                                                                 f.mnuXMLNew.PerformClick()
-                                                                 f.btnNext.PerformClick()
-                                                                 f.btnExport.PerformClick()
-                                                                 ' Exporting it again updates it in place.
-                                                                 f.btnExport.PerformClick()
-                                                                 OpenName = XmlFile
-                                                                 f.mnuXMLOpen.PerformClick()
-                                                                 f.btnXMLLast.PerformClick()
-                                                                 Assert.Equal("2", f.lblXML.Text)
-                                                                 ' A template already in the file is not merged twice.
-                                                                 f.btnImport.PerformClick()
-                                                                 ' The web's file carries one template the file lacks.
-                                                                 IO.File.WriteAllText(IO.Path.Combine(Site, "Downloads", "XMLPBP.XML"), IO.File.ReadAllText(XmlFile).Replace(Template(2).Identifier.Trim, "WEB00000000001"))
-                                                                 f.mnuXMLView.PerformClick()
-                                                                 f.btnXMLLast.PerformClick()
-                                                                 f.btnImport.PerformClick()
-                                                             End Sub)
-            Main.Close()
-        Finally
-            Environment.SetEnvironmentVariable("http_proxy", Nothing)
-            Server.Stop()
-        End Try
+        WhileShown(Of frmPlayByPlay)(Main.mnuPlayByPlay, Sub(f)
+                                                             ' A new XML file holds the current template; Export adds the next one.
+                                                             SaveFolder = Application.StartupPath
+                                                             f.mnuXMLNew.PerformClick()
+                                                             f.btnNext.PerformClick()
+                                                             f.btnExport.PerformClick()
+                                                             ' Exporting it again updates it in place.
+                                                             f.btnExport.PerformClick()
+                                                             OpenName = XmlFile
+                                                             f.mnuXMLOpen.PerformClick()
+                                                             f.btnXMLLast.PerformClick()
+                                                             Assert.Equal("2", f.lblXML.Text)
+                                                             ' A template already in the file is not merged twice.
+                                                             f.btnImport.PerformClick()
+                                                             ' The web's file carries one template the file lacks.
+                                                             IO.File.WriteAllText(IO.Path.Combine(Site(), "Downloads", "XMLPBP.XML"), IO.File.ReadAllText(XmlFile).Replace(Template(2).Identifier.Trim, "WEB00000000001"))
+                                                             f.mnuXMLView.PerformClick()
+                                                             f.btnXMLLast.PerformClick()
+                                                             f.btnImport.PerformClick()
+                                                         End Sub)
+        Main.Close()
         Assert.Equal({"This record is already in the open XML file. Updating record.", "This record is already in the PBP database."}, MessageTexts)
         Dim Written As New Xml.XmlDocument
         Written.Load(XmlFile)

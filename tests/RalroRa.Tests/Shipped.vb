@@ -74,6 +74,31 @@ Friend Module Shipped
         Return Main
     End Function
 
+    Private WebSite As String
+    Private Server As WebServer.WebServer
+
+    ''' <summary>
+    ''' The folder the stand-in web server serves, started once for the run: the HTTP proxy setting
+    ''' (read once by the runtime) points at it for the fixed hosts.
+    ''' </summary>
+    Public Function Site() As String
+        If Server Is Nothing Then
+            WebSite = IO.Path.Combine(IO.Path.GetTempPath(), "RalroRaWeb")
+            If IO.Directory.Exists(WebSite) Then IO.Directory.Delete(WebSite, True)
+            IO.Directory.CreateDirectory(IO.Path.Combine(WebSite, "Downloads"))
+            Server = New WebServer.WebServer(WebSite)
+            Server.Start()
+            Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & Server.Port)
+        End If
+        Return WebSite
+    End Function
+
+    ''' <summary>The league's download site on the stand-in server.</summary>
+    Public Function SiteAddress() As String
+        Site()
+        Return "127.0.0.1:" & Server.Port
+    End Function
+
     Private Sub CopyShippedData()
         Dim Source As String = IO.Path.GetFullPath(IO.Path.Combine(Application.StartupPath, "..", "..", "..", "..", "..", "src", "Data"))
         If IO.Directory.Exists(IO.Path.Combine(Application.StartupPath, "Data")) Then IO.Directory.Delete(IO.Path.Combine(Application.StartupPath, "Data"), True)
