@@ -7,20 +7,9 @@ Public Class frmDisplayPlayer
 
     Private Sub frmDisplayPlayer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Card As String
-        Dim Salary As String = ""
+        Dim Salary As String
         FileGet(PlayerNum, Player, PlayerCurrentRecord)
-        Select Case LeagueCurrentRecord
-            Case 1
-                Salary = Player.Salary1
-            Case 2
-                Salary = Player.Salary2
-            Case 3
-                Salary = Player.Salary3
-            Case 4
-                Salary = Player.Salary4
-            Case 5
-                Salary = Player.Salary5
-        End Select
+        Salary = Choose(LeagueCurrentRecord, Player.Salary1, Player.Salary2, Player.Salary3, Player.Salary4, Player.Salary5)
         Me.Text = Trim(Player.FirstName) & " " & Trim(Player.LastName)
         Card = Trim(Player.FirstName) & " " & Trim(Player.LastName)
         If Trim(Player.Nickname) <> "" Then Card = Card & " (" & Trim(Player.Nickname) & ")"
