@@ -26,6 +26,10 @@ Partial Class Form1
     Friend WithEvents mnuNameImporter As System.Windows.Forms.MenuItem
     Friend WithEvents mnuDraft As System.Windows.Forms.MenuItem
     Friend WithEvents mnuPlatoons As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuGame As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuPlayGame As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuPlaySchedule As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuGameOptions As System.Windows.Forms.MenuItem
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
@@ -36,6 +40,10 @@ Partial Class Form1
     Friend WithEvents cboSeasonFolder As System.Windows.Forms.ComboBox
     Friend WithEvents cboLeague As System.Windows.Forms.ComboBox
     Friend WithEvents cboTeam As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents cboVisitor As System.Windows.Forms.ComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents cboHome As System.Windows.Forms.ComboBox
     Friend WithEvents txtLeagueName As System.Windows.Forms.TextBox
     Friend WithEvents txtSeason As System.Windows.Forms.TextBox
     Friend WithEvents txtWebAddress As System.Windows.Forms.TextBox
@@ -58,6 +66,10 @@ Partial Class Form1
         Me.mnuNameImporter = New System.Windows.Forms.MenuItem
         Me.mnuDraft = New System.Windows.Forms.MenuItem
         Me.mnuPlatoons = New System.Windows.Forms.MenuItem
+        Me.mnuGame = New System.Windows.Forms.MenuItem
+        Me.mnuPlayGame = New System.Windows.Forms.MenuItem
+        Me.mnuPlaySchedule = New System.Windows.Forms.MenuItem
+        Me.mnuGameOptions = New System.Windows.Forms.MenuItem
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
@@ -68,6 +80,10 @@ Partial Class Form1
         Me.cboSeasonFolder = New System.Windows.Forms.ComboBox
         Me.cboLeague = New System.Windows.Forms.ComboBox
         Me.cboTeam = New System.Windows.Forms.ComboBox
+        Me.Label7 = New System.Windows.Forms.Label
+        Me.cboVisitor = New System.Windows.Forms.ComboBox
+        Me.Label8 = New System.Windows.Forms.Label
+        Me.cboHome = New System.Windows.Forms.ComboBox
         Me.txtLeagueName = New System.Windows.Forms.TextBox
         Me.txtSeason = New System.Windows.Forms.TextBox
         Me.txtWebAddress = New System.Windows.Forms.TextBox
@@ -77,7 +93,7 @@ Partial Class Form1
         '
         'MainMenu1
         '
-        Me.MainMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuFile, Me.mnuScreens})
+        Me.MainMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuFile, Me.mnuScreens, Me.mnuGame})
         '
         'mnuFile
         '
@@ -141,6 +157,27 @@ Partial Class Form1
         Me.mnuPlatoons.Index = 8
         Me.mnuPlatoons.Text = "Pla&toons"
         '
+        'mnuGame
+        '
+        Me.mnuGame.Index = 2
+        Me.mnuGame.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuPlayGame, Me.mnuPlaySchedule, Me.mnuGameOptions})
+        Me.mnuGame.Text = "&Game"
+        '
+        'mnuPlayGame
+        '
+        Me.mnuPlayGame.Index = 0
+        Me.mnuPlayGame.Text = "Play a &Game"
+        '
+        'mnuPlaySchedule
+        '
+        Me.mnuPlaySchedule.Index = 1
+        Me.mnuPlaySchedule.Text = "Play the &Schedule"
+        '
+        'mnuGameOptions
+        '
+        Me.mnuGameOptions.Index = 2
+        Me.mnuGameOptions.Text = "Game &Options"
+        '
         'TableLayoutPanel1
         '
         Me.TableLayoutPanel1.ColumnCount = 2
@@ -159,11 +196,15 @@ Partial Class Form1
         Me.TableLayoutPanel1.Controls.Add(Me.btnSave, 1, 5)
         Me.TableLayoutPanel1.Controls.Add(Me.Label6, 0, 6)
         Me.TableLayoutPanel1.Controls.Add(Me.cboTeam, 1, 6)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label7, 0, 7)
+        Me.TableLayoutPanel1.Controls.Add(Me.cboVisitor, 1, 7)
+        Me.TableLayoutPanel1.Controls.Add(Me.Label8, 0, 8)
+        Me.TableLayoutPanel1.Controls.Add(Me.cboHome, 1, 8)
         Me.TableLayoutPanel1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TableLayoutPanel1.Location = New System.Drawing.Point(0, 0)
         Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
-        Me.TableLayoutPanel1.RowCount = 7
-        Me.TableLayoutPanel1.Size = New System.Drawing.Size(424, 224)
+        Me.TableLayoutPanel1.RowCount = 9
+        Me.TableLayoutPanel1.Size = New System.Drawing.Size(424, 288)
         Me.TableLayoutPanel1.TabIndex = 0
         '
         'Label1
@@ -251,11 +292,37 @@ Partial Class Form1
         Me.cboTeam.Name = "cboTeam"
         Me.cboTeam.TabIndex = 7
         '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Name = "Label7"
+        Me.Label7.Text = "Visitor"
+        '
+        'cboVisitor
+        '
+        Me.cboVisitor.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.cboVisitor.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboVisitor.Name = "cboVisitor"
+        Me.cboVisitor.TabIndex = 8
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Name = "Label8"
+        Me.Label8.Text = "Home"
+        '
+        'cboHome
+        '
+        Me.cboHome.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.cboHome.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboHome.Name = "cboHome"
+        Me.cboHome.TabIndex = 9
+        '
         'Form1
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(424, 224)
+        Me.ClientSize = New System.Drawing.Size(424, 288)
         Me.Controls.Add(Me.TableLayoutPanel1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Menu = Me.MainMenu1

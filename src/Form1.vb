@@ -66,6 +66,13 @@ Public Class Form1
         PlayByPlayFile = FilePath & "PBP.DAT"
         PlayByPlayNum = OpenRandom(PlayByPlayFile, PlayByPlayLen, Last)
         PlayByPlayLastRecord = Last
+        ' The season's games by date, which the schedule play and the game options read.
+        SchedNewLen = Len(SchedNew)
+        SchedNewFile = FilePath & "SGAMESNEW.DAT"
+        SchedNewNum = OpenRandom(SchedNewFile, SchedNewLen, Last)
+        SchedNewLast = Last
+        ' The games of the season are written into Games\.
+        IO.Directory.CreateDirectory(FilePath & "Games")
         TeamNum = 0
         GameOptionNum = 0
         TeamStatsNum = 0
@@ -111,15 +118,23 @@ Public Class Form1
         StatsCompNum = OpenRandom(StatsCompFile, StatsCompLen, Last)
         StatsCompLast = Last
         cboTeam.Items.Clear()
+        cboVisitor.Items.Clear()
+        cboHome.Items.Clear()
         TeamRecords.Clear()
         For x As Integer = 1 To TeamLastRecord
             FileGet(TeamNum, Team, x)
             If Team.TeamName.Trim <> "" Then
                 cboTeam.Items.Add(Team.TeamName.Trim)
+                cboVisitor.Items.Add(Team.TeamName.Trim)
+                cboHome.Items.Add(Team.TeamName.Trim)
                 TeamRecords.Add(x)
             End If
         Next
         If cboTeam.Items.Count > 0 Then cboTeam.SelectedIndex = 0
+        If cboTeam.Items.Count > 1 Then
+            cboVisitor.SelectedIndex = 0
+            cboHome.SelectedIndex = 1
+        End If
     End Sub
 
     Private Sub cboTeam_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboTeam.SelectedIndexChanged
@@ -181,6 +196,41 @@ Public Class Form1
 
     Private Sub mnuPlatoons_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPlatoons.Click
         ShowScreen(New frmPlatoons)
+    End Sub
+
+    ''' <summary>
+    ''' The visitor and home team picked here play one game, both coached by the computer.
+    ''' </summary>
+    Private Sub mnuPlayGame_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPlayGame.Click
+        PlayGame("AUTO")
+    End Sub
+
+    ''' <summary>
+    ''' Every game marked to be played up to the play-through date is played in a row.
+    ''' </summary>
+    Private Sub mnuPlaySchedule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPlaySchedule.Click
+        PlayGame("SCHEDULE")
+    End Sub
+
+    ''' <summary>
+    ''' The current team's game options, kept and handed on to other teams without a game.
+    ''' </summary>
+    Private Sub mnuGameOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGameOptions.Click
+        TypeOfGame = ""
+        VisitTeam = TeamRecords(cboVisitor.SelectedIndex)
+        HomeTeam = TeamCurrentRecord
+        ShowScreen(New frmGameOptions)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the game screen, whose options dialog starts from the home team's options; the
+    ''' schedule then takes its teams from the season's games.
+    ''' </summary>
+    Private Sub PlayGame(ByVal GameType As String)
+        VisitTeam = TeamRecords(cboVisitor.SelectedIndex)
+        HomeTeam = TeamRecords(cboHome.SelectedIndex)
+        TypeOfGame = GameType
+        ShowScreen(New frmFBFast)
     End Sub
 
     Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click

@@ -57,6 +57,7 @@ Public Class PlatoonsTests
         Dim Main As Form1 = StartForm1()
         WhileShown(Of frmPlatoons)(Main.mnuPlatoons, Sub(f)
                                                         f.btnCheck.PerformClick()
+                                                        f.btnCheckAll.PerformClick()
                                                         f.btnAutoFill.PerformClick()
                                                         f.btnAutoFillSubs.PerformClick()
                                                         f.btnCheck.PerformClick()
@@ -64,9 +65,11 @@ Public Class PlatoonsTests
                                                     End Sub)
         Main.Close()
         Assert.Equal("The Pro Set platoon is incomplete.", MessageTexts(0))
-        Assert.Contains(MessageTexts, Function(m) m.StartsWith("All critical platoons"))
-        ' Check All finds the other three teams still empty.
-        Assert.Contains(MessageTexts, Function(m) m.StartsWith("0 on Pro Set") And m.Contains("on Lions"))
+        ' Check All finds the Bears' empty slot; the other three teams ship filled.
+        Assert.StartsWith("0 on Pro Set will create errors unless repaired on Bears", MessageTexts(1))
+        ' Once filled, Check All has nothing more to report.
+        Assert.Equal("All critical platoons appear to be filled in correctly.  This team is ready to play football!", MessageTexts.Last())
+        Assert.Equal(4, Messages)
         Dim Team As NTeamInfo = Bears()
         For Each Package() As Short In {Team.OPackage1, Team.OPackage5, Team.DPackage1, Team.KOPackage, Team.FieldGoal}
             Assert.DoesNotContain(0S, Package)
