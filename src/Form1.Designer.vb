@@ -30,6 +30,8 @@ Partial Class Form1
     Friend WithEvents mnuPlayGame As System.Windows.Forms.MenuItem
     Friend WithEvents mnuPlaySchedule As System.Windows.Forms.MenuItem
     Friend WithEvents mnuGameOptions As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuGameStats As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuGamePlatoons As System.Windows.Forms.MenuItem
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
@@ -70,6 +72,8 @@ Partial Class Form1
         Me.mnuPlayGame = New System.Windows.Forms.MenuItem
         Me.mnuPlaySchedule = New System.Windows.Forms.MenuItem
         Me.mnuGameOptions = New System.Windows.Forms.MenuItem
+        Me.mnuGameStats = New System.Windows.Forms.MenuItem
+        Me.mnuGamePlatoons = New System.Windows.Forms.MenuItem
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
@@ -160,7 +164,7 @@ Partial Class Form1
         'mnuGame
         '
         Me.mnuGame.Index = 2
-        Me.mnuGame.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuPlayGame, Me.mnuPlaySchedule, Me.mnuGameOptions})
+        Me.mnuGame.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.mnuPlayGame, Me.mnuPlaySchedule, Me.mnuGameOptions, Me.mnuGameStats, Me.mnuGamePlatoons})
         Me.mnuGame.Text = "&Game"
         '
         'mnuPlayGame
@@ -177,6 +181,16 @@ Partial Class Form1
         '
         Me.mnuGameOptions.Index = 2
         Me.mnuGameOptions.Text = "Game &Options"
+        '
+        'mnuGameStats
+        '
+        Me.mnuGameStats.Index = 3
+        Me.mnuGameStats.Text = "Game S&tats..."
+        '
+        'mnuGamePlatoons
+        '
+        Me.mnuGamePlatoons.Index = 4
+        Me.mnuGamePlatoons.Text = "Game &Platoons..."
         '
         'TableLayoutPanel1
         '

@@ -226,6 +226,36 @@ Public Class Form1
     ''' Shows the game screen, whose options dialog starts from the home team's options; the
     ''' schedule then takes its teams from the season's games.
     ''' </summary>
+    ''' <summary>
+    ''' Lets the user choose a game file in the season's Games\ folder for the screens that read it.
+    ''' </summary>
+    Private Function PickGameFile() As Boolean
+        Dim Pick As New OpenFileDialog
+        Pick.InitialDirectory = FilePath & "Games"
+        Pick.Filter = "Game files|*.XGS;*.XGM"
+        If Pick.ShowDialog() <> DialogResult.OK Then Return False
+        StatsFile = Pick.FileName
+        Return True
+    End Function
+
+    Private Sub mnuGameStats_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGameStats.Click
+        If PickGameFile() Then ShowScreen(New frmStatsDisplayGame)
+    End Sub
+
+    ''' <summary>
+    ''' A played game's platoons; the game file holds the visitor as team 1 and the home team as 2.
+    ''' </summary>
+    Private Sub mnuGamePlatoons_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGamePlatoons.Click
+        If Not PickGameFile() Then Exit Sub
+        TypeOfGame = "AUTO"
+        TeamCurrentRecord = If(MsgBox("Set the visitor's platoons? (No sets the home team's.)", MsgBoxStyle.YesNo) = MsgBoxResult.Yes, 1, 2)
+        Dim Screen As New frmPlatoonsGame
+        Screen.ShowDialog()
+        Screen.Dispose()
+        TeamCurrentRecord = TeamRecords(cboTeam.SelectedIndex)
+        FileGet(TeamNum, Team, TeamCurrentRecord)
+    End Sub
+
     Private Sub PlayGame(ByVal GameType As String)
         VisitTeam = TeamRecords(cboVisitor.SelectedIndex)
         HomeTeam = TeamRecords(cboHome.SelectedIndex)

@@ -1,0 +1,57 @@
+Option Strict Off
+Option Explicit On
+Imports System.Linq
+''' <summary>
+''' A played game's stats reports and platoons, opened from Form1's Game menu on the game file the
+''' program wrote.
+''' </summary>
+<Collection("Forms")>
+Public Class StatsTests
+    ' Plays the Lions at the Eagles from Form1 and returns the game file.
+    Friend Shared Function PlayedGame(ByVal Main As Form1) As String
+        Main.cboVisitor.SelectedIndex = 1
+        Main.cboHome.SelectedIndex = 2
+        Dim Tick As New Timer With {.Interval = 100}
+        AddHandler Tick.Tick, Sub()
+                                  Dim Options As frmGameOptions = Application.OpenForms.OfType(Of frmGameOptions).FirstOrDefault()
+                                  If Options IsNot Nothing AndAlso Options.Visible Then
+                                      Tick.Dispose()
+                                      Options.btnOK.PerformClick()
+                                  End If
+                              End Sub
+        Tick.Start()
+        WhileShown(Of frmFBFast)(Main.mnuPlayGame, Sub(f) f.btnStart.PerformClick())
+        Return IO.Directory.GetFiles(IO.Path.Combine(Application.StartupPath, "Data", "2007", "Games"), "*.XGS").Single()
+    End Function
+
+    <Fact>
+    Public Sub ShowsEachReportOfTheGame()
+        Dim Main As Form1 = StartForm1()
+        OpenName = PlayedGame(Main)
+        Dim Reports As New Dictionary(Of String, String)
+        WhileShown(Of frmStatsDisplayGame)(Main.mnuGameStats, Sub(s)
+                                                                  For Each Item As MenuItem In {s.mnuGameReport, s.mnuTeamStats, s.mnuPassing, s.mnuRushing, s.mnuReceiving, s.mnuKicking, s.mnuPunting, s.mnuReturns, s.mnuInjuries, s.mnuPlayCalls, s.mnuDownDistance, s.mnuMatchupsOffense, s.mnuMatchupsDefense, s.mnuResultNumbers, s.mnuStacks}
+                                                                      Item.PerformClick()
+                                                                      Reports(Item.Text.Replace("&", "")) = s.txtStats.Text
+                                                                  Next
+                                                                  s.mnuStatsLog.PerformClick()
+                                                                  Reports("Log") = s.txtStats2.Text
+                                                              End Sub)
+        Main.Close()
+        Dim Game As New Xml.XmlDocument
+        Game.Load(OpenName)
+        ' The scores by quarter are the game's, and each report names both teams or lists the
+        ' game's numbers.
+        Dim Lions As String = String.Join("", Enumerable.Range(1, 4).Select(Function(q) Val(Game.SelectSingleNode("/STATSDATA/SETTINGSDATA/VQ" & q & "SCORE").InnerText).ToString.PadRight(6)))
+        Assert.Contains("Lions" & Space(26) & Lions, Reports("Game Report"))
+        For Each Report As String In {"Passing", "Rushing", "Receiving", "Kicking", "Punting", "Returns", "Injuries", "Offense", "Defense"}
+            Assert.Contains("Lions", Reports(Report))
+            Assert.Contains("Eagles", Reports(Report))
+        Next
+        Assert.Contains("Lions Play Call Breakdown", Reports("Play Calls"))
+        Assert.Contains("1st Down (all distances)", Reports("Down Distance"))
+        Assert.Contains("Matchup Wins", Reports("Stacks"))
+        Assert.StartsWith("0...", Reports("Result Numbers"))
+        Assert.True(Reports("Log").Length > 1000)
+    End Sub
+End Class
