@@ -54,4 +54,32 @@ Public Class StatsTests
         Assert.StartsWith("0...", Reports("Result Numbers"))
         Assert.True(Reports("Log").Length > 1000)
     End Sub
+
+    <Fact>
+    Public Sub WritesTheBoxScoreAndLogPagesAndPreviewsAReport()
+        Dim Main As Form1 = StartForm1()
+        OpenName = PlayedGame(Main)
+        Dim Page As String = IO.Path.Combine(Application.StartupPath, "tmp.htm")
+        If IO.File.Exists(Page) Then IO.File.Delete(Page)
+        Dim Box As String = ""
+        WhileShown(Of frmStatsDisplayGame)(Main.mnuGameStats, Sub(s)
+                                                                  s.tbBtnBox.PerformClick()
+                                                                  Box = IO.File.ReadAllText(Page)
+                                                                  s.tbBtnLog.PerformClick()
+                                                                  s.mnuPassing.PerformClick()
+                                                                  ' The report is set up, previewed and printed (to the PDF printer here).
+                                                                  s.mnuPrintSetup.PerformClick()
+                                                                  WhileShown(Of PrintPreviewDialog)(s.mnuPrintPreview, Sub(p) Assert.True(p.Visible))
+                                                                  s.mnuPrint.PerformClick()
+                                                              End Sub)
+        Main.Close()
+        ' Both pages name the teams in their title; the log is the later one.
+        Assert.StartsWith("<html>", Box)
+        Assert.Contains("<title>Lions ", Box)
+        Dim Log As String = IO.File.ReadAllText(Page)
+        Assert.NotEqual(Box, Log)
+        Assert.Contains("Eagles", Log)
+        ' A failed print shows its message in a box.
+        Assert.Equal(0, Messages)
+    End Sub
 End Class
