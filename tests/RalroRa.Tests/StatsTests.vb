@@ -82,4 +82,34 @@ Public Class StatsTests
         ' A failed print shows its message in a box.
         Assert.Equal(0, Messages)
     End Sub
+
+    <Fact>
+    Public Sub ChangesAGamesPlatoonWithinTheEligibilityRules()
+        Dim Main As Form1 = StartForm1()
+        OpenName = PlayedGame(Main)
+        Dim Game As New Xml.XmlDocument
+        Game.Load(OpenName)
+        ' The visitor's players are records 1-100 of the game file, listed in that order.
+        Dim Position = Function(n As Integer) Game.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & n & "]/POS1").InnerText.Trim
+        Dim Starter As Integer = Val(Game.SelectSingleNode("/STATSDATA/TEAMDATA[1]/PLATOONS[1]/PLATOON[1]").InnerText)
+        Dim Backup As Integer = Enumerable.Range(1, 100).First(Function(n) Position(n) = "QB" And n <> Starter)
+        Dim Corner As Integer = Enumerable.Range(1, 100).First(Function(n) Position(n) = "CB")
+        Dim Info As New List(Of String)
+        WhileShown(Of frmPlatoonsGame)(Main.mnuGamePlatoons, Sub(f)
+                                                                 Assert.Equal("Lions", f.lblCurrentTeam.Text)
+                                                                 f.cboPlatoons.SelectedIndex = 1
+                                                                 f.List1.SelectedIndex = Corner - 1
+                                                                 f.btnForward0.PerformClick()
+                                                                 Info.Add(f.lblInfo.Text)
+                                                                 f.List1.SelectedIndex = Backup - 1
+                                                                 f.btnForward0.PerformClick()
+                                                                 Info.Add(f.lblInfo.Text)
+                                                                 f.List1.SelectedIndex = Corner - 1
+                                                                 WhileShown(Of frmDisplayPlayer)(f.btnDisplay, Sub(d) Assert.Equal(PlayerCurrentRecord, Val(Game.SelectSingleNode("/STATSDATA/TEAMDATA[1]/PLAYERS/PLAYERNUMBER[" & Corner & "]").InnerText)))
+                                                             End Sub)
+        Main.Close()
+        Assert.Equal({"Player is not eligible to play this position.", "Making substitution"}, Info.ToArray())
+        Game.Load(OpenName)
+        Assert.Equal(Backup.ToString, Game.SelectSingleNode("/STATSDATA/TEAMDATA[1]/PLATOONS[1]/PLATOON[1]").InnerText)
+    End Sub
 End Class
