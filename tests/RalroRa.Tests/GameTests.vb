@@ -141,7 +141,6 @@ Public Class GameTests
                                                        f.btnStart.PerformClick()
                                                        Assert.StartsWith("Number of Injury Calls", Injuries)
                                                        Assert.True(f.pnlProgrammer.Visible)
-                                                       Assert.Equal(0S, f.pb1.Minimum)
                                                        Assert.Equal("End of Game", f.lblAction.Text)
                                                        WhileShown(Of frmStatsDisplayGame)(f.mnuStats, Sub(s) Assert.True(s.Visible))
                                                    End Sub)

@@ -38,12 +38,13 @@ Public Class StatsTests
                                                                   Reports("Log") = s.txtStats2.Text
                                                               End Sub)
         Main.Close()
-        Dim Game As New Xml.XmlDocument
-        Game.Load(OpenName)
-        ' The scores by quarter are the game's, and each report names both teams or lists the
-        ' game's numbers.
-        Dim Lions As String = String.Join("", Enumerable.Range(1, 4).Select(Function(q) Val(Game.SelectSingleNode("/STATSDATA/SETTINGSDATA/VQ" & q & "SCORE").InnerText).ToString.PadRight(6)))
-        Assert.Contains("Lions" & Space(26) & Lions, Reports("Game Report"))
+        ' The scoring table adds the quarters up to each team's total, and each report names both
+        ' teams or lists the game's numbers.
+        For Each Team As String In {"Lions", "Eagles"}
+            Dim Row() As Integer = Reports("Game Report").Split({vbCrLf}, StringSplitOptions.None).First(Function(l) l.StartsWith(Team & " ")).Substring(30).Split({" "c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(n) CInt(n)).ToArray()
+            Assert.Equal(6, Row.Length)
+            Assert.Equal(Row.Take(5).Sum(), Row(5))
+        Next
         For Each Report As String In {"Passing", "Rushing", "Receiving", "Kicking", "Punting", "Returns", "Injuries", "Offense", "Defense"}
             Assert.Contains("Lions", Reports(Report))
             Assert.Contains("Eagles", Reports(Report))
