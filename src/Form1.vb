@@ -223,10 +223,6 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Shows the game screen, whose options dialog starts from the home team's options; the
-    ''' schedule then takes its teams from the season's games.
-    ''' </summary>
-    ''' <summary>
     ''' Lets the user choose a game file in the season's Games\ folder for the screens that read it.
     ''' </summary>
     Private Function PickGameFile() As Boolean
@@ -256,6 +252,10 @@ Public Class Form1
         FileGet(TeamNum, Team, TeamCurrentRecord)
     End Sub
 
+    ''' <summary>
+    ''' Shows the game screen, whose options dialog starts from the home team's options; the
+    ''' schedule then takes its teams from the season's games.
+    ''' </summary>
     Private Sub PlayGame(ByVal GameType As String)
         VisitTeam = TeamRecords(cboVisitor.SelectedIndex)
         HomeTeam = TeamRecords(cboHome.SelectedIndex)
