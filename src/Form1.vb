@@ -248,8 +248,8 @@ Public Class Form1
         Dim Screen As New frmPlatoonsGame
         Screen.ShowDialog()
         Screen.Dispose()
-        TeamCurrentRecord = TeamRecords(cboTeam.SelectedIndex)
-        FileGet(TeamNum, Team, TeamCurrentRecord)
+        ' Team 1 or 2 of the game file is no league team: back to the team picked here.
+        cboTeam_SelectedIndexChanged(cboTeam, EventArgs.Empty)
     End Sub
 
     ''' <summary>

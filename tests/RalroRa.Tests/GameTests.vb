@@ -9,33 +9,12 @@ Imports System.Xml
 ''' </summary>
 <Collection("Forms")>
 Public Class GameTests
-    ' Answers the game options dialog that the game screen shows while it loads.
-    Private Sub AnswerOptions(ByVal Action As Action(Of frmGameOptions))
-        Dim Tick As New Timer With {.Interval = 100}
-        AddHandler Tick.Tick, Sub()
-                                  Dim Options As frmGameOptions = Application.OpenForms.OfType(Of frmGameOptions).FirstOrDefault()
-                                  If Options IsNot Nothing AndAlso Options.Visible Then
-                                      Tick.Dispose()
-                                      Action(Options)
-                                  End If
-                              End Sub
-        Tick.Start()
-    End Sub
-
-    Private Function GameFiles() As String()
-        Return IO.Directory.GetFiles(IO.Path.Combine(Application.StartupPath, "Data", "2007", "Games"))
-    End Function
-
-    Private Function Record(Of T As Structure)(ByVal Name As String, ByVal Number As Integer) As T
-        Return ReadRecord(Of T)(IO.Path.Combine(Application.StartupPath, "Data", "2007", Name), Number)
-    End Function
-
     <Fact>
     Public Sub PlaysAGameToTheFinalWhistleAndKeepsTheInjuries()
         Dim Main As Form1 = StartForm1()
         Main.cboVisitor.SelectedIndex = 1
         Main.cboHome.SelectedIndex = 2
-        AnswerOptions(Sub(o)
+        AnswerGameOptions(Sub(o)
                           Assert.True(o.rdoVCoachBud.Checked And o.rdoHCoachBud.Checked)
                           o.btnOK.PerformClick()
                       End Sub)
@@ -56,14 +35,14 @@ Public Class GameTests
         Dim Status As String = Game.SelectSingleNode("/STATSDATA/SETTINGSDATA/PLAYERSTATUS").InnerText
         For n As Integer = 1 To 200
             Dim Number As Integer = Val(Game.SelectSingleNode("/STATSDATA/TEAMDATA[" & If(n <= 100, 1, 2) & "]/PLAYERS/PLAYERNUMBER[" & ((n - 1) Mod 100) + 1 & "]").InnerText)
-            If Number > 0 Then Assert.Equal(If("S12345".Contains(Mid(Status, n, 1)) And Mid(Status, n, 1) <> "", Mid(Status, n, 1), "N"), Record(Of PlayerInfo2)("PLAYERS.DAT", Number).League1Status)
+            If Number > 0 Then Assert.Equal(If("S12345".Contains(Mid(Status, n, 1)) And Mid(Status, n, 1) <> "", Mid(Status, n, 1), "N"), ReadRecord(Of PlayerInfo2)(PlayerFile, Number).League1Status)
         Next
     End Sub
 
     <Fact>
     Public Sub CancelInTheOptionsClosesTheGameScreen()
         Dim Main As Form1 = StartForm1()
-        AnswerOptions(Sub(o) o.btnCancel.PerformClick())
+        AnswerGameOptions(Sub(o) o.btnCancel.PerformClick())
         Main.mnuPlayGame.PerformClick()
         Assert.Empty(Application.OpenForms.OfType(Of frmFBFast))
         Main.Close()
@@ -95,20 +74,20 @@ Public Class GameTests
                                                            End Sub)
         Main.Close()
         Assert.Equal("You must set the time options before continuing.  Click on the 'Time Options' tab to continue.", MessageTexts.Single())
-        Dim Bears As GameOptionInfo = Record(Of GameOptionInfo)("GAMEOPTS1.DAT", 1)
-        Assert.Equal({12S, 12S, 15S}, {Bears.TimeQuarter, Record(Of GameOptionInfo)("GAMEOPTS1.DAT", 3).TimeQuarter, Record(Of GameOptionInfo)("GAMEOPTS1.DAT", 2).TimeQuarter})
+        Dim Bears As GameOptionInfo = ReadRecord(Of GameOptionInfo)(GameOptionFile, 1)
+        Assert.Equal({12S, 12S, 15S}, {Bears.TimeQuarter, ReadRecord(Of GameOptionInfo)(GameOptionFile, 3).TimeQuarter, ReadRecord(Of GameOptionInfo)(GameOptionFile, 2).TimeQuarter})
         Assert.Equal("Field.png", Bears.FieldImage.Trim)
     End Sub
 
     <Fact>
     Public Sub PlaysTheScheduleUpToThePlayThroughDate()
         Dim Main As Form1 = StartForm1()
-        AnswerOptions(Sub(o) o.btnOK.PerformClick())
+        AnswerGameOptions(Sub(o) o.btnOK.PerformClick())
         WhileShown(Of frmFBFast)(Main.mnuPlaySchedule, Sub(f) f.btnStart.PerformClick())
         Main.Close()
         Assert.Equal("All games scheduled have been played.", MessageTexts.Last())
         ' The first two Sundays are up to the play-through date; the third is left.
-        Dim Played() As Short = {1, 8, 15}.Select(Function(r) Record(Of SchedNewInfo)("SGAMESNEW.DAT", r).PlayIt(1)).ToArray()
+        Dim Played() As Short = {1, 8, 15}.Select(Function(r) ReadRecord(Of SchedNewInfo)(SchedNewFile, r).PlayIt(1)).ToArray()
         Assert.Equal({0S, 0S, 1S}, Played)
         Assert.Equal({"DETPHI1", "NYGDET2"}, GameFiles().Select(Function(n) IO.Path.GetFileName(n).Substring(0, 7)).OrderBy(Function(n) n).ToArray())
     End Sub
@@ -118,7 +97,7 @@ Public Class GameTests
         Dim Main As Form1 = StartForm1()
         Main.cboVisitor.SelectedIndex = 3
         Main.cboHome.SelectedIndex = 1
-        AnswerOptions(Sub(o) o.btnOK.PerformClick())
+        AnswerGameOptions(Sub(o) o.btnOK.PerformClick())
         WhileShown(Of frmFBFast)(Main.mnuPlayGame, Sub(f)
                                                        Dim Injuries As String = ""
                                                        ' Once the game is under way: the injury totals, then the

@@ -169,4 +169,22 @@ Friend Module Shipped
         End Try
         Return Value
     End Function
+
+    ''' <summary>Answers the game options dialog that the game screen shows while it loads.</summary>
+    Public Sub AnswerGameOptions(ByVal Action As Action(Of frmGameOptions))
+        Dim Tick As New Timer With {.Interval = 100}
+        AddHandler Tick.Tick, Sub()
+                                  Dim Options As frmGameOptions = Application.OpenForms.OfType(Of frmGameOptions).FirstOrDefault()
+                                  If Options IsNot Nothing AndAlso Options.Visible Then
+                                      Tick.Dispose()
+                                      Action(Options)
+                                  End If
+                              End Sub
+        Tick.Start()
+    End Sub
+
+    ''' <summary>The game files the program wrote into the shipped season's Games folder.</summary>
+    Public Function GameFiles() As String()
+        Return IO.Directory.GetFiles(IO.Path.Combine(Application.StartupPath, "Data", "2007", "Games"))
+    End Function
 End Module

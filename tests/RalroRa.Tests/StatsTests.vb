@@ -11,17 +11,9 @@ Public Class StatsTests
     Friend Shared Function PlayedGame(ByVal Main As Form1) As String
         Main.cboVisitor.SelectedIndex = 1
         Main.cboHome.SelectedIndex = 2
-        Dim Tick As New Timer With {.Interval = 100}
-        AddHandler Tick.Tick, Sub()
-                                  Dim Options As frmGameOptions = Application.OpenForms.OfType(Of frmGameOptions).FirstOrDefault()
-                                  If Options IsNot Nothing AndAlso Options.Visible Then
-                                      Tick.Dispose()
-                                      Options.btnOK.PerformClick()
-                                  End If
-                              End Sub
-        Tick.Start()
+        AnswerGameOptions(Sub(o) o.btnOK.PerformClick())
         WhileShown(Of frmFBFast)(Main.mnuPlayGame, Sub(f) f.btnStart.PerformClick())
-        Return IO.Directory.GetFiles(IO.Path.Combine(Application.StartupPath, "Data", "2007", "Games"), "*.XGS").Single()
+        Return GameFiles().Single()
     End Function
 
     <Fact>
