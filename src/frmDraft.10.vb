@@ -7,6 +7,7 @@ Partial Public Class frmDraft
     Private Sub mnuPrintRosterPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPrintRosterPreview.Click
         Dim tx As String = ""
         ' The text is also put in txt1 so it stays visible on the form.
+        txt = ""
         tx = PrepareRosterText(TeamBritero.TeamCurrentRecord)
         txt1.Text = tx
         Try
@@ -16,6 +17,8 @@ Partial Public Class frmDraft
             StringToPrint = txt1.Text
             PrintPreviewDialog1.Document = PrintDocument1
             PrintPreviewDialog1.ShowDialog()
+            ' Mono's preview leaves its own controller on the document; prints go to the printer again.
+            PrintDocument1.PrintController = New StandardPrintController
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -37,6 +40,7 @@ Partial Public Class frmDraft
         ' throws ArgumentOutOfRangeException.
         For i = 1 To 56
             ProgressBar1.Value = i
+            txt = ""
             txt1.Text &= PrepareRosterText(i)
         Next
 

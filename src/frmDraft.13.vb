@@ -343,6 +343,7 @@ EndLoopTop:
 		' The roster text of all 56 teams is joined into one string for printing.
 		For i = 1 To 56
             ProgressBar1.Value = i
+            txt = ""
 			txt1.Text = txt1.Text & PrepareRosterText(i)
 		Next
 		
@@ -365,6 +366,8 @@ EndLoopTop:
 				
 				'Then Showing the Window for the Print Preview
 				PrintPreviewDialog1.ShowDialog()
+				' Mono's preview leaves its own controller on the document; prints go to the printer again.
+				PrintDocument1.PrintController = New Drawing.Printing.StandardPrintController
 				
 			Catch ex As Exception
 				' A printing error is shown as a message and the progress bar is still reset

@@ -332,6 +332,16 @@ Partial Public Class frmDraft
             ' players until RankTop5 runs again.
             FilePut(PlayerNum, Player, MaxPlayers)
         Next MaxPlayers
+        ' The league's rosters are emptied too, as the AutoPlace option does.
+        For MaxPlayers = 1 To 56
+            FileGet(TeamNum, Team, MaxPlayers)
+            For Slot As Short = 1 To 100
+                Team.Players(Slot) = Nothing
+            Next Slot
+            FilePut(TeamNum, Team, MaxPlayers)
+        Next MaxPlayers
+        Call ShowTeam()
+        Call ShowPlayers()
 
         ProgressBar1.Value = 0
         Cursor = System.Windows.Forms.Cursors.Default

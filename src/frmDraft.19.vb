@@ -34,6 +34,7 @@ Partial Public Class frmDraft
         ProgressBar1.Value = 0
         txt1.Text = txt
         SaveText(FilePath & "ROST" & LTrim(LeagueCurrentRecord) & "ALL.CSV", "CSV|*.CSV")
+        FileGet(TeamNum, Team, TeamCurrentRecord)
     End Sub
 
     ' The position filter lists the pool and the top five anew.

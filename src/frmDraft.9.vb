@@ -33,6 +33,7 @@ Partial Public Class frmDraft
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim frmHelmet As New frmHelmet
         frmHelmet.ShowDialog()
+        ShowTeam()
     End Sub
 
     Private Sub frmDraft_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated

@@ -45,31 +45,31 @@ Public Class frmPlayerEditor
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim Column As Short
         Dim i As Short
-        Player.FirstName = txtFirstName.Text
-        Player.LastName = txtLastName.Text
-        Player.Nickname = txtNickname.Text
-        Player.Position1 = txtPosition1.Text
-        Player.Position2 = txtPosition2.Text
-        Player.Position3 = txtPosition3.Text
-        Player.Age = txtAge.Text
-        Player.Injury = txtInjury.Text
-        Player.Uniform = txtUniform.Text
+        Player.FirstName = LSet(txtFirstName.Text, 20)
+        Player.LastName = LSet(txtLastName.Text, 20)
+        Player.Nickname = LSet(txtNickname.Text, 20)
+        Player.Position1 = LSet(txtPosition1.Text, 3)
+        Player.Position2 = LSet(txtPosition2.Text, 3)
+        Player.Position3 = LSet(txtPosition3.Text, 3)
+        Player.Age = LSet(txtAge.Text, 2)
+        Player.Injury = LSet(txtInjury.Text, 2)
+        Player.Uniform = LSet(txtUniform.Text, 2)
         Select Case LeagueCurrentRecord
             Case 1
-                Player.Salary1 = txtSalary.Text
+                Player.Salary1 = LSet(txtSalary.Text, 4)
             Case 2
-                Player.Salary2 = txtSalary.Text
+                Player.Salary2 = LSet(txtSalary.Text, 4)
             Case 3
-                Player.Salary3 = txtSalary.Text
+                Player.Salary3 = LSet(txtSalary.Text, 4)
             Case 4
-                Player.Salary4 = txtSalary.Text
+                Player.Salary4 = LSet(txtSalary.Text, 4)
             Case 5
-                Player.Salary5 = txtSalary.Text
+                Player.Salary5 = LSet(txtSalary.Text, 4)
         End Select
-        Player.KRRating = txtKR.Text
-        Player.PRRating = txtPR.Text
-        Player.KCRating = txtKC.Text
-        Player.PCRating = txtPC.Text
+        Player.KRRating = LSet(txtKR.Text, 2)
+        Player.PRRating = LSet(txtPR.Text, 2)
+        Player.KCRating = LSet(txtKC.Text, 2)
+        Player.PCRating = LSet(txtPC.Text, 2)
         For Column = 0 To 5
             Dim Rating() As Short = Ratings(Column)
             For i = 0 To 12

@@ -95,9 +95,14 @@ Public Class DraftTests
         Main.Close()
         Assert.All(TeamRecord(1).Players, Sub(p) Assert.Equal(0S, p))
         Main = StartForm1(False)
-        WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f) f.mnuReleaseAllPlayersLeague.PerformClick())
+        WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f)
+                                                  f.mnuReleaseAllPlayersLeague.PerformClick()
+                                                  Assert.Equal(0, f.ListBox2.Items.Count)
+                                              End Sub)
         Main.Close()
         Assert.Equal(228, FreeAgents().Count)
+        ' The league's rosters are empty too, so no player can be drafted twice.
+        Assert.All(Enumerable.Range(1, 4), Sub(t) Assert.All(TeamRecord(t).Players, Sub(p) Assert.Equal(0S, p)))
         Main = StartForm1(False)
         WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f) f.Button2.PerformClick())
         Main.Close()
@@ -119,6 +124,7 @@ Public Class DraftTests
                                                                                           h.lstHelmets.SelectedIndex = h.lstHelmets.FindStringExact("helmet3.bmp")
                                                                                           h.btnOK.PerformClick()
                                                                                       End Sub)
+                                                  Assert.Equal("helmet3.bmp", f.lblHelmet.Text)
                                               End Sub)
         Main.Close()
         Dim Bears As NTeamInfo = TeamRecord(1)
@@ -131,11 +137,14 @@ Public Class DraftTests
         Dim Main As Form1 = StartForm1()
         Dim First As Short = TeamRecord(1).Players(1)
         WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f)
+                                                  ' The all-teams export leaves the current team to show.
+                                                  f.mnuCSVRosterAll.PerformClick()
                                                   f.List2.SelectedIndex = 0
                                                   WhileShown(Of frmDisplayPlayer)(f.cmdDisplay, Sub(d) Assert.Contains(ReadRecord(Of PlayerInfo2)(PlayerFile, First).LastName.Trim, d.txtCard.Text))
                                                   f.List2.SelectedIndex = 0
                                                   WhileShown(Of frmPlayerEditor)(f.btnEdit, Sub(d)
                                                                                                d.txtLastName.Text = "Payton"
+                                                               d.txtNickname.Text = ""
                                                                                                d.grdRatings.Rows(0).Cells(3).Value = 12
                                                                                                d.btnSave.PerformClick()
                                                                                            End Sub)
@@ -143,23 +152,43 @@ Public Class DraftTests
         Main.Close()
         Dim P As PlayerInfo2 = ReadRecord(Of PlayerInfo2)(PlayerFile, First)
         Assert.Equal("Payton", P.LastName.Trim)
+        ' A blank is written as the files hold it, in spaces.
+        Assert.Equal(Space(20), P.Nickname)
         Assert.Equal(12S, P.RatingA(3))
     End Sub
+
+    ' The jobs the printer (a PDF printer here) has been sent.
+    Private Function PrintJobs() As Integer
+        Dim Lpstat As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("lpstat", "-W all -o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim Jobs As String = Lpstat.StandardOutput.ReadToEnd()
+        Lpstat.WaitForExit()
+        Return Jobs.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length
+    End Function
 
     <Fact>
     Public Sub PreviewsAndPrintsRostersPlatoonsAndDepthChart()
         Dim Main As Form1 = StartForm1()
+        Dim Jobs As Integer = PrintJobs()
+        Dim Rosters = Function(Text As String) Text.Split({" Roster" & vbCrLf}, StringSplitOptions.None).Length - 1
         WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f)
                                                   f.mnuPrintSetup.PerformClick()
-                                                  For Each Item As MenuItem In {f.mnuPrintRosterPreview, f.mnuPrintRostersAllPreview}
-                                                      WhileShown(Of PrintPreviewDialog)(Item, Sub(p) Assert.True(p.Visible))
-                                                  Next
-                                                  ' These go to the printer (a PDF printer here) through the print dialog.
+                                                  ' An export before leaves nothing of its own in what is printed.
+                                                  f.mnuTextRostersAll.PerformClick()
+                                                  WhileShown(Of PrintPreviewDialog)(f.mnuPrintRosterPreview, Sub(p) Assert.True(p.Visible))
+                                                  Assert.Equal(1, Rosters(f.txt1.Text))
+                                                  Assert.Contains("Bears Roster", f.txt1.Text)
+                                                  WhileShown(Of PrintPreviewDialog)(f.mnuPrintRostersAllPreview, Sub(p) Assert.True(p.Visible))
+                                                  Assert.Equal(4, Rosters(f.txt1.Text))
+                                                  ' These go to the printer through the print dialog, after the previews too.
+                                                  f.mnuPrintRosterGo.PerformClick()
+                                                  f.mnuPrintRostersAllGo.PerformClick()
+                                                  Assert.Equal(4, Rosters(f.txt1.Text))
                                                   f.mnuPrintPlatoonsTeam.PerformClick()
                                                   f.mnuPrintDepthChart.PerformClick()
                                               End Sub)
         ' A failed print shows its message in a box.
         Assert.Equal(0, Messages)
+        Assert.Equal(Jobs + 4, PrintJobs())
     End Sub
 
 
