@@ -681,7 +681,10 @@ Partial Public Class frmCoachOld1
      ByVal e As System.EventArgs) Handles mnuDefense.Click
         Dim o As New frmCoachOldDef1
 
+        ' The offense edits are saved first, and the coach the Defense form saved is shown after.
+        SaveCoach()
         o.ShowDialog()
+        ShowCoach()
     End Sub
 
 End Class

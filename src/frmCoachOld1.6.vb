@@ -30,18 +30,24 @@ Partial Public Class frmCoachOld1
 
             If Coach.LeagueForThisTeam <> LeagueCurrentRecord Then
                 MsgBox("This file was made for team " & Trim(Coach.TeamName) & " in league " & Trim(Coach.LeagueName) & ".")
+                ' A refused file leaves the current coach as it was.
+                FileGet(CoachNum, Coach, CoachCurrentRecord)
                 Exit Sub
             End If
 
             If Coach.TeamRecordForThisTeam <> TeamCurrentRecord Then
                 MsgBox("This file was made for team " & Trim(Coach.TeamName) & ".")
+                FileGet(CoachNum, Coach, CoachCurrentRecord)
                 Exit Sub
             End If
 
             KnowIt = False
             PassWordChecker()
 
-            If KnowIt = False Then Exit Sub
+            If KnowIt = False Then
+                FileGet(CoachNum, Coach, CoachCurrentRecord)
+                Exit Sub
+            End If
 
             FilePut(CoachNum, Coach, CoachCurrentRecord)
 

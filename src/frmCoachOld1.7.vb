@@ -193,8 +193,8 @@ Partial Public Class frmCoachOld1
             NotFavs(i) = 0
         Next
 
-        Call ShowFavorites()
         FilePut(CoachOldBritero.CoachNum, CoachOldBritero.Coach, CoachOldBritero.CoachCurrentRecord)
+        Call ShowFavorites()
     End Sub
 
  End Class

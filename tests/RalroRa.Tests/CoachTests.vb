@@ -41,6 +41,7 @@ Public Class CoachTests
     <Fact>
     Public Sub ExportsACoachAndImportsItOnlyWithThePassword()
         Dim Main As Form1 = StartForm1()
+        Dim Lombardi As CoachInfo = CoachRecord(2)
         WhileShown(Of frmCoachOld1)(Main.mnuCoachOld, Sub(f)
                                                           Typed.Enqueue("bear")
                                                           f.mnuExportCoach.PerformClick()
@@ -51,7 +52,10 @@ Public Class CoachTests
                                                           Next
                                                           OpenName = "COACH_CHILG 1.CCH"
                                                           f.mnuImportCoach.PerformClick()
-                                                          Assert.Equal("Lombardi", CoachRecord(2).CoachName.Trim)
+                                                          ' The refused file leaves nothing in the coach shown, saved on leaving him.
+                                                          f.cmdPrev.PerformClick()
+                                                          Assert.Equal({Lombardi.PassWord1, Lombardi.Runner1}, {CoachRecord(2).PassWord1, CoachRecord(2).Runner1})
+                                                          f.cmdNext.PerformClick()
                                                           Typed.Enqueue("bear")
                                                           f.mnuImportCoach.PerformClick()
                                                       End Sub)
@@ -74,7 +78,10 @@ Public Class CoachTests
                                                           f.cboFavFormations.SelectedIndex = 1
                                                           f.chkListFav.SelectedIndex = 2
                                                           f.chkListFav.SetItemChecked(2, True)
+                                                          f.chkListNotFav.SelectedIndex = 3
+                                                          f.chkListNotFav.SetItemChecked(3, True)
                                                           f.btnClearNotFav.PerformClick()
+                                                          Assert.Empty(f.chkListNotFav.CheckedIndices)
                                                           f.mnuExit.PerformClick()
                                                       End Sub)
         Main.Close()
@@ -123,11 +130,14 @@ Public Class CoachTests
                                                                                                            d.rdoCovMan.Checked = True
                                                                                                            d.numCovMan.Value = 60
                                                                                                            d.rdoPreventRarely.Checked = True
+                                                                                                           d.cboDefaultDef.SelectedIndex = 3
                                                                                                            d.mnuOffense.PerformClick()
                                                                                                        End Sub)
+                                                          ' The offense screen shows and keeps the default defense set there.
+                                                          f.mnuExit.PerformClick()
                                                       End Sub)
         Main.Close()
         Dim Halas As CoachInfo = CoachRecord(1)
-        Assert.Equal({3S, 1S, 60S, 2S}, {Halas.PreventDefenseClose, Halas.PrimaryCover, Halas.CoveragePct(1), Halas.UsePreventDefense})
+        Assert.Equal({3S, 1S, 60S, 2S, 3S}, {Halas.PreventDefenseClose, Halas.PrimaryCover, Halas.CoveragePct(1), Halas.UsePreventDefense, Halas.DefaultDefense})
     End Sub
 End Class
