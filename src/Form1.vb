@@ -261,6 +261,8 @@ Public Class Form1
         HomeTeam = TeamRecords(cboHome.SelectedIndex)
         TypeOfGame = GameType
         ShowScreen(New frmFBFast)
+        ' The game screen leaves team 1 or 2 of the game current: back to the team picked here.
+        cboTeam_SelectedIndexChanged(cboTeam, EventArgs.Empty)
     End Sub
 
     Private Sub mnuExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExit.Click

@@ -25,7 +25,7 @@ Partial Public Class frmGameOptions
         Try
             ' Image.FromFile throws for a missing or unreadable file, which lands in the handler
             ' below. The file stays locked for as long as the image is in use.
-            picField.Image = Image.FromFile(Application.StartupPath + "\Bitmaps\Gifs\" + GameOption.FieldImage.Trim())
+            picField.Image = Image.FromFile((Application.StartupPath + "\Bitmaps\Gifs\" + GameOption.FieldImage.Trim()).Replace("\", IO.Path.DirectorySeparatorChar))
             picField.Tag = GameOption.FieldImage.Trim()
             tbLblFieldName.Text = GameOption.FieldImage.Trim()
         Catch ex As Exception

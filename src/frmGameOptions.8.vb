@@ -501,8 +501,9 @@ Partial Public Class frmGameOptions
     End Sub
 
     Private Sub tbBtnOpenField_Click(sender As Object, e As EventArgs) Handles tbBtnOpenField.Click
-        ' Set the path to get the field additions
-        OpenFileDialog1.InitialDirectory = Application.StartupPath & "\Bitmaps\Gifs"
+        ' Set the path to get the field additions, spelt with this system's path separator so that
+        ' the file name the dialog returns opens with Image.FromFile
+        OpenFileDialog1.InitialDirectory = (Application.StartupPath & "\Bitmaps\Gifs").Replace("\", IO.Path.DirectorySeparatorChar)
         OpenFileDialog1.Filter = "PNG Files|*.PNG|BitMap Files|*.BMP|JPG Files|*.JPG|GIF Files|*.GIF"
         ' User selects a field
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then

@@ -286,10 +286,7 @@ Partial Public Class frmStatsDisplayGame
 
     Private Sub mnuPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPrint.Click
 
-        ' The report prints through the print dialog that CreateDocument hands the document to;
-        ' the web view has no print dialog of its own under Mono.
-        CreateDocument()
-        If PrintDialog1.ShowDialog() = DialogResult.OK Then PrintDocument1.Print()
+        WebBrowser1.ShowPrintDialog()
 
     End Sub
     Private Sub CreateDocument()

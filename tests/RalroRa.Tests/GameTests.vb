@@ -4,8 +4,8 @@ Imports System.Linq
 Imports System.Xml
 ''' <summary>
 ''' The computer-coached game and its options, started from Form1's Game menu on the shipped data:
-''' teams 2-4 (Lions, Eagles, Giants) have filled platoons and no coach of their own, so both sides
-''' are coached by the fallback coach.
+''' the four teams have filled platoons, and teams 2-4 (Lions, Eagles, Giants) no coach of their
+''' own, so both sides are coached by the fallback coach.
 ''' </summary>
 <Collection("Forms")>
 Public Class GameTests
@@ -40,6 +40,33 @@ Public Class GameTests
     End Sub
 
     <Fact>
+    Public Sub PlaysTheBearsAwayAndAtHomeAndReturnsToTheCurrentTeam()
+        Dim Main As Form1 = StartForm1()
+        Main.cboTeam.SelectedIndex = 2
+        ' The Bears at the Lions, then the Lions at the Bears.
+        For Each Home As Integer In {1, 0}
+            Main.cboVisitor.SelectedIndex = 1 - Home
+            Main.cboHome.SelectedIndex = Home
+            AnswerGameOptions(Sub(o) o.btnOK.PerformClick())
+            WhileShown(Of frmFBFast)(Main.mnuPlayGame, Sub(f)
+                                                           f.btnStart.PerformClick()
+                                                           Assert.Equal("End of Game", f.lblAction.Text)
+                                                       End Sub)
+            ' The screens opened next work on the team Form1 shows.
+            WhileShown(Of frmGameOptions)(Main.mnuGameOptions, Sub(o) Assert.Equal("Eagles", o.lblCurrentTeam.Text))
+        Next
+        Main.Close()
+        ' Every punt of the play-by-play is scored as a punt, with its punter.
+        For Each File As String In GameFiles().Where(Function(n) n.EndsWith(".XGS"))
+            Dim Game As New XmlDocument
+            Game.Load(File)
+            Dim Punts As XmlNodeList = Game.SelectNodes("/STATSDATA/PLAYDATA[PLAY=310 or PLAY=311]")
+            Assert.NotEmpty(Punts)
+            Assert.All(Punts.Cast(Of XmlNode), Sub(p) Assert.Equal({"U", True}, {p.SelectSingleNode("PLAYTYPE").InnerText.Trim, Val(p.SelectSingleNode("PUNTER").InnerText) > 0}))
+        Next
+    End Sub
+
+    <Fact>
     Public Sub CancelInTheOptionsClosesTheGameScreen()
         Dim Main As Form1 = StartForm1()
         AnswerGameOptions(Sub(o) o.btnCancel.PerformClick())
@@ -52,7 +79,7 @@ Public Class GameTests
     <Fact>
     Public Sub KeepsTheGameOptionsOfATeamAndHandsThemOn()
         Dim Main As Form1 = StartForm1()
-        OpenName = IO.Path.Combine(Application.StartupPath, "Bitmaps", "Gifs", "Field.png")
+        PickName = "Field.PNG"
         WhileShown(Of frmGameOptions)(Main.mnuGameOptions, Sub(o)
                                                                Assert.Equal(15D, o.numTimeQuarter.Value)
                                                                ' A quarter under ten minutes is refused; select all takes the teams set up.
@@ -65,6 +92,8 @@ Public Class GameTests
                                                                Assert.Equal(15D, o.numTimeQuarter.Value)
                                                                o.cboSwitch.SelectedIndex = 0
                                                                Assert.Equal(12D, o.numTimeQuarter.Value)
+                                                               ' The field picture picked in the dialog is shown again.
+                                                               Assert.NotNull(o.picField.Image)
                                                                o.tbBtnSelectAll.PerformClick()
                                                                Assert.Equal(4, o.lstTeams.CheckedItems.Count)
                                                                o.tbBtnSelectNone.PerformClick()
@@ -76,7 +105,7 @@ Public Class GameTests
         Assert.Equal("You must set the time options before continuing.  Click on the 'Time Options' tab to continue.", MessageTexts.Single())
         Dim Bears As GameOptionInfo = ReadRecord(Of GameOptionInfo)(GameOptionFile, 1)
         Assert.Equal({12S, 12S, 15S}, {Bears.TimeQuarter, ReadRecord(Of GameOptionInfo)(GameOptionFile, 3).TimeQuarter, ReadRecord(Of GameOptionInfo)(GameOptionFile, 2).TimeQuarter})
-        Assert.Equal("Field.png", Bears.FieldImage.Trim)
+        Assert.Equal("Field.PNG", Bears.FieldImage.Trim)
     End Sub
 
     <Fact>

@@ -11,6 +11,13 @@ Public Class PlatoonsTests
         Return ReadRecord(Of NTeamInfo)(TeamFile, 1)
     End Function
 
+    ' Empties the package shown, as a user double-clicks each of its slots.
+    Private Sub EmptyPackage(ByVal f As frmPlatoons)
+        For Slot As Integer = 0 To 10
+            Raise(f.Controls.Find("lblPlatoon" & Slot, True).Single(), "OnDoubleClick")
+        Next
+    End Sub
+
     <Fact>
     Public Sub PutsPlayersIntoSlotsAndRefusesIneligibleOnes()
         Dim Main As Form1 = StartForm1()
@@ -18,6 +25,7 @@ Public Class PlatoonsTests
         WhileShown(Of frmPlatoons)(Main.mnuPlatoons, Sub(f)
                                                         Assert.Equal("Not Hired", f.lblCoach.Text)
                                                         f.btnOffProSet.PerformClick()
+                                                        EmptyPackage(f)
                                                         f.List1.SelectedIndex = 0
                                                         f.btnEnter0.PerformClick()
                                                         ' A back twice on one platoon, and a punter at centre, are refused.
@@ -37,6 +45,7 @@ Public Class PlatoonsTests
                                                         f.btnForward.PerformClick()
                                                         Raise(f.lblPlatoon0, "OnDoubleClick")
                                                         f.btnDef434.PerformClick()
+                                                        EmptyPackage(f)
                                                         f.List1.SelectedIndex = 28
                                                         f.btnEnter0.PerformClick()
                                                         f.cboOffense.SelectedIndex = 2
@@ -56,6 +65,8 @@ Public Class PlatoonsTests
     Public Sub AutoFillsPlatoonsAndSubsAndChecksThem()
         Dim Main As Form1 = StartForm1()
         WhileShown(Of frmPlatoons)(Main.mnuPlatoons, Sub(f)
+                                                        f.btnOffProSet.PerformClick()
+                                                        EmptyPackage(f)
                                                         f.btnCheck.PerformClick()
                                                         f.btnCheckAll.PerformClick()
                                                         f.btnAutoFill.PerformClick()
@@ -65,7 +76,7 @@ Public Class PlatoonsTests
                                                     End Sub)
         Main.Close()
         Assert.Equal("The Pro Set platoon is incomplete.", MessageTexts(0))
-        ' Check All finds the Bears' empty slot; the other three teams ship filled.
+        ' Check All finds the Bears' emptied slot; the other three teams ship filled.
         Assert.StartsWith("0 on Pro Set will create errors unless repaired on Bears", MessageTexts(1))
         ' Once filled, Check All has nothing more to report.
         Assert.Equal("All critical platoons appear to be filled in correctly.  This team is ready to play football!", MessageTexts.Last())

@@ -19,6 +19,9 @@ Friend Module Shipped
     Public OpenName As String
     ' Where a bare file name is saved; the season folder when Nothing.
     Public SaveFolder As String
+    ' A file the user picks from the list an open dialog shows in the folder it opens in; the
+    ' dialog is cancelled when it does not list it.
+    Public PickName As String
     ' What the user types into the next input boxes, in turn.
     Public Typed As New Queue(Of String)
 
@@ -44,6 +47,11 @@ Friend Module Shipped
                 ' as a user would choose them.
                 Dim Name As ComboBox = AllControls(Open).OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
 
+                If PickName <> "" Then
+                    Dim Listed As Boolean = AllControls(Open).OfType(Of ListView).Any(Function(l) l.Items.Cast(Of ListViewItem).Any(Function(i) i.Text = PickName))
+                    If Listed Then Name.Text = PickName : Open.AcceptButton.PerformClick() Else Open.Close()
+                    Continue For
+                End If
                 If Name IsNot Nothing AndAlso OpenName <> "" AndAlso Not Open.Text.StartsWith("Save") Then Name.Text = OpenName
                 If Name IsNot Nothing AndAlso Name.Text <> "" AndAlso Not IO.Path.IsPathRooted(Name.Text) Then Name.Text = IO.Path.Combine(If(SaveFolder, IO.Path.GetFullPath(FilePath.Replace("\", "/"))), Name.Text)
                 If (Answer = DialogResult.Yes Or Answer = DialogResult.OK) AndAlso Open.AcceptButton IsNot Nothing Then Open.AcceptButton.PerformClick() Else Open.Close()
@@ -65,6 +73,7 @@ Friend Module Shipped
         MessageTexts.Clear()
         Answer = DialogResult.Yes
         OpenName = ""
+        PickName = ""
         SaveFolder = Nothing
         Typed.Clear()
         Dismisser.Start()

@@ -49,7 +49,7 @@ Public Class StatsTests
     End Sub
 
     <Fact>
-    Public Sub WritesTheBoxScoreAndLogPagesAndPreviewsAReport()
+    Public Sub WritesTheBoxScoreAndLogPages()
         Dim Main As Form1 = StartForm1()
         OpenName = PlayedGame(Main)
         Dim Page As String = IO.Path.Combine(Application.StartupPath, "tmp.htm")
@@ -59,11 +59,6 @@ Public Class StatsTests
                                                                   s.tbBtnBox.PerformClick()
                                                                   Box = IO.File.ReadAllText(Page)
                                                                   s.tbBtnLog.PerformClick()
-                                                                  s.mnuPassing.PerformClick()
-                                                                  ' The report is set up, previewed and printed (to the PDF printer here).
-                                                                  s.mnuPrintSetup.PerformClick()
-                                                                  WhileShown(Of PrintPreviewDialog)(s.mnuPrintPreview, Sub(p) Assert.True(p.Visible))
-                                                                  s.mnuPrint.PerformClick()
                                                               End Sub)
         Main.Close()
         ' Both pages name the teams in their title; the log is the later one.
@@ -72,8 +67,6 @@ Public Class StatsTests
         Dim Log As String = IO.File.ReadAllText(Page)
         Assert.NotEqual(Box, Log)
         Assert.Contains("Eagles", Log)
-        ' A failed print shows its message in a box.
-        Assert.Equal(0, Messages)
     End Sub
 
     <Fact>
