@@ -323,6 +323,10 @@ Partial Public Class frmNameImporter
                 MsgBox("Could not open file.")
                 Exit Sub
             End Try
+            ' Each open starts from empty lists.
+            For Each Column As ListBox In {List1, List2, List3, List4, List5, List6, List7, List8, List9}
+                Column.Items.Clear()
+            Next
 
             Try
                 SS1Last = "" : SS1First = ""

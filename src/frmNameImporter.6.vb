@@ -28,7 +28,7 @@ Partial Public Class frmNameImporter
         Dim Counter(3000) As Short
         ' Counts only matches at earlier indices, so a first occurrence gets 000; index 0 is never
         ' visited.
-        For i = 1 To Records - 1
+        For i = 1 To Records
             For J = 1 To i
                 ' Compares before upper-casing, so "ann" and "Ann" stay distinct; blank names are
                 ' never counted.
@@ -37,9 +37,9 @@ Partial Public Class frmNameImporter
                 End If
             Next J
         Next i
-        For i = 1 To Records - 1
+        For i = 1 To Records
             TempNames(i) = UCase(TempNames(i))
-            ' Example: Ann, Bob, Ann become ANN000, BOB000, ANN001. Records - 1 must stay within
+            ' Example: Ann, Bob, Ann become ANN000, BOB000, ANN001. Records must stay within
             ' Counter's 3000.
             TempNames(i) += Format(CDbl(Counter(i)), "000")
         Next i

@@ -42,15 +42,15 @@ Partial Public Class frmPlayByPlay
                     xEle = xmlPBP.SelectSingleNode("/PBPDATA/PBP[" & CStr(XMLCurrentPBP) & "]/SCORESIT")
                     xEle.InnerText = PlayByPlayBritero.PlaByPla.ScoreSit
                     xEle = xmlPBP.SelectSingleNode("/PBPDATA/PBP[" & CStr(XMLCurrentPBP) & "]/PLAYBYPLAYTEXT")
-                    xEle.InnerText = PlayByPlayBritero.PlaByPla.PlayByPlayText
+                    xEle.InnerText = Trimmer(PlayByPlayBritero.PlaByPla.PlayByPlayText, "", "").Trim
                     xEle = xmlPBP.SelectSingleNode("/PBPDATA/PBP[" & CStr(XMLCurrentPBP) & "]/WEIRD")
-                    xEle.InnerText = PlayByPlayBritero.PlaByPla.Weird
+                    xEle.InnerText = Trimmer(PlayByPlayBritero.PlaByPla.Weird, "", "").Trim
                     xEle = xmlPBP.SelectSingleNode("/PBPDATA/PBP[" & CStr(XMLCurrentPBP) & "]/RETURNPLAYRESULT")
                     xEle.InnerText = PlayByPlayBritero.PlaByPla.ReturnPlayResult
                     xEle = xmlPBP.SelectSingleNode("/PBPDATA/PBP[" & CStr(XMLCurrentPBP) & "]/CONTRIBUTOR")
-                    xEle.InnerText = PlayByPlayBritero.PlaByPla.Contributor
+                    xEle.InnerText = Trimmer(PlayByPlayBritero.PlaByPla.Contributor, "", "").Trim
                     xEle = xmlPBP.SelectSingleNode("/PBPDATA/PBP[" & CStr(XMLCurrentPBP) & "]/STYLE")
-                    xEle.InnerText = PlayByPlayBritero.PlaByPla.Style
+                    xEle.InnerText = Trimmer(PlayByPlayBritero.PlaByPla.Style, "", "").Trim
                     xEle = xmlPBP.SelectSingleNode("/PBPDATA/PBP[" & CStr(XMLCurrentPBP) & "]/EXTRA1")
                     xEle.InnerText = PlayByPlayBritero.PlaByPla.OutOfBounds
 
@@ -100,12 +100,12 @@ Partial Public Class frmPlayByPlay
         xEle.ChildNodes(4).InnerText = PlayByPlayBritero.PlaByPla.PassPlayResult
         xEle.ChildNodes(5).InnerText = PlayByPlayBritero.PlaByPla.SpeedSetting
         xEle.ChildNodes(6).InnerText = PlayByPlayBritero.PlaByPla.ScoreSit
-        xEle.ChildNodes(7).InnerText = PlayByPlayBritero.PlaByPla.PlayByPlayText
-        xEle.ChildNodes(8).InnerText = PlayByPlayBritero.PlaByPla.Weird
+        xEle.ChildNodes(7).InnerText = Trimmer(PlayByPlayBritero.PlaByPla.PlayByPlayText, "", "").Trim
+        xEle.ChildNodes(8).InnerText = Trimmer(PlayByPlayBritero.PlaByPla.Weird, "", "").Trim
         xEle.ChildNodes(9).InnerText = PlayByPlayBritero.PlaByPla.ReturnPlayResult
-        xEle.ChildNodes(10).InnerText = PlayByPlayBritero.PlaByPla.Contributor
-        xEle.ChildNodes(11).InnerText = PlayByPlayBritero.PlaByPla.Identifier
-        xEle.ChildNodes(12).InnerText = PlayByPlayBritero.PlaByPla.Style
+        xEle.ChildNodes(10).InnerText = Trimmer(PlayByPlayBritero.PlaByPla.Contributor, "", "").Trim
+        xEle.ChildNodes(11).InnerText = Trimmer(PlayByPlayBritero.PlaByPla.Identifier, "", "").Trim
+        xEle.ChildNodes(12).InnerText = Trimmer(PlayByPlayBritero.PlaByPla.Style, "", "").Trim
         xEle.ChildNodes(13).InnerText = PlayByPlayBritero.PlaByPla.OutOfBounds
         ' EXTRA2 to EXTRA5 are always written empty for new records.
         xEle.ChildNodes(14).InnerText = ""

@@ -26,7 +26,7 @@ Partial Public Class frmPlayEditor
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' The dialog starts in the Plays folder under the executable's folder. The same folder is
         ' required by the check below and assumed by ShowPlay when it reloads the image.
-        OpenFileDialog1.InitialDirectory = Application.StartupPath & "\Plays\"
+        OpenFileDialog1.InitialDirectory = PlaysFolder
         ' Only these four image types are offered in the dialog. The check below tests the folder
         ' only, not the extension.
         OpenFileDialog1.Filter = "PNG Files|*.PNG|BitMap Files|*.BMP|JPG Files|*.JPG|GIF Files|*.GIF"

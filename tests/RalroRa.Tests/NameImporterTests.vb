@@ -18,6 +18,8 @@ Public Class NameImporterTests
                                                                  f.mnuOpenCSVShort.PerformClick()
                                                                  f.txtSeason.Text = "2008"
                                                                  OpenName = "ROOKIES.CSV"
+                                                                 ' Opening the file again starts afresh.
+                                                                 f.mnuOpenCSVShort.PerformClick()
                                                                  f.mnuOpenCSVShort.PerformClick()
                                                                  Assert.Equal(3, f.List1.Items.Count)
                                                                  f.mnuSelectAll.PerformClick()
@@ -42,7 +44,8 @@ Public Class NameImporterTests
         Dim Main As Form1 = StartForm1()
         Dim Quarterback As PlayerInfo2 = ReadRecord(Of PlayerInfo2)(PlayerFile, ReadRecord(Of NTeamInfo)(TeamFile, 1).Players(1))
         Dim Stats As String = IO.Path.Combine(IO.Path.GetFullPath(FilePath.Replace("\", "/")), "QB.CSV")
-        IO.File.WriteAllText(Stats, "LAST,FIRST,TEAM,G,GS" & vbCrLf & Quarterback.LastName.Trim & "," & Quarterback.FirstName.Trim & ",CHI,15,14" & vbCrLf & IO.File.ReadAllText(Stats.Replace("QB.CSV", "STATS.CSV")).Split({vbCrLf}, 2, StringSplitOptions.None)(1))
+        ' The last row is a new player of the same name as the one before.
+        IO.File.WriteAllText(Stats, "LAST,FIRST,TEAM,G,GS" & vbCrLf & Quarterback.LastName.Trim & "," & Quarterback.FirstName.Trim & ",CHI,15,14" & vbCrLf & "Lee,Al,CHI,16,12" & vbCrLf & "Lee,Al,DET,3,0" & vbCrLf)
         WhileShown(Of frmNameImporter)(Main.mnuNameImporter, Sub(f)
                                                                  f.txtGames.Text = "16"
                                                                  OpenName = Stats
@@ -56,8 +59,7 @@ Public Class NameImporterTests
         ' Two new players of one name get IDs told apart by NameSetup's counter.
         Dim First As PlayerInfo2 = ReadRecord(Of PlayerInfo2)(PlayerFile, 229)
         Dim Second As PlayerInfo2 = ReadRecord(Of PlayerInfo2)(PlayerFile, 230)
-        Assert.Equal({"Newman", "Newman"}, {First.LastName.Trim, Second.LastName.Trim})
-        Assert.NotEqual(First.RetroID, Second.RetroID)
-        Assert.StartsWith("NEWMAN", First.RetroID)
+        Assert.Equal({"Lee", "Lee"}, {First.LastName.Trim, Second.LastName.Trim})
+        Assert.Equal({"LEEAL000", "LEEAL001"}, {First.RetroID.Trim, Second.RetroID.Trim})
     End Sub
 End Class

@@ -71,24 +71,30 @@ Public Class PlayByPlayTests
                                                              f.btnExport.PerformClick()
                                                              ' Exporting it again updates it in place.
                                                              f.btnExport.PerformClick()
+                                                             ' A new template, with its blank fields, is exported and read back.
+                                                             f.txtContributor.Text = "ABC"
+                                                             f.btnNew.PerformClick()
+                                                             f.btnExport.PerformClick()
                                                              OpenName = XmlFile
                                                              f.mnuXMLOpen.PerformClick()
                                                              f.btnXMLLast.PerformClick()
-                                                             Assert.Equal("2", f.lblXML.Text)
+                                                             Assert.Equal("3", f.lblXML.Text)
                                                              ' A template already in the file is not merged twice.
                                                              f.btnImport.PerformClick()
                                                              ' The web's file carries one template the file lacks.
                                                              IO.File.WriteAllText(IO.Path.Combine(Site(), "Downloads", "XMLPBP.XML"), IO.File.ReadAllText(XmlFile).Replace(Template(2).Identifier.Trim, "WEB00000000001"))
                                                              f.mnuXMLView.PerformClick()
                                                              f.btnXMLLast.PerformClick()
+                                                             f.btnXMLPrev.PerformClick()
                                                              f.btnImport.PerformClick()
                                                          End Sub)
         Main.Close()
         Assert.Equal({"This record is already in the open XML file. Updating record.", "This record is already in the PBP database."}, MessageTexts)
         Dim Written As New Xml.XmlDocument
         Written.Load(XmlFile)
-        Assert.Equal(2, Written.SelectNodes("/PBPDATA/PBP").Count)
-        Assert.Equal("WEB00000000001", Template(6).Identifier.Trim)
-        Assert.Equal(Template(2).PlayByPlayText, Template(6).PlayByPlayText)
+        Assert.Equal(3, Written.SelectNodes("/PBPDATA/PBP").Count)
+        Assert.Equal("", Written.SelectSingleNode("/PBPDATA/PBP[3]/WEIRD").InnerText)
+        Assert.Equal("WEB00000000001", Template(7).Identifier.Trim)
+        Assert.Equal(Template(2).PlayByPlayText, Template(7).PlayByPlayText)
     End Sub
 End Class

@@ -12,7 +12,6 @@ Public Class PlayEditorTests
     <Fact>
     Public Sub EditsAPlayOnlyWhenAllowedAndShowsItsPicture()
         Dim Main As Form1 = StartForm1()
-        Dim Plays As String = IO.Path.Combine(Application.StartupPath, "Plays")
         IO.File.Delete(IO.Path.Combine(Application.StartupPath, "PLAYFILE.XML"))
         WhileShown(Of frmPlayEditor)(Main.mnuPlayEditor, Sub(f)
                                                             f.cmdFileEnd.PerformClick()
@@ -24,9 +23,10 @@ Public Class PlayEditorTests
                                                             f.cmdPrev.PerformClick()
                                                             f.chkAllowEditing.Checked = True
                                                             f.txtDescription.Text = "Pro Set Dive Left"
-                                                            OpenName = IO.Path.Combine(Plays, "play2.png")
+                                                            ' The picture is picked from those the dialog lists.
+                                                            PickName = "play2.PNG"
                                                             f.Button1.PerformClick()
-                                                            Assert.Equal("play2.png", f.lblIllustrationPath.Text)
+                                                            Assert.Equal("play2.PNG", f.lblIllustrationPath.Text)
                                                             WhileShown(Of frmDisplayPlay)(f.picIllustration, Sub(d) Assert.NotNull(d.picPlay.Image), "OnDoubleClick")
                                                             f.cmdNext.PerformClick()
                                                             SaveFolder = Application.StartupPath
@@ -34,7 +34,7 @@ Public Class PlayEditorTests
                                                         End Sub)
         Main.Close()
         Dim First As PlayInfo2 = Play(1)
-        Assert.Equal({"Pro Set Dive Left", "play2.png"}, {First.Description.Trim, First.Illustration.Trim})
+        Assert.Equal({"Pro Set Dive Left", "play2.PNG"}, {First.Description.Trim, First.Illustration.Trim})
         Dim Written As String = IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "PLAYFILE.XML"))
         Assert.Equal(320, Written.Split({"<PLAY num="}, StringSplitOptions.None).Length - 1)
         Assert.Contains("<DESCRIPTION>Pro Set Dive Left</DESCRIPTION>", Written)

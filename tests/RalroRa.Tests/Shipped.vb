@@ -47,7 +47,7 @@ Friend Module Shipped
                 ' as a user would choose them.
                 Dim Name As ComboBox = AllControls(Open).OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
 
-                If PickName <> "" Then
+                If PickName <> "" AndAlso Not Open.Text.StartsWith("Save") Then
                     Dim Listed As Boolean = AllControls(Open).OfType(Of ListView).Any(Function(l) l.Items.Cast(Of ListViewItem).Any(Function(i) i.Text = PickName))
                     If Listed Then Name.Text = PickName : Open.AcceptButton.PerformClick() Else Open.Close()
                     Continue For
