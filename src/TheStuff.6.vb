@@ -145,7 +145,7 @@ Partial Module TheStuff
                     SaveStuff = SaveStuff & "  <TURF>" & Str(TeamBritero.Team.Turf) & "</TURF>" & vbCrLf
                     SaveStuff2 = Trim2(TeamBritero.Team.Stadium)
                     SaveStuff = SaveStuff & "  <STADIUM>" & Trim2(TeamBritero.Team.Stadium) & "</STADIUM>" & vbCrLf
-                    SaveStuff = SaveStuff & "  <COACH>" & TeamBritero.Team.Coach.Trim & "</COACH>" & vbCrLf
+                    SaveStuff = SaveStuff & "  " & Trimmer(TeamBritero.Team.Coach, "<COACH>", "</COACH>")
                     ' The stored value is shifted by one on output, so a stored 0 is written as 1.
                     ' Anything that reads the file back has to undo the shift.
                     SaveStuff = SaveStuff & "  <INITIALOFFENSE>" & Str(TeamBritero.Team.InitialOffense + 1) & "</INITIALOFFENSE>" & vbCrLf

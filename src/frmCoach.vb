@@ -32,7 +32,8 @@ Public Class frmCoach
 
     Private Sub SetCoach(ByVal CoachFile As String)
         FileGet(TeamNum, Team, TeamCurrentRecord)
-        Team.Coach = CoachFile
+        ' Padded with spaces as the files hold it, so a fired coach is no run of NULs.
+        Team.Coach = LSet(CoachFile, 25)
         FilePut(TeamNum, Team, TeamCurrentRecord)
         Me.Close()
     End Sub

@@ -68,7 +68,8 @@ Partial Public Class frmPlatoons
     Private Sub List1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles List1.MouseDown
         ' Sends the list position plus one, so 0 can only mean nothing was selected (SelectedIndex
         ' -1). Str puts a leading space before positive numbers, which Val on the drop side skips.
-        List1.DoDragDrop(Str(List1.SelectedIndex + 1), DragDropEffects.Copy Or DragDropEffects.Move)
+        ' Only a single click starts a drag, so the second click of a double-click reaches the list.
+        If e.Clicks = 1 Then List1.DoDragDrop(Str(List1.SelectedIndex + 1), DragDropEffects.Copy Or DragDropEffects.Move)
     End Sub
     ''' <summary>
     ''' Checks the fifteen platoons in a fixed order and reports only the first one with an empty

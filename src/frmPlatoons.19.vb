@@ -387,6 +387,8 @@ Partial Public Class frmPlatoons
       End If
     Next X
     ProgressBar1.Value = 0
+    ' The scan leaves the last team it read: back to the current one.
+    FileGet(TeamNum, Team, TeamCurrentRecord)
   End Sub
 
   ''' <summary>

@@ -7,6 +7,8 @@ Public Class Form1Tests
         Dim Main As Form1 = StartForm1()
         Assert.Equal("2007", Mid(FilePath, Len(FilePath) - 4, 4))
         Assert.Equal("Classic", Main.txtLeagueName.Text)
+        ' The download site is host:port, as the screens put http:// in front of it.
+        Assert.Equal("localhost:8080", Main.txtWebAddress.Text.Trim)
         Assert.Equal(1, TeamCurrentRecord)
         WhileShown(Of frmSalary)(Main.mnuSalary, Sub(f) Assert.True(f.Visible))
         WhileShown(Of frmSchedule)(Main.mnuSchedule, Sub(f) Assert.Equal(56, f.List1.Items.Count))
@@ -23,11 +25,11 @@ Public Class Form1Tests
     Public Sub SavesTheLeaguesSeasonAndDownloadSite()
         Dim Main As Form1 = StartForm1()
         Main.txtSeason.Text = "2008"
-        Main.txtWebAddress.Text = "http://127.0.0.1:8080/"
+        Main.txtWebAddress.Text = "127.0.0.1:8080"
         Main.btnSave.PerformClick()
         Main.Close()
         Dim League As LeagueInfo = ReadRecord(Of LeagueInfo)(LeagueFile, 1)
         Assert.Equal("2008", League.Season)
-        Assert.Equal("http://127.0.0.1:8080/", League.WebAddress.Trim)
+        Assert.Equal("127.0.0.1:8080", League.WebAddress.Trim)
     End Sub
 End Class

@@ -11,10 +11,18 @@ Public Class PlatoonsTests
         Return ReadRecord(Of NTeamInfo)(TeamFile, 1)
     End Function
 
-    ' Empties the package shown, as a user double-clicks each of its slots.
-    Private Sub EmptyPackage(ByVal f As frmPlatoons)
-        For Slot As Integer = 0 To 10
-            Raise(f.Controls.Find("lblPlatoon" & Slot, True).Single(), "OnDoubleClick")
+    ' A real double-click on a row of the list, sent through the display as the user's mouse: it
+    ' is moved onto the row first, then clicked twice.
+    Private Sub DoubleClick(ByVal List As ListBox, ByVal Row As Integer)
+        List.TopIndex = Row
+        Dim Bounds As Drawing.Rectangle = List.GetItemRectangle(Row)
+        Dim At As Drawing.Point = List.PointToScreen(New Drawing.Point(Bounds.X + 10, Bounds.Y + Bounds.Height \ 2))
+        For Each Action As String In {"mousemove " & At.X & " " & At.Y, "click --repeat 2 --delay 100 1"}
+            Diagnostics.Process.Start("xdotool", Action).WaitForExit()
+            Dim Until As Date = Now.AddSeconds(0.5)
+            Do While Now < Until
+                Application.DoEvents()
+            Loop
         Next
     End Sub
 
@@ -25,7 +33,7 @@ Public Class PlatoonsTests
         WhileShown(Of frmPlatoons)(Main.mnuPlatoons, Sub(f)
                                                         Assert.Equal("Not Hired", f.lblCoach.Text)
                                                         f.btnOffProSet.PerformClick()
-                                                        EmptyPackage(f)
+                                                        f.mnuEmptyThisPlatoon.PerformClick()
                                                         f.List1.SelectedIndex = 0
                                                         f.btnEnter0.PerformClick()
                                                         ' A back twice on one platoon, and a punter at centre, are refused.
@@ -39,13 +47,13 @@ Public Class PlatoonsTests
                                                         f.List1.SelectedIndex = 19
                                                         Dim Drop As New DataObject(DataFormats.Text, " 20")
                                                         Raise(f.lblPlatoon7, "OnDragDrop", New DragEventArgs(Drop, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
-                                                        f.List1.SelectedIndex = 7
-                                                        Raise(f.List1, "OnDoubleClick")
+                                                        DoubleClick(f.List1, 7)
                                                         ' Forward the QB to the other offense packages, then take him off this one.
                                                         f.btnForward.PerformClick()
                                                         Raise(f.lblPlatoon0, "OnDoubleClick")
                                                         f.btnDef434.PerformClick()
-                                                        EmptyPackage(f)
+                                                        f.mnuEmptyThisPlatoon.PerformClick()
+                                                        f.btnDef434.PerformClick()
                                                         f.List1.SelectedIndex = 28
                                                         f.btnEnter0.PerformClick()
                                                         f.cboOffense.SelectedIndex = 2
@@ -64,15 +72,18 @@ Public Class PlatoonsTests
     <Fact>
     Public Sub AutoFillsPlatoonsAndSubsAndChecksThem()
         Dim Main As Form1 = StartForm1()
+        Dim Card As String = ""
         WhileShown(Of frmPlatoons)(Main.mnuPlatoons, Sub(f)
                                                         f.btnOffProSet.PerformClick()
-                                                        EmptyPackage(f)
+                                                        f.mnuEmptyThisPlatoon.PerformClick()
                                                         f.btnCheck.PerformClick()
                                                         f.btnCheckAll.PerformClick()
                                                         f.btnAutoFill.PerformClick()
                                                         f.btnAutoFillSubs.PerformClick()
                                                         f.btnCheck.PerformClick()
                                                         f.btnCheckAll.PerformClick()
+                                                        f.List1.SelectedIndex = 0
+                                                        WhileShown(Of frmDisplayPlayer)(f.btnDisplay, Sub(d) Card = d.txtCard.Text)
                                                     End Sub)
         Main.Close()
         Assert.Equal("The Pro Set platoon is incomplete.", MessageTexts(0))
@@ -80,6 +91,8 @@ Public Class PlatoonsTests
         Assert.StartsWith("0 on Pro Set will create errors unless repaired on Bears", MessageTexts(1))
         ' Once filled, Check All has nothing more to report.
         Assert.Equal("All critical platoons appear to be filled in correctly.  This team is ready to play football!", MessageTexts.Last())
+        ' Check All leaves the current team for Display.
+        Assert.Contains("QB", Card)
         Assert.Equal(4, Messages)
         Dim Team As NTeamInfo = Bears()
         For Each Package() As Short In {Team.OPackage1, Team.OPackage5, Team.DPackage1, Team.KOPackage, Team.FieldGoal}
@@ -87,6 +100,26 @@ Public Class PlatoonsTests
             Assert.All(Package, Sub(p) Assert.Contains(p, Team.Players))
         Next
         Assert.NotEqual(0S, Team.OBackups(0))
+    End Sub
+
+    <Fact>
+    Public Sub OpensEachPackageOfEachTeam()
+        Dim Main As Form1 = StartForm1()
+        Dim Ratings As New List(Of String)
+        WhileShown(Of frmPlatoons)(Main.mnuPlatoons, Sub(f)
+                                                        For Team As Integer = 0 To 3
+                                                            f.cboSwitch.SelectedIndex = Team
+                                                            For Each Package As Button In {f.btnOffProSet, f.btnOffShort, f.btnOffLong, f.btnPro4WR, f.btnOffAce, f.btnDef344, f.btnDef434, f.btnDef524, f.btnDef425, f.btnDef416,
+                                                                                           f.btnKORet, f.btnDefPTRet, f.btnKOCov, f.btnPTCov, f.btnFG, f.btnOffSubs, f.btnDefSubs, f.btnSpecSubs}
+                                                                Package.PerformClick()
+                                                            Next
+                                                            f.btnKORet.PerformClick()
+                                                            Ratings.Add(f.txtKORetTotal.Text)
+                                                        Next
+                                                    End Sub)
+        Main.Close()
+        ' A return rating is 77 give or take four for each spread of the league's returns.
+        Assert.All(Ratings, Sub(r) Assert.InRange(Val(r), 73, 81))
     End Sub
 
     <Fact>
@@ -138,10 +171,13 @@ Public Class PlatoonsTests
                                                         OpenName = "PLAT_CHILG 1.PLT"
                                                         f.mnuImportTeam.PerformClick()
                                                         Assert.Equal(Filled.OPackage1, Bears().OPackage1)
-                                                        ' The whole league as .XPL: export, change, import.
+                                                        ' The whole league as .XPL, with a fired coach: export twice, change, import.
+                                                        WhileShown(Of frmCoach)(f.btnFireCoach, Sub(c) c.btnFire.PerformClick())
+                                                        f.mnuExportAll.PerformClick()
+                                                        SaveFolder = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
                                                         f.mnuExportAll.PerformClick()
                                                         f.mnuEmptyAllPlatoons.PerformClick()
-                                                        OpenName = "LEAGUE1_2007_Classic.XPL"
+                                                        OpenName = IO.Path.Combine(SaveFolder, "LEAGUE1_2007_Classic.XPL")
                                                         f.mnuImportAll.PerformClick()
                                                         Assert.Equal(Filled.DPackage1, Bears().DPackage1)
                                                         Assert.Equal(Filled.Players, Bears().Players)
