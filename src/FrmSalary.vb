@@ -491,7 +491,8 @@ Public Class frmSalary
         ' Move the selection to the next row so entries can be keyed down the list. Past row 10,
         ' the scroll bar moves ten slots and row 1 is selected.
         If CurrentPlayer = 10 Then
-            VScrollBar1.Value = VScrollBar1.Value + 10
+            CurrentTop = CurrentTop + 10
+            ShowSalary()
             rdo1.Checked = True
         Else
             Select Case CurrentPlayer
