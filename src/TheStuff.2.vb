@@ -213,7 +213,7 @@ Partial Module TheStuff
                 For Z = 0 To 5
                     OZone(Z) = CShort(Val(C(21 + Z, 3)))
                 Next
-            Else
+            ElseIf ChairMan.DocumentElement IsNot Nothing Then
                 ' Only the first character of PLAYTYPE is kept. The intended receiver always comes
                 ' from DICE[1], whatever D20 rolled.
                 PlayType = Mid(ChairMan.SelectSingleNode("/COACHDATA/CHALKBOARDOFF[" + CStr(PlayerBritero.PlayCurrentXML) + "]/PLAYTYPE").InnerText.Trim, 1, 1)
