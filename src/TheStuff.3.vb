@@ -28,6 +28,7 @@ Partial Friend Module TheStuff
             lbld6b.Text = GlobalBritero.D6b.ToString
 
             tt.SetToolTip(pD10, GlobalBritero.D10.ToString)
+            Dim oldD10 As Image = pD10.Image
 
             ' D10 runs 0 to 9, so these cases start at 0 and every roll has a picture.
             Select Case GlobalBritero.D10
@@ -54,8 +55,10 @@ Partial Friend Module TheStuff
                 Case 9
                     pD10.Image = Image.FromFile(Application.StartupPath & "\Bitmaps\d10-9.png")
             End Select
+            If oldD10 IsNot Nothing AndAlso oldD10 IsNot pD10.Image Then oldD10.Dispose()
 
             tt.SetToolTip(pD20, GlobalBritero.D20.ToString)
+            Dim oldD20 As Image = pD20.Image
 
             Select Case GlobalBritero.D20
                 Case 1
@@ -99,8 +102,10 @@ Partial Friend Module TheStuff
                 Case 20
                     pD20.Image = Image.FromFile(Application.StartupPath & "\Bitmaps\d20-20.png")
             End Select
+            If oldD20 IsNot Nothing AndAlso oldD20 IsNot pD20.Image Then oldD20.Dispose()
 
             tt.SetToolTip(pD6a, GlobalBritero.D6a.ToString)
+            Dim oldD6a As Image = pD6a.Image
 
             ' Both six-sided dice use the same d6 picture set.
             Select Case GlobalBritero.D6a
@@ -117,8 +122,10 @@ Partial Friend Module TheStuff
                 Case 6
                     pD6a.Image = Image.FromFile(Application.StartupPath & "\Bitmaps\d6-6.png")
             End Select
+            If oldD6a IsNot Nothing AndAlso oldD6a IsNot pD6a.Image Then oldD6a.Dispose()
 
             tt.SetToolTip(pD6b, GlobalBritero.D6b.ToString)
+            Dim oldD6b As Image = pD6b.Image
 
             Select Case GlobalBritero.D6b
                 Case 1
@@ -134,6 +141,7 @@ Partial Friend Module TheStuff
                 Case 6
                     pD6b.Image = Image.FromFile(Application.StartupPath & "\Bitmaps\d6-6.png")
             End Select
+            If oldD6b IsNot Nothing AndAlso oldD6b IsNot pD6b.Image Then oldD6b.Dispose()
         End If 'Display roll
 		
 	End Sub
