@@ -128,15 +128,16 @@ Partial Module TheStuff
         LeagueBritero.League.Team53Name = doc.SelectSingleNode("/LEAGUEDATA/TEAMDATA[54]/TEAMNAME").InnerText.Trim
         LeagueBritero.League.Team54Name = doc.SelectSingleNode("/LEAGUEDATA/TEAMDATA[55]/TEAMNAME").InnerText.Trim
         LeagueBritero.League.Team55Name = doc.SelectSingleNode("/LEAGUEDATA/TEAMDATA[56]/TEAMNAME").InnerText.Trim
-        'save new league
-        FilePut(LeagueBritero.LeagueNum, LeagueBritero.League, LeagueBritero.LeagueCurrentRecord)
         ' A league number that differs from the current record stops the import here, before any
         ' player, team or stats record is changed. Val turns text that does not start with a
         ' number into 0.
         If Val(doc.SelectSingleNode("/LEAGUEDATA/LEAGUENUMBER").InnerText.Trim) <> LeagueBritero.LeagueCurrentRecord Then
             MsgBox("This file was made for league " & doc.SelectSingleNode("/LEAGUEDATA/LEAGUENAME").InnerText.Trim & " " & doc.SelectSingleNode("/LEAGUEDATA/LEAGUENUMBER").InnerText.Trim)
+            FileGet(LeagueBritero.LeagueNum, LeagueBritero.League, LeagueBritero.LeagueCurrentRecord)
             Exit Sub
         End If
+        'save new league
+        FilePut(LeagueBritero.LeagueNum, LeagueBritero.League, LeagueBritero.LeagueCurrentRecord)
         'release all players from this league
         pb.Maximum = PlayerBritero2006.PlayerLastRecord
         ' In the current league's slots, every player record gets status "A" and salary "0", so
@@ -199,6 +200,25 @@ Partial Module TheStuff
                 TeamBritero.Team.InitialOffense = Val(doc.SelectSingleNode("/LEAGUEDATA/TEAMDATA[" & i & "]/INITIALOFFENSE").InnerText.Trim) - 1
                 TeamBritero.Team.InitialDefense = Val(doc.SelectSingleNode("/LEAGUEDATA/TEAMDATA[" & i & "]/INITIALDEFENSE").InnerText.Trim) - 6
             Else
+                FileGet(TeamBritero.TeamNum, TeamBritero.Team, i)
+                Array.Clear(TeamBritero.Team.OPackage1, 0, TeamBritero.Team.OPackage1.Length)
+                Array.Clear(TeamBritero.Team.OPackage2, 0, TeamBritero.Team.OPackage2.Length)
+                Array.Clear(TeamBritero.Team.OPackage3, 0, TeamBritero.Team.OPackage3.Length)
+                Array.Clear(TeamBritero.Team.OPackage4, 0, TeamBritero.Team.OPackage4.Length)
+                Array.Clear(TeamBritero.Team.OPackage5, 0, TeamBritero.Team.OPackage5.Length)
+                Array.Clear(TeamBritero.Team.DPackage1, 0, TeamBritero.Team.DPackage1.Length)
+                Array.Clear(TeamBritero.Team.DPackage2, 0, TeamBritero.Team.DPackage2.Length)
+                Array.Clear(TeamBritero.Team.DPackage3, 0, TeamBritero.Team.DPackage3.Length)
+                Array.Clear(TeamBritero.Team.DPackage4, 0, TeamBritero.Team.DPackage4.Length)
+                Array.Clear(TeamBritero.Team.DPackage5, 0, TeamBritero.Team.DPackage5.Length)
+                Array.Clear(TeamBritero.Team.KORetPackage, 0, TeamBritero.Team.KORetPackage.Length)
+                Array.Clear(TeamBritero.Team.PTRetPackage, 0, TeamBritero.Team.PTRetPackage.Length)
+                Array.Clear(TeamBritero.Team.KOPackage, 0, TeamBritero.Team.KOPackage.Length)
+                Array.Clear(TeamBritero.Team.PTPackage, 0, TeamBritero.Team.PTPackage.Length)
+                Array.Clear(TeamBritero.Team.FieldGoal, 0, TeamBritero.Team.FieldGoal.Length)
+                Array.Clear(TeamBritero.Team.OBackups, 0, TeamBritero.Team.OBackups.Length)
+                Array.Clear(TeamBritero.Team.DBackups, 0, TeamBritero.Team.DBackups.Length)
+                Array.Clear(TeamBritero.Team.SBackups, 0, TeamBritero.Team.SBackups.Length)
                 TeamBritero.Team.TeamName = " "
                 TeamBritero.Team.TeamInitials = " "
                 TeamBritero.Team.Helmet = " "
