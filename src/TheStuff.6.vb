@@ -42,7 +42,7 @@ Partial Module TheStuff
         ' Str puts a leading space before a non-negative number, so league 3 is written as " 3".
         ' The file name at 54 trims it off, but this element and the comment line keep it.
         SaveStuff = SaveStuff & " <LEAGUENUMBER>" & Str(LeagueBritero.LeagueCurrentRecord) & "</LEAGUENUMBER>" & vbCrLf
-        SaveStuff = SaveStuff & " <LEAGUENAME>" & Trim(LeagueBritero.League.LeagueName) & "</LEAGUENAME>" & vbCrLf
+        SaveStuff = SaveStuff & " <LEAGUENAME>" & System.Security.SecurityElement.Escape(Trim(LeagueBritero.League.LeagueName)) & "</LEAGUENAME>" & vbCrLf
         ' The salary, phase and lock elements are written with fixed values. Nothing from the
         ' league record feeds them.
         SaveStuff = SaveStuff & " <SALARIES start=""7/1/2007"" end=""7/8/2007"">NO</SALARIES>" & vbCrLf
@@ -122,7 +122,7 @@ Partial Module TheStuff
                 If Asc(Mid(TeamBritero.Team.TeamName, 1, 1)) = 0 Or Asc(Mid(TeamBritero.Team.TeamName, 1, 1)) = 32 Then
                     SaveStuff = SaveStuff & "  <TEAMNAME></TEAMNAME>" & vbCrLf
                 Else
-                    SaveStuff = SaveStuff & "  <TEAMNAME>" & TeamBritero.Team.TeamName.Trim & "</TEAMNAME>" & vbCrLf
+                    SaveStuff = SaveStuff & "  <TEAMNAME>" & System.Security.SecurityElement.Escape(TeamBritero.Team.TeamName.Trim) & "</TEAMNAME>" & vbCrLf
                     SaveStuff = SaveStuff & "  <TEAMINITIALS>" & TeamBritero.Team.TeamInitials.Trim & "</TEAMINITIALS>" & vbCrLf
                     ' This is the same blank-or-null test as for the team name. A helmet value
                     ' starting with 0 or 32 is written as an empty element.
@@ -144,8 +144,8 @@ Partial Module TheStuff
                     SaveStuff = SaveStuff & "  <WIND>" & Str(TeamBritero.Team.Wind) & "</WIND>" & vbCrLf
                     SaveStuff = SaveStuff & "  <TURF>" & Str(TeamBritero.Team.Turf) & "</TURF>" & vbCrLf
                     SaveStuff2 = Trim2(TeamBritero.Team.Stadium)
-                    SaveStuff = SaveStuff & "  <STADIUM>" & Trim2(TeamBritero.Team.Stadium) & "</STADIUM>" & vbCrLf
-                    SaveStuff = SaveStuff & "  " & Trimmer(TeamBritero.Team.Coach, "<COACH>", "</COACH>")
+                    SaveStuff = SaveStuff & "  <STADIUM>" & System.Security.SecurityElement.Escape(Trim2(TeamBritero.Team.Stadium)) & "</STADIUM>" & vbCrLf
+                    SaveStuff = SaveStuff & "  " & Trimmer(System.Security.SecurityElement.Escape(TeamBritero.Team.Coach), "<COACH>", "</COACH>")
                     ' The stored value is shifted by one on output, so a stored 0 is written as 1.
                     ' Anything that reads the file back has to undo the shift.
                     SaveStuff = SaveStuff & "  <INITIALOFFENSE>" & Str(TeamBritero.Team.InitialOffense + 1) & "</INITIALOFFENSE>" & vbCrLf
@@ -256,7 +256,7 @@ Partial Module TheStuff
                 ' No line break is added here. Any line ending after this element comes from what
                 ' Trimmer returns.
                 SaveStuff = SaveStuff & "  " & Trimmer(StatsBritero.TeamStats.TeamName, "<TEAMNAME>", "</TEAMNAME>")
-                SaveStuff = SaveStuff & "  " & Trimmer(StatsBritero.TeamStats.TeamName, "<TEAMINITIALS>", "</TEAMINITIALS>")
+                SaveStuff = SaveStuff & "  " & Trimmer(TeamBritero.Team.TeamInitials, "<TEAMINITIALS>", "</TEAMINITIALS>")
 
                 SaveStuff = SaveStuff & "   <GAMES>" & vbCrLf
                 ' Thirty-one opponent and score pairs, numbered 0 to 30, are written as repeated
