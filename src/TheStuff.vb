@@ -511,7 +511,7 @@ Partial Module TheStuff
                         MoveTo2 = 22
                     Case 17, 18
                         MoveTo1 = 15        'Fold
-                        MoveTo2 = 26
+                        MoveTo2 = 16
                     Case 15, 16
                         MoveTo1 = 14        'Post
                         MoveTo2 = 24
