@@ -69,7 +69,7 @@ Cont_11:      Next t
 
         ' Result codes form the ladder 11, 21, 31, 41, 51, 61, 71, 81, 89, 91. Gains stop at 89,
         ' and 91 is pulled to 89 as well. A code not listed keeps its value.
-        If SpeedDif = 5 Then
+        If SpeedDif >= 5 Then
             Select Case ResultNumber
                 Case Is = "11" : ResultNumber = "41"
                 Case Is = "21" : ResultNumber = "51"
@@ -176,9 +176,9 @@ Cont_11:      Next t
                 Case Is = "91" : ResultNumber = "81"
             End Select
         Else
-            ' Comparisons above are exact, so only whole differences from 5 to -3 pick a named
-            ' table. Every other value uses this one, which drops each code four steps and floors
-            ' at "11".
+            ' Differences of 5 or more share the top table, and whole differences from 4 to -3
+            ' pick their own. Every other value uses this one, which drops each code four steps
+            ' and floors at "11".
             Select Case ResultNumber
                 Case Is = "11" : ResultNumber = "11"
                 Case Is = "21" : ResultNumber = "11"
