@@ -30,11 +30,16 @@ Partial Public Class frmCoachOld1
                 If Coach.Favorite(f) = i + 50 * OFormation Then
                     chkListFav.SetItemChecked(i - 1, True)
                     Exit For
-                ElseIf Coach.NotFavorite(f) = i + 50 * OFormation Then
-                    chkListNotFav.SetItemChecked(i - 1, True)
-                    Exit For
                 End If
             Next f
+            If f = 21 Then
+                For f = 0 To 20
+                    If Coach.NotFavorite(f) = i + 50 * OFormation Then
+                        chkListNotFav.SetItemChecked(i - 1, True)
+                        Exit For
+                    End If
+                Next f
+            End If
         Next i
 
         Dim Total As Int16
@@ -496,6 +501,18 @@ Partial Public Class frmCoachOld1
         Coach.RunFreq2 = 0
         Coach.RunFreq3 = 0
         Coach.RunFreq4 = 0
+        Coach.Runner1 = 0
+        Coach.Runner2 = 0
+        Coach.Runner3 = 0
+        Coach.Runner4 = 0
+        Coach.Receiver1 = 0
+        Coach.Receiver2 = 0
+        Coach.Receiver3 = 0
+        Coach.Receiver4 = 0
+        Coach.Receiver5 = 0
+        Coach.Receiver6 = 0
+        Coach.Receiver7 = 0
+        Coach.Receiver8 = 0
 
         Coach.RecFreq1 = 0
         Coach.RecFreq2 = 0
