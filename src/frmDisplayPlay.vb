@@ -20,4 +20,12 @@ Public Class frmDisplayPlay
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         Me.Close()
     End Sub
+
+    Private Sub frmDisplayPlay_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        If picPlay.Image IsNot Nothing Then
+            Dim img As Image = picPlay.Image
+            picPlay.Image = Nothing
+            img.Dispose()
+        End If
+    End Sub
 End Class
