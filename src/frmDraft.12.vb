@@ -526,7 +526,7 @@ Partial Public Class frmDraft
                     ' Case 4 has no branch, so on that pass y and z stay empty. Any rostered
                     ' player whose Position1 trims to empty is then listed under the CENTERS
                     ' heading, with no heading of their own.
-                    If Trim(Player.Position1) = Trim(y) Or Trim(Player.Position1) = Trim(z) Then
+                    If Trim(Player.Position1) = Trim(y) Or (Trim(z) <> "" AndAlso Trim(Player.Position1) = Trim(z)) Then
                         ' LastName and FirstName are joined untrimmed, so the columns line up
                         ' under the header only as far as the stored field widths allow.
                         txt = txt & Space(5) & Player.Uniform & "  " & Player.LastName & Player.FirstName & Player.Position1 & " " & Player.Position2 & " " & Player.RatingX(0).ToString() & " " & Player.RatingA(0).ToString() & " " & Player.RatingB(0).ToString() & " " & Player.RatingC(0).ToString() & " " & Player.RatingD(0).ToString() & " " & Player.RatingE(0).ToString() & " " & Player.Age & "  " & Player.Injury & "  " & Trim(Player.KRRating) & Player.KRLetter & "  " & Trim(Player.PRRating) & Player.PRLetter & "  " & Trim(Player.KCRating) & Player.KCLetter & "  " & Trim(Player.PCRating) & Player.PCLetter & "   " & "______________________________" & vbNewLine
