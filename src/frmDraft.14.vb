@@ -120,15 +120,16 @@ Partial Public Class frmDraft
 			
 			tbProgressBar1.Value = 56
 			
-			FilePut(LeagueNum, League, LeagueCurrentRecord)
-			
 			' Val reads only the leading number, so "3 " and "3a" both match league 3. On a
 			' mismatch the import stops before any player or team record is changed.
 			If Val(XMLFile.SelectSingleNode("/LEAGUEDATA/LEAGUENUMBER").InnerText.Trim) <> LeagueCurrentRecord Then
 				MsgBox("This file was made for league " & XMLFile.SelectSingleNode("/LEAGUEDATA/LEAGUENAME").InnerText.Trim & " " & XMLFile.SelectSingleNode("/LEAGUEDATA/LEAGUENUMBER").InnerText.Trim)
+				FileGet(LeagueNum, League, LeagueCurrentRecord)
 				Me.Cursor = Cursors.Default
 				Exit Sub
 			End If
+			
+			FilePut(LeagueNum, League, LeagueCurrentRecord)
 			
 			'Release all players
 			
@@ -226,6 +227,8 @@ Partial Public Class frmDraft
 					
 				Else
 					
+					FileGet(TeamNum, Team, D)
+					
 					Team.TeamName = " "
 					Team.TeamInitials = " "
 					Team.Helmet = " "
@@ -285,6 +288,8 @@ Partial Public Class frmDraft
 							
 							FileGet(PlayerNum, Player, I)
 							
+							J = 0
+							
 							Select Case LeagueCurrentRecord
 								Case 1
 									
@@ -325,8 +330,6 @@ Partial Public Class frmDraft
 							
 							If J = 1 Then
 								
-								FilePut(PlayerNum, Player, I)
-								
 								' The player takes the first empty slot. N is the slot after it,
 								' used below for a linked card.
 								For H = 1 To 100
@@ -338,10 +341,16 @@ Partial Public Class frmDraft
 										Exit For
 										
 									ElseIf Team.Players(H) <> 0 And H = 100 Then 
-										MsgBox("Roster for " & Team.TeamName & " is full. Exiting")
-										Exit Sub
+										MsgBox("Roster for " & Team.TeamName & " is full. Player skipped")
+										J = 0
 									End If
 								Next 
+								
+							End If
+							
+							If J = 1 Then
+								
+								FilePut(PlayerNum, Player, I)
 								
 								
 								' Player is reused by the search loop below, so the code number is
