@@ -26,12 +26,14 @@ Partial Public Class frmDraft
             PlayerCurrentRecord = TeamBritero.Team.Players(List2.SelectedIndex + 1)
         Else
             MsgBox("Please select a player to display, first.")
+            Editer.Dispose()
             Exit Sub
         End If
 
         ' The editor gets the record only through PlayerCurrentRecord, so that value is set before
         ' ShowDialog. The dialog is modal, so this handler waits until it closes.
         Editer.ShowDialog()
+        Editer.Dispose()
 
     End Sub
 
