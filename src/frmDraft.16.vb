@@ -57,18 +57,18 @@ Partial Public Class frmDraft
         PPosA = 0
         If Player.Position1.Trim = "QB" Or Player.Position1.Trim = "RB" Or Trim(Player.Position1.Trim) = "T" Or Trim(Player.Position1.Trim) = "G" Or Trim(Player.Position1.Trim) = "C" Or Trim(Player.Position1.Trim) = "OL" Or Trim(Player.Position1.Trim) = "WR" Or Trim(Player.Position1.Trim) = "TE" Then
             If Val(Player.RatingA(0)) >= 8 Then PPosA = 10 * (Val(Player.RatingA(0)) - 7)
-            If Val(Player.RatingB(0)) >= 8 Then PPosA = PPosA + 10 * (Val(Player.RatingA(0)) - 7)
-            If Val(Player.RatingC(0)) >= 8 Then PPosA = PPosA + 10 * (Val(Player.RatingA(0)) - 7)
-            If Val(Player.RatingD(0)) >= 8 Then PPosA = PPosA + 10 * (Val(Player.RatingA(0)) - 7)
-            If Val(Player.RatingE(0)) >= 8 Then PPosA = PPosA + 10 * (Val(Player.RatingA(0)) - 7)
+            If Val(Player.RatingB(0)) >= 8 Then PPosA = PPosA + 10 * (Val(Player.RatingB(0)) - 7)
+            If Val(Player.RatingC(0)) >= 8 Then PPosA = PPosA + 10 * (Val(Player.RatingC(0)) - 7)
+            If Val(Player.RatingD(0)) >= 8 Then PPosA = PPosA + 10 * (Val(Player.RatingD(0)) - 7)
+            If Val(Player.RatingE(0)) >= 8 Then PPosA = PPosA + 10 * (Val(Player.RatingE(0)) - 7)
         Else
             If Val(Player.RatingA(0)) >= 4 Or Player.RatingA(0) = 6 Then
                 PPosA = 10 * (Val(Player.RatingA(0)) - 3)
             End If
-            If Val(Player.RatingB(0)) >= 4 Or Player.RatingB(0) = 6 Then PPosA = PPosA + 10 * (Val(Player.RatingA(0)) - 3)
-            If Val(Player.RatingC(0)) >= 4 Or Player.RatingC(0) = 6 Then PPosA = PPosA + 10 * (Val(Player.RatingA(0)) - 3)
-            If Val(Player.RatingD(0)) >= 4 Or Player.RatingD(0) = 6 Then PPosA = PPosA + 10 * (Val(Player.RatingA(0)) - 3)
-            If Val(Player.RatingE(0)) >= 4 Or Player.RatingE(0) = 6 Then PPosA = PPosA + 10 * (Val(Player.RatingA(0)) - 3)
+            If Val(Player.RatingB(0)) >= 4 Or Player.RatingB(0) = 6 Then PPosA = PPosA + 10 * (Val(Player.RatingB(0)) - 3)
+            If Val(Player.RatingC(0)) >= 4 Or Player.RatingC(0) = 6 Then PPosA = PPosA + 10 * (Val(Player.RatingC(0)) - 3)
+            If Val(Player.RatingD(0)) >= 4 Or Player.RatingD(0) = 6 Then PPosA = PPosA + 10 * (Val(Player.RatingD(0)) - 3)
+            If Val(Player.RatingE(0)) >= 4 Or Player.RatingE(0) = 6 Then PPosA = PPosA + 10 * (Val(Player.RatingE(0)) - 3)
         End If
 
         If chkInjury.Checked Then InjuryRank = 0
