@@ -117,7 +117,7 @@ Partial Public Class frmDraft
                 Case "QB"
                     Rating = Rating & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString _
                                 & " Att-" & Player.PassStats(1).ToString _
-                                & " Pct-" & Format((Player.PassStats(2) / Player.PassStats(1)) * 100, "00.0") & "%" _
+                                & " Pct-" & Format(If(Player.PassStats(1) = 0, 0.0, Player.PassStats(2) / Player.PassStats(1) * 100), "00.0") & "%" _
                                 & " Yds-" & Player.PassStats(3).ToString _
                                 & " TDs-" & Player.PassStats(4).ToString _
                                 & " Ints-" & Player.PassStats(5).ToString _
@@ -126,27 +126,27 @@ Partial Public Class frmDraft
                     Rating = Rating & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString _
                                 & " Att-" & Player.RushStats(1).ToString _
                                 & " Yds-" & Player.RushStats(2).ToString _
-                                & " Avg-" & Format(Player.RushStats(2) / Player.RushStats(1), "0.0") _
+                                & " Avg-" & Format(If(Player.RushStats(1) = 0, 0.0, Player.RushStats(2) / Player.RushStats(1)), "0.0") _
                                 & " TDs-" & Player.RushStats(4).ToString _
                                 & " Rec-" & Player.RecStats(1).ToString _
                                 & " Yds-" & Player.RecStats(2).ToString _
-                                & " Avg-" & Format(Player.RecStats(2) / Player.RecStats(1), "0.0") _
+                                & " Avg-" & Format(If(Player.RecStats(1) = 0, 0.0, Player.RecStats(2) / Player.RecStats(1)), "0.0") _
                                 & " TDs-" & Player.RecStats(4).ToString
                 Case "WR", "TE"
                     Rating = Rating & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString _
                                 & " Rec-" & Player.RecStats(1).ToString _
                                 & " Yds-" & Player.RecStats(2).ToString _
-                                & " Avg-" & Format(Player.RecStats(2) / Player.RecStats(1), "0.0") _
+                                & " Avg-" & Format(If(Player.RecStats(1) = 0, 0.0, Player.RecStats(2) / Player.RecStats(1)), "0.0") _
                                 & " TDs-" & Player.RecStats(4).ToString
                 Case "K"
                     Rating = Rating & "G-" & Player.GeneralStats(1).ToString _
                     & " FGM-" & (Player.KickStats(5) + Player.KickStats(7) + Player.KickStats(9) + Player.KickStats(11) + Player.KickStats(13)).ToString _
-                    & " FGA-" & (Player.KickStats(6) + Player.KickStats(8) + Player.KickStats(10) + Player.KickStats(12)).ToString _
+                    & " FGA-" & (Player.KickStats(6) + Player.KickStats(8) + Player.KickStats(10) + Player.KickStats(12) + Player.KickStats(14)).ToString _
                     & " Lng-" & Player.KickStats(3).ToString
                 Case "P"
                     Rating = Rating & "G-" & Player.GeneralStats(1).ToString _
                     & " Punts-" & Player.PuntStats(1).ToString _
-                    & " Avg-" & Format(Player.PuntStats(2) / Player.PuntStats(1), "0.0")
+                    & " Avg-" & Format(If(Player.PuntStats(1) = 0, 0.0, Player.PuntStats(2) / Player.PuntStats(1)), "0.0")
             End Select
             ListBox3.Items.Add(Rating)
         Next MaxPlayers
@@ -220,7 +220,7 @@ Partial Public Class frmDraft
             End If
 
         Next MaxPlayers
-        ProgressBar1.Value = 0
+        tbProgressBar1.Value = 0
         tbTxt.Clear()
 
         ' For league 3 this gives FilePath & "ROOKRNK3Comma.TXT". It is only the default name, and
