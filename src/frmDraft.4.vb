@@ -249,7 +249,7 @@ Partial Public Class frmDraft
                         Player1 = Player1 & "G-" & Player.GeneralStats(1).ToString _
                                       & " GS-" & Player.GeneralStats(2).ToString _
                             & " Att-" & Player.PassStats(1).ToString _
-                            & " Pct-" & Format(CDbl(Player.PassStats(2) / Player.PassStats(1) * 100), "00.0") _
+                            & " Pct-" & Format(CDbl(If(Player.PassStats(1) = 0, 0.0, Player.PassStats(2) / Player.PassStats(1) * 100)), "00.0") _
                             & "% Yds-" & Player.PassStats(3).ToString _
                             & " TDs-" & Player.PassStats(4).ToString _
                             & " Ints-" & Player.PassStats(5).ToString _
@@ -259,11 +259,11 @@ Partial Public Class frmDraft
                                       & " GS-" & Player.GeneralStats(2).ToString _
                                       & " Att-" & Player.RushStats(1).ToString _
                                       & " Yds-" & Player.RushStats(2).ToString _
-                                      & " Avg-" & Format(CDbl(Player.RushStats(2) / Player.RushStats(1)), "0.0") _
+                                      & " Avg-" & Format(CDbl(If(Player.RushStats(1) = 0, 0.0, Player.RushStats(2) / Player.RushStats(1))), "0.0") _
                                       & " TDs-" & Player.RushStats(4).ToString _
                                       & " Rec-" & Player.RecStats(1).ToString _
                                       & " Yds-" & Player.RecStats(2).ToString _
-                                      & " Avg-" & Format(CDbl(Player.RecStats(2) / Player.RecStats(1)), "0.0") _
+                                      & " Avg-" & Format(CDbl(If(Player.RecStats(1) = 0, 0.0, Player.RecStats(2) / Player.RecStats(1))), "0.0") _
                                       & " TDs-" & Player.RecStats(4).ToString
 
                     Case "WR", "TE"
@@ -271,7 +271,7 @@ Partial Public Class frmDraft
                                       & " GS-" & Player.GeneralStats(2).ToString _
                                       & " Rec-" & Player.RecStats(1).ToString _
                                & " Yds-" & Player.RecStats(2).ToString _
-                               & " Avg-" & Format(CDbl(Player.RecStats(2) / Player.RecStats(1)), "0.0") _
+                               & " Avg-" & Format(CDbl(If(Player.RecStats(1) = 0, 0.0, Player.RecStats(2) / Player.RecStats(1))), "0.0") _
                                & " TDs-" & Player.RecStats(4).ToString
                     Case "K"
                         Player1 = Player1 & "G-" & Player.GeneralStats(1).ToString _
@@ -279,12 +279,13 @@ Partial Public Class frmDraft
                                      + Player.KickStats(9) + Player.KickStats(11) _
                                      + Player.KickStats(13))).ToString _
                               & " FGA-" & (CShort(Player.KickStats(6) + Player.KickStats(8) _
-                                            + Player.KickStats(10) + Player.KickStats(12))).ToString _
+                                            + Player.KickStats(10) + Player.KickStats(12) _
+                                            + Player.KickStats(14))).ToString _
                             & " Lng-" & Player.KickStats(3).ToString
                     Case "P"
                         Player1 = Player1 & "G-" & Player.GeneralStats(1).ToString _
                                       & " Punts-" & Player.PuntStats(1).ToString _
-                            & " Avg-" & Format(CDbl(Player.PuntStats(2) / Player.PuntStats(1)), "0.0")
+                            & " Avg-" & Format(CDbl(If(Player.PuntStats(1) = 0, 0.0, Player.PuntStats(2) / Player.PuntStats(1))), "0.0")
 
                 End Select
 
