@@ -4,7 +4,7 @@ Public Sub AddMan()
     Dim X, Y, z, w As Int16, HoldCode As String
     Dim Names As String, ReadIn As Int16
     Dim HoldRoster(100) As Int16, TopPlayer As Int16
-    Dim PlayerRecord As Int16, WSort As Int16
+    Dim PlayerRecord As Int16, WSort As Int16, FirstRecord As Int16
     If combo2.Text = "All" Then
         PlayerRecord = StartPlayerList + List1.SelectedIndex()
     Else
@@ -21,6 +21,7 @@ Public Sub AddMan()
         Next
         PlayerRecord = StartPlayerList + Counter1 - 1
     End If
+    FirstRecord = PlayerRecord
     w = 0
     List2.SelectedIndex = 0
     Do
@@ -35,6 +36,10 @@ Public Sub AddMan()
         ' X ends at 101 only when all 100 slots are filled.
         If X = 0 Or X = 101 Then
             MsgBox("Roster already contains 100 players.")
+            If z > 1 Then
+                PlayerRecord = FirstRecord
+                Exit Do
+            End If
             Exit Sub
         End If
         ' Record 0 means nothing was picked, so no file is changed.
@@ -130,6 +135,7 @@ Public Sub AddMan()
                     Exit For
                 End If
             Next
+            If X > CType(PlayerBritero2006.PlayerLastRecord, Int16) Then z = 2
         Else
             z = 2
         End If
@@ -159,8 +165,9 @@ Public Sub AddMan()
     FilePut(TeamBritero.TeamNum, TeamBritero.Team, TeamBritero.TeamCurrentRecord)
     ShowPlayers()
     ShowTeam()
-    ' PlayerRecord is the last card added here, so with a linked card it is the second card's
-    ' record.
+    ' FirstRecord is the chosen player and PlayerRecord is the last card added, so with a
+    ' linked card both records are cleared.
+    Top5(FirstRecord) = 0
     Top5(PlayerRecord) = 0
     ShowTop5()
     FileGet(TeamBritero.TeamNum, TeamBritero.Team, TeamBritero.TeamCurrentRecord)
