@@ -65,15 +65,15 @@ Partial Public Class frmDraft
                     Case "T", "G", "C"
                         Posit3 = Posit3 & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString
                     Case "QB"
-                        Posit3 = Posit3 & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString & " Att-" & Player.PassStats(1).ToString & " Pct-" & Format(Player.PassStats(2) / Player.PassStats(1) * 100, "00.0") & "% Yds-" & Player.PassStats(3).ToString & " TDs-" & Player.PassStats(4).ToString & " Ints-" & Player.PassStats(5).ToString & " Rat-" & Player.PassStats(8).ToString
+                        Posit3 = Posit3 & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString & " Att-" & Player.PassStats(1).ToString & " Pct-" & Format(If(Player.PassStats(1) = 0, 0.0, Player.PassStats(2) / Player.PassStats(1) * 100), "00.0") & "% Yds-" & Player.PassStats(3).ToString & " TDs-" & Player.PassStats(4).ToString & " Ints-" & Player.PassStats(5).ToString & " Rat-" & Player.PassStats(8).ToString
                     Case "RB"
-                        Posit3 = Posit3 & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString & " Att-" & Player.RushStats(1).ToString & " Yds-" & Player.RushStats(2).ToString & " Avg-" & Format(Player.RushStats(2) / Player.RushStats(1), "0.0") & " TDs-" & Player.RushStats(4).ToString & " Rec-" & Player.RecStats(1).ToString & " Yds-" & Player.RecStats(2).ToString & " Avg-" & Format(Player.RecStats(2) / Player.RecStats(1), "0.0") & " TDs-" & Player.RecStats(4).ToString
+                        Posit3 = Posit3 & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString & " Att-" & Player.RushStats(1).ToString & " Yds-" & Player.RushStats(2).ToString & " Avg-" & Format(If(Player.RushStats(1) = 0, 0.0, Player.RushStats(2) / Player.RushStats(1)), "0.0") & " TDs-" & Player.RushStats(4).ToString & " Rec-" & Player.RecStats(1).ToString & " Yds-" & Player.RecStats(2).ToString & " Avg-" & Format(If(Player.RecStats(1) = 0, 0.0, Player.RecStats(2) / Player.RecStats(1)), "0.0") & " TDs-" & Player.RecStats(4).ToString
                     Case "WR", "TE"
-                        Posit3 = Posit3 & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString & " Rec-" & Player.RecStats(1).ToString & " Yds-" & Player.RecStats(2).ToString & " Avg-" & Format(Player.RecStats(2) / Player.RecStats(1), "0.0") & " TDs-" & Player.RecStats(4).ToString
+                        Posit3 = Posit3 & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString & " Rec-" & Player.RecStats(1).ToString & " Yds-" & Player.RecStats(2).ToString & " Avg-" & Format(If(Player.RecStats(1) = 0, 0.0, Player.RecStats(2) / Player.RecStats(1)), "0.0") & " TDs-" & Player.RecStats(4).ToString
                     Case "K"
-                        Posit3 = Posit3 & "G-" & Player.GeneralStats(1).ToString & " FGM-" & (Player.KickStats(5) + Player.KickStats(7) + Player.KickStats(9) + Player.KickStats(11) + Player.KickStats(13)).ToString & " FGA-" & (Player.KickStats(6) + Player.KickStats(8) + Player.KickStats(10) + Player.KickStats(12)).ToString & " Lng-" & Player.KickStats(3).ToString
+                        Posit3 = Posit3 & "G-" & Player.GeneralStats(1).ToString & " FGM-" & (Player.KickStats(5) + Player.KickStats(7) + Player.KickStats(9) + Player.KickStats(11) + Player.KickStats(13)).ToString & " FGA-" & (Player.KickStats(6) + Player.KickStats(8) + Player.KickStats(10) + Player.KickStats(12) + Player.KickStats(14)).ToString & " Lng-" & Player.KickStats(3).ToString
                     Case "P"
-                        Posit3 = Posit3 & "G-" & Player.GeneralStats(1).ToString & " Punts-" & Player.PuntStats(1).ToString & " Avg-" & Format(Player.PuntStats(2) / Player.PuntStats(1), "0.0")
+                        Posit3 = Posit3 & "G-" & Player.GeneralStats(1).ToString & " Punts-" & Player.PuntStats(1).ToString & " Avg-" & Format(If(Player.PuntStats(1) = 0, 0.0, Player.PuntStats(2) / Player.PuntStats(1)), "0.0")
 
                 End Select
                 List2.Items.Insert(Q - 1, Posit2)
@@ -110,6 +110,7 @@ Partial Public Class frmDraft
         FileGet(TeamNum, Team, TeamCurrentRecord)
         TeamPick = Team.Helmet
         If TeamCurrentRecord <> 0 Then
+            Dim OldImage As Image = PictureBox1.Image
             Try
                 ' If the helmet file fails to load, helm_tmp.bmp is used. If that fails too, the
                 ' old picture stays.
@@ -120,6 +121,7 @@ Partial Public Class frmDraft
                 Catch
                 End Try
             End Try
+            If OldImage IsNot Nothing AndAlso PictureBox1.Image IsNot OldImage Then OldImage.Dispose()
         End If
         R = Team.Kolor
         Kol2 = Team.Kolor2
@@ -139,7 +141,7 @@ Partial Public Class frmDraft
         RemoveMan()
     End Sub
     Sub RemoveMan()
-        Dim [NExt], N2, N, Lfk, Player1 As Short
+        Dim [NExt], N2, N, Lfk, Player1, Player2 As Short
         Dim Codell As String
         Dim E As Short
         Dim Newbies(100) As Short
@@ -202,6 +204,7 @@ Partial Public Class frmDraft
                 If N2 = 0 Then GoTo TheNext
                 FileGet(PlayerNum, Player, N2)
                 If Player.CodeNumber = Codell Then
+                    Player2 = N2
                     Team.Players([NExt]) = 0
                     FilePut(TeamNum, Team, TeamCurrentRecord)
                     Select Case LeagueCurrentRecord
@@ -259,6 +262,7 @@ TheNext:
             For [NExt] = 1 To 99
                 Newbies([NExt]) = Newbies([NExt] + 1)
             Next [NExt]
+            Newbies(100) = 0
         End If
         For [NExt] = 1 To 100
             If Newbies([NExt]) = 10000 Then Newbies([NExt]) = 0
@@ -267,28 +271,28 @@ TheNext:
         Next [NExt]
 
 
-        ' Formation and package slots 0 to 10 that still point at the released player are cleared,
-        ' so no lineup keeps a player who is off the roster.
+        ' Formation and package slots 0 to 10 that still point at the released player or his
+        ' linked card are cleared, so no lineup keeps a player who is off the roster.
         For [NExt] = 0 To 10
 
-            If Team.OPackage1([NExt]) = Player1 Then Team.OPackage1([NExt]) = 0
-            If Team.OPackage2([NExt]) = Player1 Then Team.OPackage2([NExt]) = 0
-            If Team.OPackage3([NExt]) = Player1 Then Team.OPackage3([NExt]) = 0
-            If Team.OPackage4([NExt]) = Player1 Then Team.OPackage4([NExt]) = 0
-            If Team.OPackage5([NExt]) = Player1 Then Team.OPackage5([NExt]) = 0
-            If Team.DPackage1([NExt]) = Player1 Then Team.DPackage1([NExt]) = 0
-            If Team.DPackage2([NExt]) = Player1 Then Team.DPackage2([NExt]) = 0
-            If Team.DPackage3([NExt]) = Player1 Then Team.DPackage3([NExt]) = 0
-            If Team.DPackage4([NExt]) = Player1 Then Team.DPackage4([NExt]) = 0
-            If Team.DPackage5([NExt]) = Player1 Then Team.DPackage5([NExt]) = 0
-            If Team.KOPackage([NExt]) = Player1 Then Team.KOPackage([NExt]) = 0
-            If Team.KORetPackage([NExt]) = Player1 Then Team.KORetPackage([NExt]) = 0
-            If Team.PTPackage([NExt]) = Player1 Then Team.PTPackage([NExt]) = 0
-            If Team.PTRetPackage([NExt]) = Player1 Then Team.PTRetPackage([NExt]) = 0
-            If Team.FieldGoal([NExt]) = Player1 Then Team.FieldGoal([NExt]) = 0
-            If Team.OBackups([NExt]) = Player1 Then Team.OBackups([NExt]) = 0
-            If Team.DBackups([NExt]) = Player1 Then Team.DBackups([NExt]) = 0
-            If Team.SBackups([NExt]) = Player1 Then Team.SBackups([NExt]) = 0
+            If Team.OPackage1([NExt]) = Player1 Or Team.OPackage1([NExt]) = Player2 Then Team.OPackage1([NExt]) = 0
+            If Team.OPackage2([NExt]) = Player1 Or Team.OPackage2([NExt]) = Player2 Then Team.OPackage2([NExt]) = 0
+            If Team.OPackage3([NExt]) = Player1 Or Team.OPackage3([NExt]) = Player2 Then Team.OPackage3([NExt]) = 0
+            If Team.OPackage4([NExt]) = Player1 Or Team.OPackage4([NExt]) = Player2 Then Team.OPackage4([NExt]) = 0
+            If Team.OPackage5([NExt]) = Player1 Or Team.OPackage5([NExt]) = Player2 Then Team.OPackage5([NExt]) = 0
+            If Team.DPackage1([NExt]) = Player1 Or Team.DPackage1([NExt]) = Player2 Then Team.DPackage1([NExt]) = 0
+            If Team.DPackage2([NExt]) = Player1 Or Team.DPackage2([NExt]) = Player2 Then Team.DPackage2([NExt]) = 0
+            If Team.DPackage3([NExt]) = Player1 Or Team.DPackage3([NExt]) = Player2 Then Team.DPackage3([NExt]) = 0
+            If Team.DPackage4([NExt]) = Player1 Or Team.DPackage4([NExt]) = Player2 Then Team.DPackage4([NExt]) = 0
+            If Team.DPackage5([NExt]) = Player1 Or Team.DPackage5([NExt]) = Player2 Then Team.DPackage5([NExt]) = 0
+            If Team.KOPackage([NExt]) = Player1 Or Team.KOPackage([NExt]) = Player2 Then Team.KOPackage([NExt]) = 0
+            If Team.KORetPackage([NExt]) = Player1 Or Team.KORetPackage([NExt]) = Player2 Then Team.KORetPackage([NExt]) = 0
+            If Team.PTPackage([NExt]) = Player1 Or Team.PTPackage([NExt]) = Player2 Then Team.PTPackage([NExt]) = 0
+            If Team.PTRetPackage([NExt]) = Player1 Or Team.PTRetPackage([NExt]) = Player2 Then Team.PTRetPackage([NExt]) = 0
+            If Team.FieldGoal([NExt]) = Player1 Or Team.FieldGoal([NExt]) = Player2 Then Team.FieldGoal([NExt]) = 0
+            If Team.OBackups([NExt]) = Player1 Or Team.OBackups([NExt]) = Player2 Then Team.OBackups([NExt]) = 0
+            If Team.DBackups([NExt]) = Player1 Or Team.DBackups([NExt]) = Player2 Then Team.DBackups([NExt]) = 0
+            If Team.SBackups([NExt]) = Player1 Or Team.SBackups([NExt]) = Player2 Then Team.SBackups([NExt]) = 0
 
         Next [NExt]
         FilePut(TeamNum, Team, TeamCurrentRecord)
@@ -328,6 +332,7 @@ TheNext:
         Dim S As Integer
         ' The player is released to the free pool first, and AddMan then signs him to the chosen
         ' team.
+        TradePlayer = 0
         RemoveMan()
         If TradePlayer = 0 Then Exit Sub
         If cboTrade.Items.Count <> 0 Then
@@ -346,6 +351,7 @@ TheNext:
         Dim S As Integer
         Dim [NExt] As Integer
 
+        If cboTrade.SelectedIndex < 0 Then Exit Sub
         S = TeamCurrentRecord
         ' Point the current team at the trade target so AddMan adds the player there. The original
         ' team is restored right after.
