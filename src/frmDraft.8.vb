@@ -45,6 +45,7 @@ Partial Public Class frmDraft
 		Dim AutoDraftData As String = " "
 
 		Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+		cmdAutoDraft.Enabled = False
 		
 		Position_Selection = 0
 		
@@ -285,6 +286,7 @@ Partial Public Class frmDraft
 			If TempNum = MsgBoxResult.Cancel Then
 				ProgressBar1.Value = 0
 				Me.Cursor = System.Windows.Forms.Cursors.Default
+				cmdAutoDraft.Enabled = True
 				Exit Sub
 			ElseIf TempNum = MsgBoxResult.Yes Then 
 				Position_Selection = 11
@@ -867,6 +869,7 @@ Partial Public Class frmDraft
 			txtSearch.Text = "All players have been drafted."
 			txtSearch.SelectAll()
 			Me.Cursor = System.Windows.Forms.Cursors.Default
+			cmdAutoDraft.Enabled = True
 			Exit Sub
 		End If
 		
@@ -875,6 +878,16 @@ Partial Public Class frmDraft
 		TempNum = T_BestN
 		txtSearch.SelectAll()
 		
+		FileGet(TeamBritero.TeamNum, TeamBritero.Team, TeamBritero.TeamCurrentRecord)
+		For I = 1 To 100
+			If TeamBritero.Team.Players(I) = 0 Then Exit For
+		Next I
+		If I > 100 Then
+			MsgBox("Team has the maximum of 100 players.")
+			Me.Cursor = System.Windows.Forms.Cursors.Default
+			cmdAutoDraft.Enabled = True
+			Exit Sub
+		End If
 		Select Case LeagueBritero.LeagueCurrentRecord
 			Case 1
 				PlayerBritero2006.Player.League1Status = "N"
@@ -887,8 +900,8 @@ Partial Public Class frmDraft
 			Case 5
 				PlayerBritero2006.Player.League5Status = "N"
 		End Select
-		' The player is marked drafted ("N") in the current league and saved before a roster slot
-		' is looked for.
+		' The player is marked drafted ("N") in the current league and saved before the roster slot
+		' is filled.
 		FilePut(PlayerBritero2006.PlayerNum, PlayerBritero2006.Player, T_BestN)
 		FileGet(TeamBritero.TeamNum, TeamBritero.Team, TeamBritero.TeamCurrentRecord)
 		
@@ -948,6 +961,7 @@ Partial Public Class frmDraft
 		StartPlayerList = T_BestN
 		ShowPlayers()
 		FileGet(TeamBritero.TeamNum, TeamBritero.Team, TeamBritero.TeamCurrentRecord)
+		cmdAutoDraft.Enabled = True
 		
 		Me.Cursor = System.Windows.Forms.Cursors.Default
 		
