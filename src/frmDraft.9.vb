@@ -198,9 +198,10 @@ Partial Public Class frmDraft
             PrintDocument1.DefaultPageSettings = PrintPageSettings
 
             FileGet(TeamNum, Team, theTeam)
-            ' On a blank team the result stays Nothing and StringToPrint keeps its previous text.
+            ' On a blank team the result stays Nothing and StringToPrint is cleared.
             If Trim(Team.TeamName) = "" Then
                 txt1.Text = ""
+                StringToPrint = ""
                 Exit Function
 
             End If
@@ -359,8 +360,7 @@ Partial Public Class frmDraft
     End Sub
     Private Sub mnuPrintRosterGo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPrintRosterGo.Click
         txt = ""
-        Call PrepareRosterText(TeamCurrentRecord)
-        txt1.Text = txt
+        txt1.Text = PrepareRosterText(TeamCurrentRecord)
 
         Try
             PrintDocument1.DefaultPageSettings = PrintPageSettings
