@@ -1024,7 +1024,7 @@ Partial Class frmDraft
         Me.btnV.Margin = New System.Windows.Forms.Padding(0)
         Me.btnV.Name = "btnV"
         Me.btnV.Size = New System.Drawing.Size(22, 22)
-        Me.btnV.TabIndex = 2
+        Me.btnV.TabIndex = 21
         Me.btnV.Tag = "22"
         Me.btnV.Text = "V"
         Me.ToolTip1.SetToolTip(Me.btnV, "V")
