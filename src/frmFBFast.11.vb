@@ -108,7 +108,7 @@ Partial Public Class frmFBFast
             If Touchdown = 2 Then
                 Stats.STFirstDownTouchDown = "2N"
             End If
-            If ToGo < 1 And (PlayType <> "K" Or PlayType <> "U") Then
+            If ToGo < 1 And (PlayType <> "K" And PlayType <> "U") Then
                 Down = 1
                 If OffensiveTeam = lblHome.Text Then
                     ' This gives goal-to-go for the home team. For example, a first down at 93
@@ -292,7 +292,7 @@ Partial Public Class frmFBFast
             If Touchdown = 2 Then
                 Stats.STFirstDownTouchDown = "2N"
             End If
-            If ToGo < 1 And (PlayType.Trim <> "K" Or PlayType.Trim <> "U") Then
+            If ToGo < 1 And (PlayType.Trim <> "K" And PlayType.Trim <> "U") Then
                 Down = 1
                 If OffensiveTeam = lblHome.Text.Trim Then
                     If YardLine > 90 Then
@@ -351,7 +351,7 @@ Partial Public Class frmFBFast
             End If
             ' Possession passes to the home team. ToGo below is set from the home team's
             ' direction.
-            If Down > 4 Then
+            If Down > 4 And PlayType <> "U" Then
                 Turnover = 1
                 TimeUsedHuddle = 0
                 OffensiveTeam = lblHome.Text.Trim
