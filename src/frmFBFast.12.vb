@@ -196,7 +196,6 @@ Partial Public Class frmFBFast
         GlobalBritero.PenltyS = ""
         GlobalBritero.PenaltyYards = 0
         GlobalBritero.ExtraPlayByPlay = ""
-        GlobalBritero.OldPlayByPlay = ""
         WeirdPlayPBP = ""
         GlobalBritero.OffensePoints = 0
         GlobalBritero.DefensePoints = 0
