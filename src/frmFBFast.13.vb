@@ -27,7 +27,7 @@ Partial Public Class frmFBFast
 			mPenaltyFront = GlobalBritero.PenltyS
 			GlobalBritero.PenltyS = ""
 		End If
-		If PenaltyNumber = "18" And lblSpeedSetting.Text = "HurryUp" Then PenaltyNumber = "15"
+		If PenaltyNumber = "18" And lblSpeedSetting.Text = "HurryUp." Then PenaltyNumber = "15"
 		' Snapshot taken before any case zeroes or caps YardageGained. The refuse text and the
 		' refuse down are built from this value.
 		GlobalBritero.YardageGainedWithoutPenalty = GlobalBritero.YardageGained
@@ -137,7 +137,7 @@ Partial Public Class frmFBFast
 							GlobalBritero.PenaltyYards = GlobalBritero.YardageGained
 						End If
 					Case Else
-						GlobalBritero.PenaltyYards = -Val(xmlStats.SelectSingleNode("/STATSDATA/GAMEOPTIONS/PENALTY/DPASSINTERFERENCE").InnerText.Trim)
+						GlobalBritero.PenaltyYards = Val(xmlStats.SelectSingleNode("/STATSDATA/GAMEOPTIONS/PENALTY/DPASSINTERFERENCE").InnerText.Trim)
 				End Select
 				
 				GlobalBritero.PenltyS = "Defensive pass interference "
@@ -616,7 +616,7 @@ Partial Public Class frmFBFast
 						Case 0
 						Case Else
 							Select Case PenaltySpot
-								Case Is < (GlobalBritero.PenaltyYards * 2)
+								Case Is < (Math.Abs(GlobalBritero.PenaltyYards) * 2)
 									If GlobalBritero.PenltyOn = PenltyOnO Then
 										GlobalBritero.PenaltyYards = CType(-Int((50 - Math.Abs(50 - (GlobalBritero.YardLine + PenaltyQuadrant))) / 2), Short)
 										GlobalBritero.PenltyS = GlobalBritero.PenltyS & ", half the distance to the goal "
