@@ -365,6 +365,7 @@ Partial Public Class frmFBFast
                 GlobalBritero.PlayByPlay = GlobalBritero.PlayByPlay & " Sacked by " & DefNameS & "! "
                 StatsBritero.Stats.STSackResult = GlobalBritero.YardageGained.ToString
                 GlobalBritero.PassYards = 0
+                SeedNumber = 1
             Case "48"
                 Select Case GlobalBritero.PlayType.Trim
                     Case "S"
@@ -377,6 +378,7 @@ Partial Public Class frmFBFast
                 GlobalBritero.PlayByPlay = GlobalBritero.PlayByPlay & " Sacked by " & DefNameS & "! "
                 StatsBritero.Stats.STSackResult = GlobalBritero.YardageGained.ToString
                 GlobalBritero.PassYards = 0
+                SeedNumber = 1
                 ' The ball carrier is set to the passer before Fumble runs, and the fumble rating
                 ' is read from the passer's stats.
                 GlobalBritero.BC = GlobalBritero.OffenseName(CShort(0))
@@ -393,6 +395,7 @@ Partial Public Class frmFBFast
                 GlobalBritero.PlayByPlay = GlobalBritero.PlayByPlay & " " & GlobalBritero.OffenseName(CShort(0)) & " is brought down behind the line by " & lblDefenseMatch.Text & "!  "
                 StatsBritero.Stats.STSackResult = GlobalBritero.YardageGained.ToString
                 GlobalBritero.PassYards = 0
+                SeedNumber = 1
                 Injury()
             Case "51"
                 GlobalBritero.YardageGained = 50 + PenFive
@@ -623,7 +626,7 @@ Partial Public Class frmFBFast
                     GlobalBritero.PassYards = GlobalBritero.YardageGained - GlobalBritero.PenaltyYards
             End Select
         Else
-            ' SeedNumber is only set to 1 by the fumble and interception codes. Those codes
+            ' SeedNumber is only set to 1 by the sack, fumble and interception codes. Those codes
             ' already set PassYards, so this block leaves PassYards alone for them.
             If SeedNumber <> 1 Then
                 If GlobalBritero.OffensiveTeam = lblHome.Text.Trim Then
