@@ -91,6 +91,7 @@ Partial Public Class frmFBFast
                 ' And binds tighter than Or, so each kick type is tested with its own D6
                 ' condition.
                 If Result = "70" Or PlayBritero.PlayCurrentRecord = 302 And GlobalBritero.D6 = 12 Or PlayBritero.PlayCurrentRecord = 303 And GlobalBritero.D6 > 10 Then
+KickedOutOfBounds:
                     GlobalBritero.PlayByPlay = "Ball is kicked out of bounds. "
                     GlobalBritero.PenaltyYards = Val(xmlStats.SelectSingleNode("/STATSDATA/GAMEOPTIONS/PENALTY/KKOB").InnerText.Trim)
                     GlobalBritero.PlayByPlay = GlobalBritero.PlayByPlay & GlobalBritero.PenaltyYards.ToString & " yard penalty from spot of kick."
@@ -209,6 +210,7 @@ Partial Public Class frmFBFast
                 End Select
 
             Case 302 'INSIDE
+                If GlobalBritero.D6 = 12 Then GoTo KickedOutOfBounds
                 ' The inside kick travels 10 to 29 yards and ignores wind.
                 Select Case GlobalBritero.D20
                     Case 18
@@ -218,6 +220,7 @@ Partial Public Class frmFBFast
                 End Select
 
             Case 303 'OUTSIDE
+                If GlobalBritero.D6 > 10 Then GoTo KickedOutOfBounds
                 Select Case GlobalBritero.D20
                     Case 1, 2, 8, 9, 10, 11
                         I = 40 + OnsideDistance
@@ -427,7 +430,7 @@ Partial Public Class frmFBFast
                     GlobalBritero.BC = Trim(GlobalBritero.OffenseName(GlobalBritero.Carrier))
                     XStr = "S"
                     LineOK = xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & GlobalBritero.OffenseNumber(GlobalBritero.Carrier) & "]/KRLONG").InnerText.Trim
-                    LineOrderBC = xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & GlobalBritero.OffenseNumber(GlobalBritero.Carrier) & "]/LONGFREQ").InnerText.Trim
+                    LineOrderBC = xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & GlobalBritero.OffenseNumber(GlobalBritero.Carrier) & "]/KRLONGFREQ").InnerText.Trim
                     Me.lblOStar.Visible = True
                     Me.lblDStar.Visible = False
                     GlobalBritero.KOReturner = GlobalBritero.OffenseNumber(GlobalBritero.Carrier)
