@@ -188,6 +188,7 @@ Partial Public Class frmFBFast
                     GlobalBritero.PlayByPlay = GlobalBritero.PlayByPlay & " Off the side of his foot.  A punt of " & Str(20 + Variance) & ".  "
                 End If
                 GlobalBritero.YardageGained = 20 + Variance + xPTZ
+                GlobalBritero.PTReturnResult = "nr"
                 If GlobalBritero.OffensiveTeam = lblHome.Text.Trim Then
                     GlobalBritero.OffensiveTeam = lblVisitor.Text.Trim
                     If GlobalBritero.YardLine + 20 + Variance >= 100 Then
@@ -210,7 +211,6 @@ Partial Public Class frmFBFast
                         GlobalBritero.YardLine = GlobalBritero.YardLine - GlobalBritero.YardageGained
                     End If
                 End If
-                GlobalBritero.PTReturnResult = "nr"
                 PT = 1
             Case "32", "42", "52" 'high punt'
                 If GlobalBritero.ResultNumber = "32" Then 'punt of 30 yards plus variance
