@@ -200,6 +200,7 @@ Partial Public Class frmFBFast
                             If OffensiveTeam = lblVisitor.Text Then
                                 If YardLine < 20 Then YardLine = 20
                             Else
+                                YardLine = CShort(100 - KickSpot)
                                 If YardLine > 80 Then YardLine = 80
                             End If
                         Case Is < 8 'Kick rolls around.
@@ -376,7 +377,7 @@ Partial Public Class frmFBFast
                     PlayByPlay &= vbCrLf & "The kick is up and..." & vbCrLf & "through!  "
                     StatsBritero.Stats.STFGResult = "XG"
                 Else 'FG
-                    PlayByPlay &= vbCrLf & "The kick is up and..." & vbCrLf & "no good!  "
+                    PlayByPlay &= vbCrLf & "The kick is up and..." & vbCrLf & "through!  "
                     StatsBritero.Stats.STFGResult = "FG"
                 End If
 
