@@ -72,10 +72,10 @@ Partial Public Class frmFBFast
 
                 If OffensiveTeam = lblHome.text.Trim Then
                     Sector = 1
-                    If PlayerStatus(Sector) = "N" Then DefenseNumber(Loopc) = Sector
+                    If PlayerStatus(Sector) = "N" Then DefenseNumber(Loopc) = Sector : PlayerStatus(Sector) = "U"
                 Else
                     Sector = 101
-                    If PlayerStatus(Sector) = "N" Then DefenseNumber(Loopc) = Sector
+                    If PlayerStatus(Sector) = "N" Then DefenseNumber(Loopc) = Sector : PlayerStatus(Sector) = "U"
                 End If
             End If
         Next Loopc
