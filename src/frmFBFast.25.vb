@@ -186,9 +186,9 @@ Partial Public Class frmFBFast
 
         If Wind1 <> 0 Then
             GlobalBritero.PlayerStatus(Wind1) = "U"
-            ' Which array is filled depends on whether this team is on offense now, not on the
-            ' position that was lost.
-            If GlobalBritero.OffensiveTeam = xString Then
+            ' Which array is filled depends on whether this team is on offense now and on
+            ' OFormation 14 swapping the arrays, not on the position that was lost.
+            If (GlobalBritero.OffensiveTeam = xString) = (GlobalBritero.OFormation <> 14) Then
                 GlobalBritero.OffenseNumber(y) = Wind1
                 GlobalBritero.OffenseName(y) = xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & Wind1 & "]/LAST_NAME").InnerText.Trim
             Else
@@ -315,11 +315,11 @@ Partial Public Class frmFBFast
         If Wind1 = 0 Then
             If xString2 = "O" Then
                 If xString = GlobalBritero.OffensiveTeam Then
-                    ' This scan covers all numbers from 1 to 200, so both teams' blocks. It takes
-                    ' the first available player with an offensive POS1 and runs only when
+                    ' This scan covers only this team's block of 100 numbers and skips player x. It
+                    ' takes the first available player with an offensive POS1 and runs only when
                     ' xString2 is "O".
-                    For xsave = 1 To 200
-                        If GlobalBritero.PlayerStatus(xsave) = "N" Then
+                    For xsave = (xTeam - 1) * 100 + 1 To (xTeam - 1) * 100 + 100
+                        If GlobalBritero.PlayerStatus(xsave) = "N" And xsave <> x Then
                             Select Case xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & xsave & "]/POS1").InnerText.Trim
                                 Case "WR", "T", "G", "C", "QB", "TE", "RB", "K", "P"
                                     GlobalBritero.OffenseNumber(y) = xsave
@@ -330,9 +330,10 @@ Partial Public Class frmFBFast
                         End If
                     Next xsave
                 ElseIf xString <> GlobalBritero.OffensiveTeam Then
-                    ' Same scan for a team not on offense, which accepts only defensive positions.
-                    For xsave = 1 To 200
-                        If GlobalBritero.PlayerStatus(xsave) = "N" Then
+                    ' Same scan of this team's block for a team not on offense, which accepts only
+                    ' defensive positions.
+                    For xsave = (xTeam - 1) * 100 + 1 To (xTeam - 1) * 100 + 100
+                        If GlobalBritero.PlayerStatus(xsave) = "N" And xsave <> x Then
                             Select Case xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & xsave & "]/POS1").InnerText.Trim
                                 Case "S", "CB", "DB", "DE", "DL", "DT", "LB"
                                     GlobalBritero.DefenseNumber(y) = xsave
