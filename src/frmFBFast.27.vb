@@ -67,27 +67,27 @@ Partial Public Class frmFBFast
             MakePlayerDir.CreateSubdirectory("Games")
         End If
 
-        ' File.CreateText overwrites any existing file with this name.
-        StatsFileWrite = File.CreateText(StatsFile)
+        ' The writer overwrites any existing file with this name.
+        StatsFileWrite = New StreamWriter(StatsFile, False, System.Text.Encoding.GetEncoding("ISO-8859-1"))
         StatsFileWrite.WriteLine("<?xml version='1.0' encoding='ISO-8859-1'?>")
         StatsFileWrite.WriteLine("<!-- Blue Harbor Labs Pro Football XML Game Stats File-->")
         StatsFileWrite.WriteLine("<STATSDATA>")
         ' FILEID holds the full path, not just the file name.
         StatsFileWrite.WriteLine(" <FILEID>" & StatsFile.Trim & "</FILEID>")
-        StatsFileWrite.WriteLine(" <FILEPATH>" & FilePath.Trim & "</FILEPATH>")
+        StatsFileWrite.WriteLine(" <FILEPATH>" & System.Security.SecurityElement.Escape(FilePath.Trim) & "</FILEPATH>")
         StatsFileWrite.WriteLine(" <VERSION>" & Application.ProductVersion & "</VERSION>")
         StatsFileWrite.WriteLine(" <TYPEOFGAME>" & TypeOfGame & "</TYPEOFGAME>")
         StatsFileWrite.WriteLine(" <PLAYERFILE>" & PlayerFile.Trim & "</PLAYERFILE>")
         StatsFileWrite.WriteLine(" <LEAGUENUMBER>" & LeagueCurrentRecord.ToString & "</LEAGUENUMBER>")
-        StatsFileWrite.WriteLine(" <LEAGUENAME>" & League.LeagueName.Trim & "</LEAGUENAME>")
+        StatsFileWrite.WriteLine(" <LEAGUENAME>" & System.Security.SecurityElement.Escape(League.LeagueName.Trim) & "</LEAGUENAME>")
 
         FileGet(TeamNum, Team, VisitTeam)
-        StatsFileWrite.WriteLine(" <VISITTEAMS>" & Team.TeamName.Trim & "</VISITTEAMS>")
+        StatsFileWrite.WriteLine(" <VISITTEAMS>" & System.Security.SecurityElement.Escape(Team.TeamName.Trim) & "</VISITTEAMS>")
         StatsFileWrite.WriteLine(" <VISITTEAM>" & VisitTeam.ToString & "</VISITTEAM>")
         StatsFileWrite.WriteLine(" <VISITINITIALS>" & Team.TeamInitials.Trim & "</VISITINITIALS>")
 
         FileGet(TeamNum, Team, HomeTeam)
-        StatsFileWrite.WriteLine(" <HOMETEAMS>" & Team.TeamName.Trim & "</HOMETEAMS>")
+        StatsFileWrite.WriteLine(" <HOMETEAMS>" & System.Security.SecurityElement.Escape(Team.TeamName.Trim) & "</HOMETEAMS>")
         StatsFileWrite.WriteLine(" <HOMETEAM>" & HomeTeam.ToString & "</HOMETEAM>")
         StatsFileWrite.WriteLine(" <HOMEINITIALS>" & Team.TeamInitials.Trim & "</HOMEINITIALS>")
 
@@ -433,7 +433,7 @@ Partial Public Class frmFBFast
             TextBox3.BackColor = ColorTranslator.FromWin32(Team.NewKolor)
             TextBox3.ForeColor = ColorTranslator.FromWin32(Team.NewKolor2)
             StatsFileWrite.WriteLine("  <TEAMDATA>")
-            StatsFileWrite.WriteLine("   " & Trimmer(Team.TeamName.Trim, "<TEAMNAME>", "</TEAMNAME>"))
+            StatsFileWrite.WriteLine("   " & Trimmer(System.Security.SecurityElement.Escape(Team.TeamName.Trim), "<TEAMNAME>", "</TEAMNAME>"))
             StatsFileWrite.WriteLine("   " & Trimmer(Team.TeamInitials.Trim, "<TEAMINITIALS>", "</TEAMINITIALS>"))
             StatsFileWrite.WriteLine("   " & Trimmer(Team.Helmet.Trim, "<HELMET>", "</HELMET>"))
 
@@ -570,8 +570,8 @@ Partial Public Class frmFBFast
                 FileGet(PlayerNum, Player, PlayerList(Counter1))
                 StatsFileWrite.WriteLine("     <PLAYER NUM='" & Counter1.ToString & "'>")
                 StatsFileWrite.WriteLine("       <NUMBR>" & PlayerList(Counter1).ToString & "</NUMBR>")
-                StatsFileWrite.WriteLine("       <FIRST_NAME>" & Player.FirstName.Trim & "</FIRST_NAME>")
-                StatsFileWrite.WriteLine("       <LAST_NAME>" & Player.LastName.Trim & "</LAST_NAME>")
+                StatsFileWrite.WriteLine("       <FIRST_NAME>" & System.Security.SecurityElement.Escape(Player.FirstName.Trim) & "</FIRST_NAME>")
+                StatsFileWrite.WriteLine("       <LAST_NAME>" & System.Security.SecurityElement.Escape(Player.LastName.Trim) & "</LAST_NAME>")
                 StatsFileWrite.WriteLine("       <POS1>" & Player.Position1 & "</POS1>")
                 ' A first character of code 0 or 32 marks the field as blank, and a single space
                 ' is written instead. Asc throws on an empty string, so these fields must hold at
@@ -668,7 +668,7 @@ Partial Public Class frmFBFast
                 StatsFileWrite.WriteLine("       <MUDDER>" & Player.Mudder & "</MUDDER>")
                 StatsFileWrite.WriteLine("       <PROTEAM>" & Player.NFLTeam.Trim & "</PROTEAM>")
                 If (Asc(Mid(Player.Nickname, 1, 1)) <> 0) And (Asc(Mid(Player.Nickname, 1, 1)) <> 32) Then
-                    StatsFileWrite.WriteLine("       <NICKNAME>" & Player.Nickname.Trim & "</NICKNAME>")
+                    StatsFileWrite.WriteLine("       <NICKNAME>" & System.Security.SecurityElement.Escape(Player.Nickname.Trim) & "</NICKNAME>")
                 Else
                     StatsFileWrite.WriteLine("       <NICKNAME> </NICKNAME>")
                 End If
