@@ -148,10 +148,10 @@ StartHere:
                             rdoNo.Visible = False
                         Case Else
                             grpYesNo.Text = "Do you accept the penalty?"
-                            If Touchdown <> 0 Or Touchdown <> 10 Or YardageGained > ToGo Or YardageGained > PenaltyYards * 2 Then
+                            If (Touchdown <> 0 And Touchdown <> 10) Or YardageGained > ToGo Or YardageGained > PenaltyYards * 2 Then
                                 rdoNo.Checked = True
                             Else
-                                rdoYes.Checked = False
+                                rdoYes.Checked = True
                             End If
                     End Select
                     ' The group is disabled, so the user cannot change the preset choice; it is
