@@ -63,7 +63,7 @@ Partial Public Class frmFBFast
 
                     ' Must stay after the stats and play-by-play lines, which read Returner as a
                     ' defense index; from here on it holds a player number.
-                    GlobalBritero.Returner = GlobalBritero.DefenseNumber(GlobalBritero.DefPlayer)
+                    GlobalBritero.Returner = GlobalBritero.DefenseNumber(GlobalBritero.Returner)
                 Else
                     GlobalBritero.YardageGained = 0
                     GlobalBritero.ResultNumber = "46"
