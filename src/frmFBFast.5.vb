@@ -906,11 +906,11 @@ Partial Public Class frmFBFast
                 Next X
                 If PlayTotal > 0 Then
                     SortCount = 0
-                    SortRan = CShort(Int((Rnd(1) * PlayTotal * 2) + 1))
+                    SortRan = CShort(Int((Rnd(1) * PlayTotal) + 1))
                     If Int((Rnd(1) * 100) + 1) <= CDbl(VB.Val(xmlHCoach.SelectSingleNode("/COACHDATA/USECHALKBOARD").InnerText.Trim)) Then '/COACHDATA/USECHALKBOARD
                         For X = 1 To PlayCount
                             SortCount = SortCount + SortArr(X)
-                            If SortRan <= SortArr(X) + SortCount Then
+                            If SortRan <= SortCount And SortArr(X) > 0 Then
                                 lblDefAction.Text = xmlHCoach.SelectSingleNode("/COACHDATA/CHALKBOARD[" & X & "]/PLAYNAME").InnerText.Trim '/COACHDATA/CHALKBOARD[1]/PLAYNAME
                                 For S = 1 To 11
                                     GlobalBritero.DZone(S - 1) = CShort(xmlHCoach.SelectSingleNode("/COACHDATA/CHALKBOARD[" & X & "]/DEFBEG[" & S & "]").InnerText.Trim) '/COACHDATA/CHALKBOARD[1]/DEFBEG[1]
