@@ -193,11 +193,11 @@ Partial Public Class frmFBFast
 
                             Select Case pos.Trim
                                 Case "off"
-                                    If PlayerPos1(Q) = "RB" Or PlayerPos1(Q) = "WR" Or PlayerPos1(Q) = "TE" Or Player.Position1 = "QB" Then FindPlayer = Q
+                                    If PlayerPos1(Q) = "RB" Or PlayerPos1(Q) = "WR" Or PlayerPos1(Q) = "TE" Or PlayerPos1(Q) = "QB" Then FindPlayer = Q
                                     If FindPlayer = 0 And (PlayerPos2(Q) = "RB" Or PlayerPos2(Q) = "WR" Or PlayerPos2(Q) = "TE" Or PlayerPos2(Q) = "QB") Then FindPlayer = Q
                                     If FindPlayer = 0 And (PlayerPos3(Q) = "RB" Or PlayerPos3(Q) = "WR" Or PlayerPos3(Q) = "TE" Or PlayerPos3(Q) = "QB") Then FindPlayer = Q
                                 Case "T", "G", "C"
-                                    If PlayerPos1(Q) = "T" Or Player.Position1 = "G" Or Player.Position1 = "C" Then FindPlayer = Q
+                                    If PlayerPos1(Q) = "T" Or PlayerPos1(Q) = "G" Or PlayerPos1(Q) = "C" Then FindPlayer = Q
                                     If FindPlayer = 0 And (PlayerPos2(Q) = "T" Or PlayerPos2(Q) = "G" Or PlayerPos2(Q) = "C") Then FindPlayer = Q
                                     If FindPlayer = 0 And (PlayerPos3(Q) = "T" Or PlayerPos3(Q) = "G" Or PlayerPos3(Q) = "C") Then FindPlayer = Q
                                 Case "RB"
@@ -215,9 +215,9 @@ Partial Public Class frmFBFast
                                 Case "LB"
                                     If PlayerPos1(Q) = "LB" Or PlayerPos2(Q) = "LB" Or PlayerPos3(Q) = "LB" Then FindPlayer = Q
                                 Case "CB"
-                                    If PlayerPos1(Q) = "CB" Or Player.Position1 = "DB" Or PlayerPos2(Q) = "CB" Or PlayerPos3(Q) = "CB" Then FindPlayer = Q
+                                    If PlayerPos1(Q) = "CB" Or PlayerPos1(Q) = "DB" Or PlayerPos2(Q) = "CB" Or PlayerPos3(Q) = "CB" Then FindPlayer = Q
                                 Case "S"
-                                    If PlayerPos1(Q) = "S" Or Player.Position1 = "DB" Or Player.Position2 = "S" Or PlayerPos3(Q) = "S" Then FindPlayer = Q
+                                    If PlayerPos1(Q) = "S" Or PlayerPos1(Q) = "DB" Or PlayerPos2(Q) = "S" Or PlayerPos3(Q) = "S" Then FindPlayer = Q
                             End Select
                         End If
                         ' The search stops at the first ID match, even when its position test
