@@ -72,6 +72,7 @@ Partial Public Class frmFBFast
         For I = 1 To 5
             DefRating = CType(DefRating + (DefBreaking(I, 0) * DefBreaking(I, 1)), Short)
         Next
+        Return DefRating
 
     End Function
 End Class
