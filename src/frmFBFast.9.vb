@@ -377,7 +377,7 @@ Partial Public Class frmFBFast
                         If LookZone = 5 And (DSpecial(5) = 34 Or DSpecial(5) = 35 Or DSpecial(5) = 44) Then
                             DefensePoints = 0
                         Else
-                            DefensePoints = xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & DefenseNumber(DefPlayer) & "]/RatB").InnerText.Trim
+                            DefensePoints = xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & DefenseNumber(If(DefPlayer >= 20, LookZone, DefPlayer)) & "]/RatB").InnerText.Trim
                         End If
                 End Select
                 If DefPlayer <= 10 Then
@@ -446,14 +446,14 @@ Partial Public Class frmFBFast
                     Case Else
                         Select Case DefCover
                             Case 0, 3
-                                DefensePoints = DefensePoints + xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & DefenseNumber(DefPlayer) & "]/RatD").InnerText.Trim
+                                DefensePoints = xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & DefenseNumber(DefPlayer) & "]/RatD").InnerText.Trim
                             Case 1
-                                DefensePoints = DefensePoints + xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & DefenseNumber(DefPlayer) & "]/RatE").InnerText.Trim
+                                DefensePoints = xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & DefenseNumber(DefPlayer) & "]/RatE").InnerText.Trim
                             Case 2
                                 If LookZone = 7 Or LookZone = 8 Then
-                                    DefensePoints = DefensePoints + xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & DefenseNumber(DefPlayer) & "]/RatE").InnerText.Trim
+                                    DefensePoints = xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & DefenseNumber(DefPlayer) & "]/RatE").InnerText.Trim
                                 Else
-                                    DefensePoints = DefensePoints + xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & DefenseNumber(DefPlayer) & "]/RatD").InnerText.Trim
+                                    DefensePoints = xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & DefenseNumber(DefPlayer) & "]/RatD").InnerText.Trim
                                 End If
                         End Select
                 End Select
