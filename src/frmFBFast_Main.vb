@@ -72,7 +72,7 @@ Partial Public Class frmFBFast
 			If Accepted Then
 				X = True
 			Else
-				If Not PenaltyNumber = "15" Or Not PenaltyNumber = "18" Then
+				If Not PenaltyNumber = "15" And Not PenaltyNumber = "18" Then
 					lblResult.Text = GlobalBritero.PlayByPlay
 					GlobalBritero.OldPlayByPlay = GlobalBritero.PlayByPlay
 					lblResult.Visible = True
