@@ -177,7 +177,7 @@ Partial Public Class frmGameOptions
         numODelay.Value = CDec(Val(GameOption.ODelay))
         If GameOption.ODelayLOD.Trim() = "Y" Then chkODelay.Checked = True
         numOFalseStart.Value = CDec(Val(GameOption.OFalseStart))
-        If GameOption.OFalseStart.Trim() = "Y" Then chkOFalseStart.Checked = True
+        If GameOption.OFalseStartLOD.Trim() = "Y" Then chkOFalseStart.Checked = True
         numOGrounding.Value = CDec(Val(GameOption.OGrounding))
         If GameOption.OGroundingLOD.Trim() = "Y" Then chkOGrounding.Checked = True
         numDHolding.Value = CDec(Val(GameOption.DHolding))

@@ -100,7 +100,11 @@ Public Class GameTests
                                                                o.lstTeams.SetItemChecked(2, True)
                                                                o.TabControl1.SelectedTab = o.TabPage5
                                                                o.btnTransfer.PerformClick()
+                                                               o.chkOFalseStart.Checked = True
+                                                               o.btnSave.PerformClick()
                                                            End Sub)
+        ' The false start's loss of down, saved as its own flag, is shown again.
+        WhileShown(Of frmGameOptions)(Main.mnuGameOptions, Sub(o) Assert.True(o.chkOFalseStart.Checked))
         Main.Close()
         Assert.Equal("You must set the time options before continuing.  Click on the 'Time Options' tab to continue.", MessageTexts.Single())
         Dim Bears As GameOptionInfo = ReadRecord(Of GameOptionInfo)(GameOptionFile, 1)
