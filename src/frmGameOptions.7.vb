@@ -97,10 +97,9 @@ Partial Public Class frmGameOptions
                                     Exit Do 'just use the name of the original DIDNT GET MESSED WITH YET file
                                 End Try
                             Loop
-                            ' The month is offset from the schedule date: September gives 1 and
-                            ' December gives 4. Months before September give zero or less, and the
-                            ' MONTH Select writes those as SEPTEMBER.
-                            GameOption.Month = SchedNew.ThisDate.Month - 8
+                            ' The month is taken from the schedule date: January gives 1 and
+                            ' December gives 12, matching the MONTH Select below.
+                            GameOption.Month = SchedNew.ThisDate.Month
 
                             ' The slot is marked played and the record written back before the
                             ' game file exists, so the same game is not picked twice. If writing
