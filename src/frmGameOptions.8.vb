@@ -92,6 +92,7 @@ Partial Public Class frmGameOptions
             ' Player clicks OK BEFORE selecting game options to save - used in case user cancels
             ' while in the process of selecting game options and decides to PLAY instead.
             Close()
+            Exit Sub
         End If
         ' Get the users IP address if playing on the Internet
         If (TypeOfGame = "INTERNETNEW" Or TypeOfGame = "INTERNETRESUME") Then
@@ -153,18 +154,24 @@ Partial Public Class frmGameOptions
             End If
             ' load the coach file after verifying that it is the
             ' correct coach file for this team.
-            xmlVCoach.Load(VCoachFile)
-            ' The names are trimmed, but the comparison is still case-sensitive.
-            If VisitTeamName.Trim <> xmlVCoach.SelectSingleNode("/COACHDATA/TEAMNAME").InnerText.Trim Then
-                ' The coach is for the wrong team.
-                ' Don't worry about case mis-match here, just pure spelling difference.
-                ' It is possible that one designed a different system that works for both teams.
-                MsgBox("This coach was not designed specifically for " & VisitTeamName & ".")
-                VCoachFile = "HUMAN"
-                rdoVCoachHuman.Checked = True
-                Exit Sub
+            Try
+                xmlVCoach.Load(VCoachFile)
+                ' The names are trimmed, but the comparison is still case-sensitive.
+                If VisitTeamName.Trim <> xmlVCoach.SelectSingleNode("/COACHDATA/TEAMNAME").InnerText.Trim Then
+                    ' The coach is for the wrong team.
+                    ' Don't worry about case mis-match here, just pure spelling difference.
+                    ' It is possible that one designed a different system that works for both teams.
+                    MsgBox("This coach was not designed specifically for " & VisitTeamName & ".")
+                    VCoachFile = "HUMAN"
+                    rdoVCoachHuman.Checked = True
+                    Exit Sub
 
-            End If
+                End If
+            Catch ex As Exception
+                MsgBox("Unable to open " & VCoachFile)
+                rdoVCoachExport.Checked = False
+                VCoachFile = "*.XCO"
+            End Try
             ' My return incovation routine.
             If VCoachFile = "*.XCO" Then Exit Sub
             txtVCoach.Text = VCoachFile
@@ -219,10 +226,11 @@ Partial Public Class frmGameOptions
         End If
     End Sub
     ''' <summary>
-    ''' CheckedChanged fires when this button is cleared as well as when it is checked, and this
-    ''' handler does not test Checked.
+    ''' CheckedChanged fires when this button is cleared as well as when it is checked, so this
+    ''' handler returns early unless the button is checked.
     ''' </summary>
     Private Sub rdoVCoachPre_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoVCoachPre.CheckedChanged
+        If Not rdoVCoachPre.Checked Then Exit Sub
         ' Read visiting coaches file.
         FileGet(TeamBritero.TeamNum, TeamBritero.Team, GlobalBritero.VisitTeam)
         ' The coach file name comes from the visiting team's record. It is trimmed before being
@@ -243,6 +251,7 @@ Partial Public Class frmGameOptions
 
     End Sub
     Private Sub rdoHCoachPre_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rdoHCoachPre.CheckedChanged
+        If Not rdoHCoachPre.Checked Then Exit Sub
         FileGet(TeamBritero.TeamNum, TeamBritero.Team, GlobalBritero.HomeTeam)
         HCoachFile = FilePath & "Coaches\" & TeamBritero.Team.Coach.Trim
         Try
@@ -510,7 +519,10 @@ Partial Public Class frmGameOptions
             ' Load the field picture user selected
             Try
                 ' Image.FromFile keeps the file open for as long as the image is in use.
-                picField.Image = Image.FromFile(OpenFileDialog1.FileName)
+                Dim newImage As Image = Image.FromFile(OpenFileDialog1.FileName)
+                Dim oldImage As Image = picField.Image
+                picField.Image = newImage
+                If oldImage IsNot Nothing Then oldImage.Dispose()
                 ' The Tag keeps only the part of the path after the Bitmaps\Gifs folder. For
                 ' example, with a startup path of C:\FB the prefix is 19 characters, so
                 ' C:\FB\Bitmaps\Gifs\Grass.png gives Grass.png. The cut is made by length alone,
