@@ -55,6 +55,7 @@ Partial Public Class frmNameImporter
                 Exit Sub
             End Try
 
+            Try
             LastName = ""
             FirstName = ""
             Position = ""
@@ -151,19 +152,21 @@ Partial Public Class frmNameImporter
                 End If
 
                 If chkInjury.Checked = True Then
-                    x = InjuryRating(Stats(8))
+                    x = InjuryRating(CShort(Val(Stats(8))))
                     List9.Items.Add(x)
                 End If
 
 
                 ' The columns are fixed-width: uniform 4, last name 16, first name 16, each
-                ' position 5 and team 5. A longer value gives Space a negative count. Fields whose
+                ' position 5 and team 5. A longer value gets no padding. Fields whose
                 ' box is unchecked stay "" because they are set only once, before the loop.
-                List1.Items.Add(Uni & Space(4 - Len(Uni)) & LastName & Space(16 - Len(LastName)) & FirstName & Space(16 - Len(FirstName)) & Position & Space(5 - Len(Position)) & Pos2 & Space(5 - Len(Pos2)) & NFLText & Space(5 - Len(NFLText)) & Str(Val(txtSeason.Text) - Val(BirthYear)) & Space(8 - Len(BirthYear)) & x)
+                List1.Items.Add(Uni & Space(Math.Max(0, 4 - Len(Uni))) & LastName & Space(Math.Max(0, 16 - Len(LastName))) & FirstName & Space(Math.Max(0, 16 - Len(FirstName))) & Position & Space(Math.Max(0, 5 - Len(Position))) & Pos2 & Space(Math.Max(0, 5 - Len(Pos2))) & NFLText & Space(Math.Max(0, 5 - Len(NFLText))) & Str(Val(txtSeason.Text) - Val(BirthYear)) & Space(8 - Len(BirthYear)) & x)
 
             Loop
 
-            FileClose(SSNum)
+            Finally
+                FileClose(SSNum)
+            End Try
         End If
 
     End Sub
@@ -284,9 +287,10 @@ Partial Public Class frmNameImporter
                 MsgBox("File is corrupt on line " & Records.ToString & ".")
             End Try
 
-            ' Any mapped column with a stat number from 129 to 173 sets TeamStatsFound. Nothing
-            ' here sets it back to False.
-            For x = 1 To 300
+            ' Any mapped column with a stat number from 129 to 173 sets TeamStatsFound. It is
+            ' cleared first for each file.
+            TeamStatsFound = False
+            For x = 1 To StatsCount
                 If StatsNumber(x) >= 129 And StatsNumber(x) <= 173 Then
                     TeamStatsFound = True
                     Exit For
