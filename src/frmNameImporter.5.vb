@@ -57,6 +57,7 @@ Partial Public Class frmNameImporter
         Dim statusc As String
         Dim ra As Integer
         Dim dstr As String
+        Try
         While Not EOF(SSNum)
             ' DoEvents lets the form handle events, including clicks on its own controls, while
             ' the import runs.
@@ -107,7 +108,7 @@ Partial Public Class frmNameImporter
                         ' "0" in the team column means there is no team in the CSV, so the stored
                         ' team is kept.
                         If UCase(Player.NFLTeam.Trim) <> UCase(TempString(3)) And TempString(3) <> "0" Then
-                            If StatsFound(4) > Player.GeneralStats(1) Then Player.NFLTeam = Capitalize(TempString(3), 2)
+                            If Val(TempString(4)) > Player.GeneralStats(1) Then Player.NFLTeam = Capitalize(TempString(3), 2)
                             If StatsFound(4) Then Player.GeneralStats(1) = Val(TempString(4))
                             If StatsFound(5) Then Player.GeneralStats(2) = Val(TempString(5))
                             ' Injury is recomputed only when the games figure is positive. Zero
@@ -869,7 +870,7 @@ Label168:
                     Player.PuntStats(6) = Val(TempString(55))
                     Player.PuntStats(7) = Val(TempString(56))
                     Player.PuntStats(8) = Val(TempString(57))
-                    If Player.PuntStats(8) = 0 Then Player.PuntStats(8) = Val(TempString(50)) * Val(TempString(58))
+                    If Player.PuntStats(2) = 0 Then Player.PuntStats(2) = Val(TempString(50)) * Val(TempString(58))
                     Player.KickStats(1) = Val(TempString(60))
                     Player.KickStats(2) = Val(TempString(61))
                     Player.KickStats(3) = Val(TempString(62))
@@ -928,8 +929,10 @@ Label168:
                 End If
             End If
         End While
-        ' Only the CSV file is closed here. The player file stays open under PlayerNum.
-        FileClose(SSNum)
+        Finally
+            ' Only the CSV file is closed here. The player file stays open under PlayerNum.
+            FileClose(SSNum)
+        End Try
         Clipboard.SetText(h)
         ' The count is the total number of records in the file, not the number updated.
         MsgBox("Completed putting " & PlayerLastRecord & " records")
