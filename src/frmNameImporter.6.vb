@@ -30,9 +30,9 @@ Partial Public Class frmNameImporter
         ' visited.
         For i = 1 To Records
             For J = 1 To i
-                ' Compares before upper-casing, so "ann" and "Ann" stay distinct; blank names are
+                ' Compares upper-cased, so "ann" and "Ann" count as the same name; blank names are
                 ' never counted.
-                If TempNames(i) = TempNames(J) And i <> J And TempNames(i).Trim <> "" Then
+                If UCase(TempNames(i)) = UCase(TempNames(J)) And i <> J And TempNames(i).Trim <> "" Then
                     Counter(i) += 1
                 End If
             Next J
