@@ -132,7 +132,7 @@ CONTINUE_INPUT: PlatString2 = Player.Uniform.Trim & " " & Player.FirstName.Trim 
                         ' Completion percentage is completions over attempts times 100. For
                         ' example, 150 of 250 gives "60.0".
                         PlatString2 = PlatString2 & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString & " Att-" & _
-                        Player.PassStats(1).ToString & " Pct-" & Format((Player.PassStats(2) / Player.PassStats(1)) * 100, "00.0") & _
+                        Player.PassStats(1).ToString & " Pct-" & Format(If(Player.PassStats(1) = 0, 0.0, Player.PassStats(2) / Player.PassStats(1) * 100), "00.0") & _
                         "% Yds-" & Player.PassStats(3).ToString & " TDs-" & Player.PassStats(4).ToString & " Ints-" & Player.PassStats(5).ToString & _
                         " Rat-" & Player.PassStats(8).ToString
                     Case "RB"
@@ -141,19 +141,19 @@ CONTINUE_INPUT: PlatString2 = Player.Uniform.Trim & " " & Player.FirstName.Trim 
                         PlatString2 = PlatString2 & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString & " Att-" & _
                         Player.RushStats(1).ToString & " Yds-" & Player.RushStats(2).ToString & " Avg-" & Format(Player.RushStats(2) / _
                         Player.RushStats(1), "0.0") & " TDs-" & Player.RushStats(4).ToString & " Rec-" & Player.RecStats(1).ToString & " Yds-" & _
-                        Player.RecStats(2).ToString & " Avg-" & Format(Player.RecStats(2) / Player.RecStats(1), "0.0") & " TDs-" & Player.RecStats(4).ToString
+                        Player.RecStats(2).ToString & " Avg-" & Format(If(Player.RecStats(1) = 0, 0.0, Player.RecStats(2) / Player.RecStats(1)), "0.0") & " TDs-" & Player.RecStats(4).ToString
 
                     Case "WR", "TE"
                         PlatString2 = PlatString2 & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString & " Rec-" & _
-                        Player.RecStats(1).ToString & " Yds-" & Player.RecStats(2).ToString & " Avg-" & Format(Player.RecStats(2) / Player.RecStats(1), "0.0") & " TDs-" & Player.RecStats(4).ToString
+                        Player.RecStats(1).ToString & " Yds-" & Player.RecStats(2).ToString & " Avg-" & Format(If(Player.RecStats(1) = 0, 0.0, Player.RecStats(2) / Player.RecStats(1)), "0.0") & " TDs-" & Player.RecStats(4).ToString
 
                     Case "K"
                         PlatString2 = PlatString2 & "G-" & Player.GeneralStats(1).ToString & " FGM-" & (Player.KickStats(5) + Player.KickStats(7) + _
                         Player.KickStats(9) + Player.KickStats(11) + Player.KickStats(13)).ToString & " FGA-" & (Player.KickStats(6) + Player.KickStats(8) + _
-                        Player.KickStats(10) + Player.KickStats(12)).ToString & " Lng-" & Player.KickStats(3).ToString
+                        Player.KickStats(10) + Player.KickStats(12) + Player.KickStats(14)).ToString & " Lng-" & Player.KickStats(3).ToString
                     Case "P"
                         PlatString2 = PlatString2 & "G-" & Player.GeneralStats(1).ToString & " Punts-" & _
-                        Player.PuntStats(1).ToString & " Avg-" & Format(Player.PuntStats(2) / Player.PuntStats(1), "0.0")
+                        Player.PuntStats(1).ToString & " Avg-" & Format(If(Player.PuntStats(1) = 0, 0.0, Player.PuntStats(2) / Player.PuntStats(1)), "0.0")
 
                 End Select
                 ' Snap counts are added only for this account code.
