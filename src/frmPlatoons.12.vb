@@ -225,10 +225,10 @@ Partial Public Class frmPlatoons
 						Team.DPackage1(2) = Team.DPackage4(x)
 						Team.DPackage5(x) = Team.DPackage4(x)
 					Case 4
-						Team.OPackage2(x) = Team.OPackage4(x)
-						Team.OPackage3(x) = Team.OPackage4(x)
-						Team.OPackage1(x) = Team.OPackage4(x)
-						Team.OPackage5(x) = Team.OPackage4(x)
+						Team.DPackage2(x) = Team.DPackage4(x)
+						Team.DPackage3(x) = Team.DPackage4(x)
+						Team.DPackage1(x) = Team.DPackage4(x)
+						Team.DPackage5(x) = Team.DPackage4(x)
 					Case 5
 						Team.DPackage5(4) = Team.DPackage4(x)
 					Case 6
