@@ -128,7 +128,7 @@ Partial Public Class frmPlatoons
                 Temp2 = "DE"
             Case "LB"
                 Temp = "LB"
-                Temp2 = ""
+                Temp2 = "LB"
             Case "DB"
                 Temp = "CB"
                 Temp2 = "S"
