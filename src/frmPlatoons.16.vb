@@ -245,6 +245,8 @@ Partial Public Class frmPlatoons
       IEPlatoon.Kolor = Team.Kolor
       IEPlatoon.Kolor2 = Team.Kolor2
       FilePut(IEPlatoonBritero.IEPlatoonNum, IEPlatoon, 1)
+      FileClose(IEPlatoonBritero.IEPlatoonNum)
+      IEPlatoonBritero.IEPlatoonNum = 0
 
       MsgBox("Export Complete")
     End If
