@@ -17,6 +17,7 @@ Partial Public Class frmPlatoons
         Dim answer As DialogResult
         Dim ResultRecord, URLFilename As String
         Dim LastPlayerNumber As Short
+        Dim FixesImported As Short
 
         storyline = " "
 
@@ -97,7 +98,7 @@ Partial Public Class frmPlatoons
                     'No player info is being added for any carry along fields the overall file
 
                 Else
-                    Exit For
+                    Continue For
                 End If
 
                 FileGet(PlayerBritero2006.PlayerNum, PlayerBritero2006.Player, CLng(PlayerNumRead))
@@ -213,6 +214,7 @@ Partial Public Class frmPlatoons
                 PlayerBritero2006.Player.Uniform = m_XMLDocumentPlayer.SelectSingleNode("/FIXFILE/PLAYER[" & x & "]/UNIFORM").InnerText.Trim
 
                 FilePut(PlayerBritero2006.PlayerNum, PlayerBritero2006.Player, CLng(PlayerNumRead))
+                FixesImported = FixesImported + 1
 
             Next x
         End If
@@ -440,7 +442,7 @@ Partial Public Class frmPlatoons
             FilePut(TeamBritero.TeamNum, TeamBritero.Team, y)
         Next y
         ShowTeam(TeamBritero.TeamCurrentRecord)
-        MsgBox(Lastrecord.ToString + " player fixes imported.  List has been copied to clipboard.")
+        MsgBox(FixesImported.ToString + " player fixes imported.  List has been copied to clipboard.")
         Clipboard.SetText(storyline)
         MsgBox("The program has updated the platoons and rosters.")
         Me.Cursor = Cursors.Default
