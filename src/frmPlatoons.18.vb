@@ -38,8 +38,8 @@ Partial Public Class frmPlatoons
         ' written as the league year in both the comment and this element.
         LN = LN & " <LEAGUEYEAR>" & B & "</LEAGUEYEAR>" & vbCrLf
         LN = LN & " <LEAGUENUMBER>" & Str(LeagueCurrentRecord) & "</LEAGUENUMBER>" & vbCrLf
-        LN = LN & " <LEAGUENAME>" & Trim(LeagueBritero.League.LeagueName) & "</LEAGUENAME>" & vbCrLf
-        LN = LN & " <WEBADDRESS>" & LeagueBritero.League.WebAddress.Trim & "</WEBADDRESS>" & vbCrLf
+        LN = LN & " <LEAGUENAME>" & System.Security.SecurityElement.Escape(Trim(LeagueBritero.League.LeagueName)) & "</LEAGUENAME>" & vbCrLf
+        LN = LN & " <WEBADDRESS>" & System.Security.SecurityElement.Escape(LeagueBritero.League.WebAddress.Trim) & "</WEBADDRESS>" & vbCrLf
         LN = LN & " <LOCKED>NO</LOCKED>" & vbCrLf
 
 
@@ -75,7 +75,7 @@ Partial Public Class frmPlatoons
                 LN = ""
 
                 LN &= " <TEAMDATA>" & vbCrLf
-                LN &= "  " & Trimmer(Team.TeamName.Trim, "<TEAMNAME>", "</TEAMNAME>") & vbCrLf
+                LN &= "  " & Trimmer(System.Security.SecurityElement.Escape(Team.TeamName.Trim), "<TEAMNAME>", "</TEAMNAME>") & vbCrLf
                 LN &= "  " & Trimmer(Team.TeamInitials.Trim, "<TEAMINITIALS>", "</TEAMINITIALS>") & vbCrLf
                 LN &= "  " & Trimmer(Team.Helmet, "<HELMET>", "</HELMET>")
                 LN &= "  <TEAMNUMBER>" & TCount.ToString & "</TEAMNUMBER>" & vbCrLf
@@ -86,8 +86,8 @@ Partial Public Class frmPlatoons
                 LN &= "  <PRECIPITATION>" & Str(Team.Precipitation) & "</PRECIPITATION>" & vbCrLf
                 LN &= "  <WIND>" & Str(Team.Wind) & "</WIND>" & vbCrLf
                 LN &= "  <TURF>" & Str(Team.Turf) & "</TURF>" & vbCrLf
-                LN &= "  " & Trimmer(Team.Stadium, "<STADIUM>", "</STADIUM>")
-                LN &= "  " & Trimmer(Team.Coach, "<COACH>", "</COACH>")
+                LN &= "  " & Trimmer(System.Security.SecurityElement.Escape(Team.Stadium), "<STADIUM>", "</STADIUM>")
+                LN &= "  " & Trimmer(System.Security.SecurityElement.Escape(Team.Coach), "<COACH>", "</COACH>")
                 ' Offense packages are numbered from 1 and defense packages from 6, as in
                 ' EmptyPlatoon. A stored InitialOffense of 0 is written as 1, and an
                 ' InitialDefense of 0 is written as 6.
