@@ -138,12 +138,12 @@ Partial Public Class frmPlatoons
       ' Get the displayed item being hovered over, if any
       '******************************************************************************************
       nIndex = c.IndexFromPoint(pt)
-      If nIndex >= 0 AndAlso nIndex < List2.Items.Count Then
+      If nIndex >= 0 AndAlso nIndex < c.Items.Count Then
 
         '******************************************************************************************
         ' Display the whole listbox item as a tooltip for the listbox
         '******************************************************************************************
-        ToolTip1.SetToolTip(c, List2.Items(nIndex).ToString)
+        ToolTip1.SetToolTip(c, c.Items(nIndex).ToString)
 
       End If
     End If
@@ -312,9 +312,9 @@ Partial Public Class frmPlatoons
         ProgressBar1.Value = 0
         If Error2 <> "" Then
           MsgBox(Error2 & " will create errors unless repaired on " & Team.TeamName)
-          ' Clearing only goes ahead when the message starts with a digit 1 to 9. A message
-          ' starting with a name or with "0" ends the whole check here with nothing saved.
-          If Val(Mid(Error2, 1, 1)) = 0 Then Exit For
+          ' Clearing is skipped when the message names an empty slot by its index; that ends
+          ' the whole check here with nothing saved.
+          If Error2.StartsWith(i.ToString & " on ") Then Exit For
           MsgBox("Clearing out platoon positions containing an invalid player.")
           FileGet(TeamNum, Team, X)
           ' Only non-zero players missing from the roster are set to 0; empty slots stay empty.
