@@ -45,6 +45,7 @@ Partial Public Class frmPlatoons
         ' If the helmet file fails to load, a fallback image is tried. If that also fails, the
         ' previous image stays.
         If TeamCurrentRecord <> 0 Then
+            Dim OldImage As Image = Me.PictureBox1.Image
             Try
                 Me.PictureBox1.Image = Image.FromFile(FilePath + Trim(Team.Helmet))
             Catch
@@ -53,6 +54,7 @@ Partial Public Class frmPlatoons
                 Catch
                 End Try
             End Try
+            If OldImage IsNot Nothing AndAlso OldImage IsNot Me.PictureBox1.Image Then OldImage.Dispose()
         End If
         ' Fixed-length field: a leading NUL or space means no coach has been set.
         If Asc(Mid(Team.Coach, 1, 1)) <> 0 And Asc(Mid(Team.Coach, 1, 1)) <> 32 Then
@@ -96,7 +98,7 @@ Partial Public Class frmPlatoons
                 ' A secondary position in this list takes the second column in place of Position2
                 ' and Position3.
                 Select Case Player.SecondaryPosition.Trim
-                    Case "P", "K", "QB", "WR", "TE", "RB", "OL" : position2 = Player.SecondaryPosition.Trim + Spc(Player.SecondaryPosition.Trim, 3)
+                    Case "P", "K", "QB", "WR", "TE", "RB", "OL" : position2 = Player.SecondaryPosition.Trim + Spc(Player.SecondaryPosition.Trim, 3) : position3 = Space(3)
                     Case Else
                         If Asc(Mid(Player.Position2, 1, 1)) <> 0 And Asc(Mid(Player.Position2, 1, 1)) <> 32 Then
                             position2 = Player.Position2.Trim + Spc(Player.Position2.Trim, 3)
@@ -134,22 +136,23 @@ Partial Public Class frmPlatoons
                     Case "QB"
                         ' Pct is completions over attempts as a percentage, e.g. 150 of 250 gives
                         ' "60.0".
-                        s1 = s1 & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString & " Att-" & Player.PassStats(1).ToString & " Pct-" & Format(Player.PassStats(2) / Player.PassStats(1) * 100, "00.0") & "% Yds-" & Player.PassStats(3).ToString & " TDs-" & Player.PassStats(4).ToString & " Ints-" & Player.PassStats(5).ToString & " Rat-" & Player.PassStats(8).ToString
+                        s1 = s1 & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString & " Att-" & Player.PassStats(1).ToString & " Pct-" & Format(If(Player.PassStats(1) = 0, 0.0, Player.PassStats(2) / Player.PassStats(1) * 100), "00.0") & "% Yds-" & Player.PassStats(3).ToString & " TDs-" & Player.PassStats(4).ToString & " Ints-" & Player.PassStats(5).ToString & " Rat-" & Player.PassStats(8).ToString
                     Case "RB"
                         ' Averages are yards per attempt or per catch, e.g. 450 yards on 100
                         ' carries gives "4.5".
-                        s1 = s1 & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString & " Att-" & Player.RushStats(1).ToString & " Yds-" & Player.RushStats(2).ToString & " Avg-" & Format(Player.RushStats(2) / Player.RushStats(1), "0.0") & " TDs-" & Player.RushStats(4).ToString & " Rec-" & Player.RecStats(1).ToString & " Yds-" & Player.RecStats(2).ToString & " Avg-" & Format(Player.RecStats(2) / Player.RecStats(1), "0.0") & " TDs-" & Player.RecStats(4).ToString
+                        s1 = s1 & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString & " Att-" & Player.RushStats(1).ToString & " Yds-" & Player.RushStats(2).ToString & " Avg-" & Format(If(Player.RushStats(1) = 0, 0.0, Player.RushStats(2) / Player.RushStats(1)), "0.0") & " TDs-" & Player.RushStats(4).ToString & " Rec-" & Player.RecStats(1).ToString & " Yds-" & Player.RecStats(2).ToString & " Avg-" & Format(If(Player.RecStats(1) = 0, 0.0, Player.RecStats(2) / Player.RecStats(1)), "0.0") & " TDs-" & Player.RecStats(4).ToString
                     Case "WR", "TE"
-                        s1 = s1 & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString & " Rec-" & Player.RecStats(1).ToString & " Yds-" & Player.RecStats(2).ToString & " Avg-" & Format(Player.RecStats(2) / Player.RecStats(1), "0.0") & " TDs-" & Player.RecStats(4).ToString
+                        s1 = s1 & "G-" & Player.GeneralStats(1).ToString & " GS-" & Player.GeneralStats(2).ToString & " Rec-" & Player.RecStats(1).ToString & " Yds-" & Player.RecStats(2).ToString & " Avg-" & Format(If(Player.RecStats(1) = 0, 0.0, Player.RecStats(2) / Player.RecStats(1)), "0.0") & " TDs-" & Player.RecStats(4).ToString
                     Case "K"
-                        s1 = s1 & "G-" & Player.GeneralStats(1).ToString & " FGM-" & (Player.KickStats(5) + Player.KickStats(7) + Player.KickStats(9) + Player.KickStats(11) + Player.KickStats(13)).ToString & " FGA-" & (Player.KickStats(6) + Player.KickStats(8) + Player.KickStats(10) + Player.KickStats(12)).ToString & " Lng-" & Player.KickStats(3).ToString
+                        s1 = s1 & "G-" & Player.GeneralStats(1).ToString & " FGM-" & (Player.KickStats(5) + Player.KickStats(7) + Player.KickStats(9) + Player.KickStats(11) + Player.KickStats(13)).ToString & " FGA-" & (Player.KickStats(6) + Player.KickStats(8) + Player.KickStats(10) + Player.KickStats(12) + Player.KickStats(14)).ToString & " Lng-" & Player.KickStats(3).ToString
                     Case "P"
-                        s1 = s1 & "G-" & Player.GeneralStats(1).ToString & " Punts-" & Player.PuntStats(1).ToString & " Avg-" & Format(Player.PuntStats(2) / Player.PuntStats(1), "0.0")
+                        s1 = s1 & "G-" & Player.GeneralStats(1).ToString & " Punts-" & Player.PuntStats(1).ToString & " Avg-" & Format(If(Player.PuntStats(1) = 0, 0.0, Player.PuntStats(2) / Player.PuntStats(1)), "0.0")
                 End Select
             Else
                 s = ""
+                s1 = ""
             End If
-            Select Case UpdateBritero.Updat.IDCode.Trim
+            Select Case If(PosIndicator = "Y", UpdateBritero.Updat.IDCode.Trim, "")
                 Case "MASTER60"
                     s1 = s1 & " " & CInt(Player.PFFStats(1)) & ","
                     Select Case TheStuff.Trim2(Player.Position1)
