@@ -365,9 +365,10 @@ Partial Public Class frmPlatoons
         ' Only the team's first player and league record 1 produce a coverage rating.
         If TeamBritero.Team.Players(1) <> 0 And LeagueBritero.LeagueCurrentRecord = 1 Then
             Dim P1 As Short
-            ' No player record is read in this handler, so PlayerBritero2006.Player must already hold
-            ' the intended player. The coverage rating centres on 33 instead of 77. Example: a
-            ' stat gap of -2 with StdDev 4 gives 33 - 2 + 0.5 = 31.5, shown as 31.
+            FileGet(PlayerBritero2006.PlayerNum, PlayerBritero2006.Player, TeamBritero.Team.Players(1))
+            ' The team's first player is read first, as for the return ratings. The coverage
+            ' rating centres on 33 instead of 77. Example: a stat gap of -2 with StdDev 4 gives
+            ' 33 - 2 + 0.5 = 31.5, shown as 31.
             P1 = Int(33 + 4 * (PlayerBritero2006.Player.LeagueStats(13) - PlayerBritero2006.Player.LeagueStats(16)) / StdDev("KOCov") + 0.5)
             txtKOCovTotal.Text = CStr(P1)
         End If
@@ -423,9 +424,9 @@ Partial Public Class frmPlatoons
         PlatPTCov()
         If TeamBritero.Team.Players(1) <> 0 And LeagueBritero.LeagueCurrentRecord = 1 Then
             Dim P1 As Short
-            ' As with kickoff coverage, this uses whatever record PlayerBritero2006.Player holds at
-            ' this point. Stat 14 minus stat 18 is scaled by the PTCov spread around 33 and
-            ' rounded the same way.
+            FileGet(PlayerBritero2006.PlayerNum, PlayerBritero2006.Player, TeamBritero.Team.Players(1))
+            ' As with kickoff coverage, this uses the team's first player, read just above. Stat
+            ' 14 minus stat 18 is scaled by the PTCov spread around 33 and rounded the same way.
             P1 = Int(33 + 4 * (PlayerBritero2006.Player.LeagueStats(14) - PlayerBritero2006.Player.LeagueStats(18)) / StdDev("PTCov") + 0.5)
             txtPTCovTotal.Text = CStr(P1)
         End If
