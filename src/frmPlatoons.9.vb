@@ -354,9 +354,9 @@ foundSlot:
         ' requires its own position, unlike the starting formations.
         If Platoon = 16 Then
             Select Case Openslot
-                ' A line backup needs T, G or C in Position1 or Position2, G or C in Position3, or
+                ' A line backup needs T, G or C in Position1, Position2 or Position3, or
                 ' "OL" as the secondary position.
-                Case 0, 1, 2 : If Position1 <> "T" And Position1 <> "G" And Position1 <> "C" And Position2 <> "T" And Position2 <> "G" And Position2 <> "C" And Position3 <> "G" And Position3 <> "G" And Position3 <> "C" And Position4 <> "OL" And Position4 <> "OL" And Position4 <> "OL" Then movetype = "OL"
+                Case 0, 1, 2 : If Position1 <> "T" And Position1 <> "G" And Position1 <> "C" And Position2 <> "T" And Position2 <> "G" And Position2 <> "C" And Position3 <> "T" And Position3 <> "G" And Position3 <> "C" And Position4 <> "OL" And Position4 <> "OL" And Position4 <> "OL" Then movetype = "OL"
                 Case 3 : If Position1 <> "QB" And Position2 <> "QB" And Position3 <> "QB" And Position4 <> "QB" Then movetype = "QB"
                 Case 4, 5, 6 : If Position1 <> "RB" And Position2 <> "RB" And Position3 <> "RB" And Position4 <> "RB" Then movetype = "RB"
                 Case 7, 8, 9 : If Position1 <> "WR" And Position2 <> "WR" And Position3 <> "WR" And Position4 <> "WR" Then movetype = "WR"
