@@ -39,6 +39,7 @@ Partial Public Class frmPlatoons
                 Exit Sub
             End Try
 
+            Records = 0
             Try
                 Do Until EOF(SSNum) = True
                     ' Keeps the form responsive while a long file is read.
@@ -224,8 +225,8 @@ Partial Public Class frmPlatoons
 
                         Case "OLB"
                             NumLB += 1
-                            If DPackage(3) = 0 Then
-                                DPackage(3) = SSNo
+                            If DPackage(4) = 0 Then
+                                DPackage(4) = SSNo
                             ElseIf DPackage(6) = 0 Then
                                 DPackage(6) = SSNo
                             End If
