@@ -321,7 +321,7 @@ Public Class frmPlatoonsGame
         Else
             ShowPlatoon(cboPlatoons.SelectedIndex)
         End If
-        lblPlatoon.Text = cboPlatoons.SelectedText
+        lblPlatoon.Text = cboPlatoons.Text
     End Sub
     ''' <summary>
     ''' Writes one slot's player into lbl; x is the platoon index and z is the 1-based slot.
@@ -368,11 +368,11 @@ Public Class frmPlatoonsGame
     End Sub
 
     Private Sub btnDisplay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDisplay.Click
-        If List1.SelectedIndex > 0 Then
+        If List1.SelectedIndex >= 0 Then
             If TypeOfGame = "INTERNETJOIN" Then
                 ' Online, the record is derived from the row's place within the team's 100-record
                 ' block.
-                PlayerCurrentRecord = (TeamBritero.TeamCurrentRecord - 1) * 100 + List1.SelectedIndex
+                PlayerCurrentRecord = (TeamBritero.TeamCurrentRecord - 1) * 100 + List1.SelectedIndex + 1
             Else
                 ' Offline, the row is looked up in the team's PLAYERS list, which is 1-based.
                 PlayerCurrentRecord = Val(xmlStats.SelectSingleNode("/STATSDATA/TEAMDATA[" & TeamBritero.TeamCurrentRecord & "]/PLAYERS/PLAYERNUMBER[" & List1.SelectedIndex + 1 & "]").InnerText.Trim)
@@ -395,11 +395,15 @@ Public Class frmPlatoonsGame
         ' Buttons pass a 0-based row, but platoon slots and PLATOONLABEL positions are 1-based, so
         ' button 0 checks slot 1.
         x = x + 1
+        If cboPlatoons.SelectedIndex <= 0 Then
+            CheckPlayer = False
+            Exit Function
+        End If
         If List1.SelectedIndex >= 0 Then
-            ' Maps the selected list row to a player record by its place in the team's block of
-            ' 100. Team 1 uses records 1-100 and team 2 uses 101-200. For example, team 2, row 4
-            ' gives 100 + 4 + 1 = 105.
-            z = ((TeamBritero.TeamCurrentRecord - 1) * 100) + List1.SelectedIndex + 1
+            ' Maps the selected list row to a player record in the team's block of 100, skipping
+            ' the empty slots the list leaves out. Team 1 uses records 1-100 and team 2 uses
+            ' 101-200. For example, team 2, row 4 with no empty slots before it gives 105.
+            z = RowRecord(List1.SelectedIndex)
             ' Only the two teams' blocks, records 1 to 200, may be assigned.
             If z = 0 Or z > 200 Then
                 CheckPlayer = False
@@ -497,6 +501,21 @@ Public Class frmPlatoonsGame
         End If
 
     End Function
+    Private Function RowRecord(ByVal row As Integer) As Integer
+        Dim n As Integer = -1
+        For i As Integer = ((TeamBritero.TeamCurrentRecord - 1) * 100) + 1 To ((TeamBritero.TeamCurrentRecord - 1) * 100) + 100
+            Try
+                If TypeOfGame = "INTERNETJOIN" Then
+                    If PlayerNumbers(i) <> 0 Then n = n + 1
+                ElseIf xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & i & "]/NUMBR").InnerText.Trim <> "" Then
+                    n = n + 1
+                End If
+            Catch
+            End Try
+            If n = row Then Return i
+        Next
+        Return 0
+    End Function
     Public Sub AddPlayer(ByVal x As Integer)
         Dim el As XmlElement
         Dim plat As Integer
@@ -507,7 +526,7 @@ Public Class frmPlatoonsGame
         If List1.SelectedIndex < 0 Then Exit Sub
         ' This uses the same row-to-record mapping as CheckPlayer, and the two must stay in step.
         ' AddPlayer stores whatever record this yields without checking eligibility again.
-        PlayerCurrentRecord = ((TeamBritero.TeamCurrentRecord - 1) * 100) + List1.SelectedIndex + 1
+        PlayerCurrentRecord = RowRecord(List1.SelectedIndex)
         If PlayerCurrentRecord <= 0 Then Exit Sub
         ' Index 0 is the "Platoons" heading, not a formation.
         If cboPlatoons.SelectedIndex <= 0 Then Exit Sub
