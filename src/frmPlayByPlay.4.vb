@@ -210,7 +210,7 @@ Partial Public Class frmPlayByPlay
         ' edits.
         FileGet(PlayByPlayNum, PlaByPla, PlayByPlayCurrentRecord)
 
-        x = System.IO.File.CreateText(xmlPBPFile)
+        x = New System.IO.StreamWriter(xmlPBPFile, False, System.Text.Encoding.GetEncoding("ISO-8859-1"))
         x.WriteLine("<?xml version='1.0' encoding='ISO-8859-1'?>")
         x.WriteLine("<!-- 4th Street Software Pro Football XPB Play by Play File-->")
         x.WriteLine("<PBPDATA>")
@@ -258,6 +258,7 @@ Partial Public Class frmPlayByPlay
                 NumTemp = CShort(Val(xmlPBP.SelectSingleNode("/PBPDATA/PBP[" & XMLCurrentPBP & "]/TYPEOFPLAY").InnerText.Trim))
             Catch ex As Exception
                 MsgBox("Error reading from web.  Check to make sure you are online.")
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End Try
 
