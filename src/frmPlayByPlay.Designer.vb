@@ -256,7 +256,7 @@ Partial Class frmPlayByPlay
         'mnuCut
         '
         Me.mnuCut.Index = 2
-        Me.mnuCut.Shortcut = System.Windows.Forms.Shortcut.CtrlT
+        Me.mnuCut.Shortcut = System.Windows.Forms.Shortcut.CtrlX
         Me.mnuCut.Text = "Cut"
         '
         'mnuCopy
