@@ -18,6 +18,7 @@ Public Class frmSchedule
 
     Private Sub btnVisitor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVisitor.Click
         ' The team list is filled in record order, so list index 0 is team record 1.
+        If List1.SelectedIndex < 0 Then Exit Sub
         VisitTeam = List1.SelectedIndex + 1
         FileGet(TeamNum, Team, VisitTeam)
         ' Team colours are stored as Win32 colour values, hence FromWin32.
@@ -27,6 +28,7 @@ Public Class frmSchedule
     End Sub
 
     Private Sub btnHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHome.Click
+        If List1.SelectedIndex < 0 Then Exit Sub
         HomeTeam = List1.SelectedIndex + 1
         FileGet(TeamNum, Team, HomeTeam)
         lblHome.BackColor = ColorTranslator.FromWin32(Team.NewKolor)

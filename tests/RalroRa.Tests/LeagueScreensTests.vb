@@ -87,6 +87,9 @@ Public Class LeagueScreensTests
     Public Sub RefusesAGameWithoutTeamsAndSelectsAllOfOneTeamsGames()
         Dim Main As Form1 = StartForm1()
         WhileShown(Of frmSchedule)(Main.mnuSchedule, Sub(f)
+                                                        ' With no team picked in the list the team buttons do nothing.
+                                                        f.btnVisitor.PerformClick()
+                                                        f.btnHome.PerformClick()
                                                         f.btnAccept.PerformClick()
                                                         f.Button2.PerformClick()
                                                         f.cmdNext.PerformClick()
