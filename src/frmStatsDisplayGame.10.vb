@@ -161,9 +161,9 @@ Partial Public Class frmStatsDisplayGame
                         Str(Matchup) & Space(6 - Len(Matchup.ToString)) & Str(MatchupWon) & Space(6 - Len(MatchupWon.ToString)) & _
                         Str(Sacks) & Space(6 - Len(Sacks.ToString)) & Str(SackYds) & _
                         Space(6 - Len(SackYds.ToString)) & Str(Interceptions) & Space(6 - Len(Interceptions.ToString)) & Str(INTYds) & _
-                        Space(6 - Len(INTYds.ToString)) & PassDefensed.ToString & Space(6 - Len(PassDefensed.ToString)) & _
+                        Space(6 - Len(INTYds.ToString)) & Str(PassDefensed) & Space(6 - Len(PassDefensed.ToString)) & _
                         Str(FF) & "/" & LTrim(Str(FRRET)) & _
-                        Space(6 - Len(Str(FF) & "/" & LTrim(Str(FRRET)))) & Str(TD) & _
+                        Space(7 - Len(Str(FF) & "/" & LTrim(Str(FRRET)))) & Str(TD) & _
                         Space(6 - Len(TD.ToString)) & Str(FieldDefZones) & Space(6 - Len(FieldDefZones.ToString)) & vbCrLf
                 End If
                 ' The totals carry across players, so they are cleared after every slot, printed
