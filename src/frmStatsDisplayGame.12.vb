@@ -54,6 +54,8 @@ Partial Public Class frmStatsDisplayGame
                         If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & i & "]/TOGO").InnerText.Trim) > 4 Then     'if going 5 or more yrds want to know these plays
                             IntendDistance = 6
                         End If
+                    Case Else       'no down, tallied in the unprinted row 0
+                        IntendDistance = 0
                 End Select
                 ' Only plays by the chosen team are tallied, and plays whose PLAY is "998" are
                 ' skipped.
