@@ -128,7 +128,7 @@ Partial Public Class frmStatsDisplayGame
 
         ' HTMLTable starts as Nothing. Visual Basic string concatenation treats Nothing as an
         ' empty string, so the first &= needs no initial value.
-        HTMLTable &= "<" + "table cell padding='3' cell border='1' width='50%'>"
+        HTMLTable &= "<" + "table cellpadding='3' border='1' width='50%'>"
 
         HTMLTable &= "<tr><th>&nbsp;</th><th>&nbsp;1&nbsp;</th><th>&nbsp;2&nbsp;</th><th>&nbsp;3&nbsp;</th><th>&nbsp;4&nbsp;</th><th>&nbsp;OT&nbsp;</th><th>Total</th></tr></td></tr>" + vbCrLf
 
@@ -140,7 +140,7 @@ Partial Public Class frmStatsDisplayGame
         HTMLTable = String.Concat(DataX)
         HTMLTable &= "</table><p>"
 
-        HTMLTable &= "<" + "table cell padding='0' cell border='1' width='50%'>"
+        HTMLTable &= "<" + "table cellpadding='0' border='1' width='50%'>"
         I = 0
         ' The listing loop uses the same end-of-data rule as the tally loop. Any exception,
         ' including one from PlayerNames, stops the listing but keeps the rows already appended.
@@ -258,7 +258,7 @@ Partial Public Class frmStatsDisplayGame
                     If xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/PLAYTYPE").InnerText.Trim() = "R" Or xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/PLAYTYPE").InnerText.Trim() = "D" Then
                         HTMLTable &= "<tr><td>&nbsp&nbsp;    (" + PlayerNames(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/BALLCARRIER").InnerText.Trim()) + " Two-Point conversion on Run)</td></tr>" + vbCrLf
                     Else
-                        DataX = New String() {HTMLTable, "<tr><td>&nbsp&nbsp;    (", PlayerNames(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/RECEIVER").InnerText.Trim()), xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/PASSRESULT").InnerText.Trim(), "Pass from ", PlayerNames(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/PASSER").InnerText.Trim()), " )</td></tr>" + vbCrLf}
+                        DataX = New String() {HTMLTable, "<tr><td>&nbsp&nbsp;    (", PlayerNames(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/RECEIVER").InnerText.Trim()), " ", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/PASSRESULT").InnerText.Trim(), " Pass from ", PlayerNames(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/PASSER").InnerText.Trim()), " )</td></tr>" + vbCrLf}
                         HTMLTable = String.Concat(DataX)
                     End If
 
