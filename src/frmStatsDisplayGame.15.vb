@@ -85,7 +85,7 @@ Partial Public Class frmStatsDisplayGame
         ' RB is one past the last play read, so LastP is the count of plays that scanned cleanly.
         LastP = RB - 1
         ThisTeam = "<p>" + vbCrLf
-        ThisTeam = ThisTeam + "<table cell padding='3' cell border='1' width='50%'>" + vbCrLf
+        ThisTeam = ThisTeam + "<table cellpadding='3' border='1' width='50%'>" + vbCrLf
         For TeamX = 1 To 2
             If TeamX = 1 Then
                 ThisTeam = ThisTeam + "<tr><th colspan='10'>" + VisitTeamS + "</th></tr>" + vbCrLf
@@ -312,7 +312,7 @@ Partial Public Class frmStatsDisplayGame
         LastP = RB - 1
 
         ThisTeam = vbCrLf
-        ThisTeam = ThisTeam + "<table cell padding='3' cell border='1' width='50%'>" + vbCrLf
+        ThisTeam = ThisTeam + "<table cellpadding='3' border='1' width='50%'>" + vbCrLf
         For TeamX = 1 To 2
             If TeamX = 1 Then
                 ThisTeam = ThisTeam + "<tr><th colspan='9'>" + VisitTeamS + "</th></tr>" + vbCrLf
