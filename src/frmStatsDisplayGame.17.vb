@@ -99,7 +99,7 @@ Partial Public Class frmStatsDisplayGame
                 Do
                     Try
                         PlayerX = PlayerX + 1
-                        If (player = Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayerX & "]/KICKER").InnerText.Trim())) And (xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayerX & "]/FGRESULT").InnerText.Trim() <> "") Then
+                        If (player = Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayerX & "]/KICKER").InnerText.Trim())) And (xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayerX & "]/FGRESULT").InnerText.Trim() <> "") And (xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayerX & "]/PLAY").InnerText.Trim() <> "999") Then
                             ' Only made kicks ("FG") can set the long. The string-to-number
                             ' comparison depends on FGDISTANCE being numeric.
                             If (xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayerX & "]/FGDISTANCE").InnerText.Trim() > LongFG) And (xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayerX & "]/FGRESULT").InnerText.Trim() = "FG") Then
