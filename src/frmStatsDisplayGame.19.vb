@@ -28,7 +28,7 @@ Partial Public Class frmStatsDisplayGame
                 Case "U"
                 Case "N"
                 ' A letter code means the player was hurt during this game and missed part of it.
-                Case "G", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "P"
+                Case "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "P"
                     sBRK &= "<tr><td>" & xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & iCount & "]/FIRST_NAME").InnerText.Trim & "." & xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & iCount & "]/LAST_NAME").InnerText.Trim & " was injured and missed a portion of this game.</td></tr>" & vbCrLf
                 Case Else
                     ' A digit from 1 to 5 is the number of games still to miss, and it is printed
@@ -48,7 +48,7 @@ Partial Public Class frmStatsDisplayGame
                 Case "-"
                 Case "U"
                 Case "N"
-                Case "G", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "P"
+                Case "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "P"
                     sBRK &= "<tr><td>" & xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & iCount & "]/FIRST_NAME").InnerText.Trim & "." & xmlStats.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & iCount & "]/LAST_NAME").InnerText.Trim & " was injured and missed a portion of this game.</td></tr>" & vbCrLf
                 Case Else
                     If cHold = "5" Or cHold = "4" Or cHold = "3" Or cHold = "2" Or cHold = "1" Then
@@ -79,13 +79,13 @@ Partial Public Class frmStatsDisplayGame
         ' Runs before the header is built from the team and score labels.
         ScoringX()
         Dim sHTML As String = HTMLHeader(lblVisit.Text & " " & lblVScore.Text & " vs. " & lblHome.Text & " " & lblHScore.Text & " Game Log")
+        sHTML &= "Played " & xmlStats.SelectSingleNode("/STATSDATA/DATESTARTED").InnerText.Trim & "</h1>" & vbCrLf
         sHTML &= "<table cell padding='3' cell border='1' width='50%'>" & vbCrLf
         sHTML &= "<tr><th>Q</th><th>Pos</th><th>Time</th><th>YardLine</th>"
         sHTML &= "<th>Down</th><th>ToGo</th><th>Type</th><th>Play#</th>"
         sHTML &= "<th>Runner</th><th>Passer</th><th>Receiver</th><th>Kicker</th>"
         sHTML &= "<th>Returner</th><th>Ret</th><th>Yards</th><th>TO</th><th>FD</th>"
         sHTML &= "<th>FG</th><th>Pen</th><th>MatchO</th><th>MatchD</th></tr>" & vbCrLf
-        sHTML &= "Played " & xmlStats.SelectSingleNode("/STATSDATA/DATESTARTED").InnerText.Trim & "</h1>" & vbCrLf
         If StatsBritero.StatsFile = "" Then
             Exit Sub
         End If
