@@ -125,7 +125,7 @@ Partial Public Class frmStatsDisplayGame
                 If CDbl(Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA" & "[" & i & "]/PLAY").InnerText.Trim)) <> 999 Then
 
 
-                    If xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA" & "[" & i & "]/POSSESSION").InnerText.Trim = txtVisitor.Text Then
+                    If xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA" & "[" & i & "]/POSSESSION").InnerText.Trim = txtVisitor.Text.Trim Then
 
 
                         'penalties
@@ -464,7 +464,7 @@ Partial Public Class frmStatsDisplayGame
         ' and the home value follows. Str puts a leading space before a non-negative number, which
         ' is why later parts go through LTrim. Space throws on a negative count, so a visitor cell
         ' longer than 15 characters stops the report.
-        Result2 = Result2 & "First Downs" & Space(50 - Len("First Downs")) & Str(VFirstDowns) & Space(15 - Len(VFirstDowns.ToString)) & Str(HFirstDowns) & vbCrLf 'First Downs
+        Result2 = Result2 & "First Downs" & Space(50 - Len("First Downs")) & Str(VFirstDowns) & Space(15 - Len(Str(VFirstDowns))) & Str(HFirstDowns) & vbCrLf 'First Downs
 
         Result2 = Result2 & "Run/Pass/Penalty" & Space(50 - Len("Run/Pass/Penalty")) & Str(VRushFD) & "/" & LTrim(Str(VPassFD)) & "/" & LTrim(Str(VPenaltyFD)) & Space(15 - Len(Str(VRushFD) & "/" & LTrim(Str(VPassFD)) & "/" & LTrim(Str(VPenaltyFD)))) & Str(HRushFD) & "/" & LTrim(Str(HPassFD)) & "/" & LTrim(Str(HPenaltyFD)) & vbCrLf  'Downs Run/Pass/Penalty
 
@@ -525,7 +525,7 @@ Partial Public Class frmStatsDisplayGame
 
         Result2 = Result2 & "Sacked/Yds Lost" & Space(50 - Len("Sacked/Yds Lost")) & Str(VSacked) & "/" & LTrim(Str(-VSackYards)) & Space(15 - Len(Str(VSacked) & "/" & LTrim(Str(-VSackYards)))) & Str(HSacked) & "/" & LTrim(Str(-HSackYards)) & vbCrLf 'Sacks
 
-        Result2 = Result2 & "Intercepted" & Space(50 - Len("Intercepted")) & Str(VIntercepted) & Space(15 - Len(VIntercepted.ToString)) & Str(HIntercepted) & vbCrLf  'Pass interceptions
+        Result2 = Result2 & "Intercepted" & Space(50 - Len("Intercepted")) & Str(VIntercepted) & Space(15 - Len(Str(VIntercepted))) & Str(HIntercepted) & vbCrLf  'Pass interceptions
 
 
         Result2 = Result2 & "Fumbles/Lost" & Space(50 - Len("Fumbles/Lost")) & Str(VFumbles) & "/" & LTrim(Str(VFumblesLost)) & Space(15 - Len(Str(VFumbles) & "/" & LTrim(Str(VFumblesLost)))) & Str(HFumbles) & "/" & LTrim(Str(HFumblesLost)) & vbCrLf 'Fumbles
