@@ -37,10 +37,10 @@ Partial Public Class frmStatsDisplayGame
                 Temp1 = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & J & "]/FIRSTDOWN").InnerText.Trim
                 If Temp1 = "TD" Then
 
-                    ' A touchdown with no punter and no interception or fumble turnover scores for
-                    ' the team in possession (HXPTemp). Other touchdowns, such as punt returns and
-                    ' I/F returns, score for the opponent (TDVTemp).
-                    If xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & J & "]/PUNTER").InnerText.Trim = "" And xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & J & "]/TURNOVER").InnerText.Trim <> "I" And xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & J & "]/TURNOVER").InnerText.Trim <> "F" Then
+                    ' A touchdown with no punter and no interception, fumble or blocked-kick turnover
+                    ' scores for the team in possession (HXPTemp). Other touchdowns, such as punt
+                    ' returns and I/F/BL returns, score for the opponent (TDVTemp).
+                    If xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & J & "]/PUNTER").InnerText.Trim = "" And xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & J & "]/TURNOVER").InnerText.Trim <> "I" And xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & J & "]/TURNOVER").InnerText.Trim <> "F" And xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & J & "]/TURNOVER").InnerText.Trim <> "BL" Then
                         HXPTemp = 6
                     Else
                         TDVTemp = 6
@@ -231,7 +231,7 @@ Partial Public Class frmStatsDisplayGame
                 ' Failed tries are listed but scored nothing in the first pass, because FIRSTDOWN
                 ' "2N" falls to the FGRESULT branch.
                 If xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & J & "]/FIRSTDOWN").InnerText.Trim = "2N" Then
-                    If xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & J & "]/PLAYTYPE").InnerText.Trim = "R" Then
+                    If xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & J & "]/PLAYTYPE").InnerText.Trim = "R" Or xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & J & "]/PLAYTYPE").InnerText.Trim = "D" Then
                         StatsLine = StatsLine & "     (" & PlayerNames(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & J & "]/BALLCARRIER").InnerText.Trim()) & " Two-Point conversion on Run failed)" & vbCrLf
                     Else
                         StatsLine = StatsLine & "     (" & PlayerNames(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & J & "]/RECEIVER").InnerText.Trim()) & " " & xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & J & "]/PASSRESULT").InnerText.Trim() & " Pass from " & PlayerNames(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & J & "]/PASSER").InnerText.Trim()) & " failed)" & vbCrLf
