@@ -110,6 +110,8 @@ Partial Public Class frmStatsDisplayGame
                     strXXX(6) = Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & intX & "]/RUNRESULT").InnerText.Trim)
                 ElseIf xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & intX & "]/PASSRESULT").InnerText.Trim <> "" Then
                     strXXX(6) = Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & intX & "]/PASSRESULT").InnerText.Trim)
+                Else
+                    strXXX(6) = ""
                 End If
 
 
@@ -214,7 +216,7 @@ Partial Public Class frmStatsDisplayGame
                 ' The asterisk marks the matchup winner. Both matchup columns compare
                 ' MATCHUPWINNER against their own index, including index 0 when no player is
                 ' recorded.
-                If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & intX & "]/MATCHUPWINNER").InnerText.Trim) = intYardline Then
+                If intYardline <> 0 And Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & intX & "]/MATCHUPWINNER").InnerText.Trim) = intYardline Then
                     strXXX(19) = "*" & strXXX(19)
                 End If
 
@@ -225,7 +227,7 @@ Partial Public Class frmStatsDisplayGame
                 End If
                 strXXX(20) = Mid(PlayerNames(intYardline), 1, 7)
 
-                If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & intX & "]/MATCHUPWINNER").InnerText.Trim) = intYardline Then
+                If intYardline <> 0 And Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & intX & "]/MATCHUPWINNER").InnerText.Trim) = intYardline Then
                     strXXX(20) = "*" & strXXX(20)
                 End If
 
@@ -318,13 +320,6 @@ Partial Public Class frmStatsDisplayGame
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim mCount As Integer, mLines As Integer
         Dim format As New StringFormat
-
-        ' These values go into PrintPageSettings for later use. This page's e.MarginBounds has
-        ' already been computed.
-        PrintPageSettings.Margins.Left = 0
-        PrintPageSettings.Margins.Top = 0
-        PrintPageSettings.Margins.Bottom = 1
-        PrintPageSettings.Margins.Right = 0
 
         Dim rectPrintingBounds As New RectangleF(e.MarginBounds.Left, _
                                                  e.MarginBounds.Top, _
