@@ -100,7 +100,7 @@ Partial Public Class frmStatsDisplayGame
                     ' and 6 - 2 spaces of padding make a 7-character column matching the headings.
                     ' A name longer than 30 characters would hand Space a negative count, which it
                     ' rejects.
-                    TmpStr = TmpStr & PlayerNames(TmpPlayer) & Space(30 - Len(PlayerNames(TmpPlayer))) & Str(CntRun) & Space(6 - Len(CntRun.ToString)) & Str(TmpRun) & Space(6 - Len(TmpRun.ToString)) & Str(LongRun) & Space(6 - Len(LongRun.ToString)) & Str(RushTD) & Space(6 - Len(RushTD.ToString))
+                    TmpStr = TmpStr & PlayerNames(TmpPlayer) & Space(30 - Len(PlayerNames(TmpPlayer))) & Str(CntRun) & Space(6 - Len(CntRun.ToString)) & Str(TmpRun) & Space(7 - Len(Str(TmpRun))) & Str(LongRun) & Space(6 - Len(LongRun.ToString)) & Str(RushTD) & Space(6 - Len(RushTD.ToString))
                     ' The dash form covers players whose every play was excluded above.
                     If Not CntRun = 0 Then
                         ' 47 yards on 9 carries gives 5.222, shown as 5.2; "#.0" drops the leading
