@@ -82,9 +82,9 @@ Partial Public Class frmStatsDisplayGame
                     Do
                         Try
                             k += 1
-                            ' This pass matches on the kicker id alone and scans every record
-                            ' again for each kicker.
-                            If l = Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & k & "]/KICKER").InnerText.Trim) And xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & k & "]/FGRESULT").InnerText.Trim <> "" Then
+                            ' This pass matches on the kicker id, skips plays marked 999, and
+                            ' scans every record again for each kicker.
+                            If l = Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & k & "]/KICKER").InnerText.Trim) And xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & k & "]/FGRESULT").InnerText.Trim <> "" And xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & k & "]/PLAY").InnerText.Trim <> "999" Then
                                 ' Only made kicks (FG) count toward the longest distance.
                                 If xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & k & "]/FGDISTANCE").InnerText.Trim > maxfgxp And xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & k & "]/FGRESULT").InnerText.Trim = "FG" Then
                                     maxfgxp = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & k & "]/FGDISTANCE").InnerText.Trim
@@ -119,12 +119,12 @@ Partial Public Class frmStatsDisplayGame
                     s = s & Str(fgx2).Trim & " /" & Str(fga2).Trim & Space(7 - Len(Str(fgx2).Trim & " /" & Str(fga2).Trim))
                     s = s & Str(fgx3).Trim & " /" & Str(fga3).Trim & Space(7 - Len(Str(fgx3).Trim & " /" & Str(fga3).Trim))
                     s = s & Str(fgx4).Trim & " /" & Str(fga4).Trim & Space(7 - Len(Str(fgx4).Trim & " /" & Str(fga4).Trim))
-                    s = s & Str(maxfgxp) & Space(7 - Len(maxfgxp.ToString))
+                    s = s & Str(maxfgxp).Trim & Space(7 - Len(maxfgxp.ToString))
                     grandt = fga1 + fga2 + fga3 + fga4
                     ' This guard prints 0.0 when there are no attempts. For example, 3 made of 4
                     ' attempts gives 3*100/4 = 75.0.
                     If grandt <> 0 Then
-                        s = s & Format((fgx1 + fgx2 + fgx3 + fgx4) * 100 / (fga1 + fga2 + fga3 + fga4), "#.0") & vbCrLf
+                        s = s & Format((fgx1 + fgx2 + fgx3 + fgx4) * 100 / (fga1 + fga2 + fga3 + fga4), "0.0") & vbCrLf
                     Else
                         s = s & "0.0" & vbCrLf
                     End If
