@@ -24,6 +24,8 @@ Friend Module Shipped
     Public PickName As String
     ' What the user types into the next input boxes, in turn.
     Public Typed As New Queue(Of String)
+    Private DialogShown As Form
+    Private DialogTicks As Integer
 
     Private Sub Dismisser_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Dismisser.Tick
         For Each Open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
@@ -43,6 +45,11 @@ Friend Module Shipped
                     AllControls(Open).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "OK").PerformClick()
                 End If
             ElseIf Open.GetType.FullName.Contains("CommonDialog") Then
+                ' Mono's file view makes its pictures on a thread of its own, and a dialog closed
+                ' before they are done hangs; a user takes that moment to read the list.
+                If Open IsNot DialogShown Then DialogShown = Open : DialogTicks = 0
+                DialogTicks += 1
+                If DialogTicks < 5 Then Continue For
                 ' The file name box: OpenName is typed into it, and a bare name is saved in SaveFolder,
                 ' as a user would choose them.
                 Dim Name As ComboBox = AllControls(Open).OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
