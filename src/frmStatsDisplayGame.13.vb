@@ -445,7 +445,7 @@ Partial Public Class frmStatsDisplayGame
 		
 		
 		'Next portion of HTML
-		html = html & "<table cell padding='3' cell border='1' width='50%'>" & vbNewLine
+		html = html & "<table cellpadding='3' border='1' width='50%'>" & vbNewLine
 		html = html & "<tr><th>&nbsp;</th>" & "<th>" & VisitTeamS & "</th>" & "<th>" & HomeTeamS & "</th></tr>" & vbNewLine
 		' Str puts a leading space before non-negative numbers. LTrim removes it after each slash,
 		' so a cell reads " 8/3/1".

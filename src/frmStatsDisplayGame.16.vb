@@ -74,7 +74,7 @@ Partial Public Class frmStatsDisplayGame
         endspot = currRec - 1
 
         output_string = vbCrLf
-        output_string = "<p><table cell padding='3' cell border='1' width='50%'>" & vbCrLf
+        output_string = "<p><table cellpadding='3' border='1' width='50%'>" & vbCrLf
 
         x = 1
         ' Pass 1 writes the visiting team's part and pass 2 the home team's, each under a header
@@ -201,7 +201,7 @@ Partial Public Class frmStatsDisplayGame
         Loop
 
         output_string = vbCrLf
-        output_string = output_string & "<table cell padding='3' cell border='1' width='50%'>" & vbCrLf
+        output_string = output_string & "<table cellpadding='3' border='1' width='50%'>" & vbCrLf
 
 
         x = 1

@@ -74,7 +74,7 @@ Partial Public Class frmStatsDisplayGame
         Loop
 
         HTMLX = vbCrLf
-        HTMLX = HTMLX & "<table cell padding='3' cell border='1' width='50%'>" & vbCrLf
+        HTMLX = HTMLX & "<table cellpadding='3' border='1' width='50%'>" & vbCrLf
 
         For offense = 1 To 2
             If offense = 1 Then
@@ -230,7 +230,7 @@ NextPlayer:
         Loop
 
         HTMLX = vbCrLf
-        HTMLX = HTMLX & "<table cell padding='3' cell border='1' width='50%'>" & vbCrLf
+        HTMLX = HTMLX & "<table cellpadding='3' border='1' width='50%'>" & vbCrLf
 
         For offense = 1 To 2
             If offense = 1 Then
@@ -337,7 +337,7 @@ NextPlayer:
         ' x1 is the index of the last play read by the scan above. It bounds the tally loop below,
         ' which has no Try to stop it.
         x1 = PlayerX - 1
-        HTMLX = HTMLX & "<table cell padding='3' cell border='1' width='50%'>" & vbCrLf
+        HTMLX = HTMLX & "<table cellpadding='3' border='1' width='50%'>" & vbCrLf
 
         For offense = 1 To 2
             If offense = 1 Then

@@ -142,7 +142,7 @@ Partial Public Class frmStatsDisplayGame
 
         DoneStr = vbCrLf
 
-        DoneStr += "<table cell padding='3' cell border='1' bgcolor='whitesmoke' width='50%'>" & vbCrLf
+        DoneStr += "<table cellpadding='3' border='1' bgcolor='whitesmoke' width='50%'>" & vbCrLf
 
         ' IDs 1 to 100 are listed under the visiting team and 101 to 200 under the home team; the
         ' progress bar Maximum of 200 matches this loop.
@@ -245,7 +245,7 @@ Partial Public Class frmStatsDisplayGame
 
         DoneStr = vbCrLf
 
-        DoneStr += "<table cell padding='3' cell border='1'  width='50%'>" & vbCrLf
+        DoneStr += "<table cellpadding='3' border='1'  width='50%'>" & vbCrLf
 
         For i = 1 To 200
             ProgressBar1.Value = i

@@ -12,7 +12,7 @@ Partial Public Class frmStatsDisplayGame
         Dim sTmp As String = xmlStats.SelectSingleNode("/STATSDATA/SETTINGSDATA/PLAYERSTATUS").InnerText.Trim
         Dim sBRK As String = vbCrLf
 
-        sBRK &= "<table cell padding='3' cell border='1' width='50%'>" & vbCrLf
+        sBRK &= "<table cellpadding='3' border='1' width='50%'>" & vbCrLf
         sBRK &= "<tr><th colspan='7'>" & VisitTeamS & " Injuries</th></tr>" & vbCrLf
 
         ' Positions 1 to 100 are the visiting team. Past the end of the string Mid returns "",
@@ -80,7 +80,7 @@ Partial Public Class frmStatsDisplayGame
         ScoringX()
         Dim sHTML As String = HTMLHeader(lblVisit.Text & " " & lblVScore.Text & " vs. " & lblHome.Text & " " & lblHScore.Text & " Game Log")
         sHTML &= "Played " & xmlStats.SelectSingleNode("/STATSDATA/DATESTARTED").InnerText.Trim & "</h1>" & vbCrLf
-        sHTML &= "<table cell padding='3' cell border='1' width='50%'>" & vbCrLf
+        sHTML &= "<table cellpadding='3' border='1' width='50%'>" & vbCrLf
         sHTML &= "<tr><th>Q</th><th>Pos</th><th>Time</th><th>YardLine</th>"
         sHTML &= "<th>Down</th><th>ToGo</th><th>Type</th><th>Play#</th>"
         sHTML &= "<th>Runner</th><th>Passer</th><th>Receiver</th><th>Kicker</th>"
