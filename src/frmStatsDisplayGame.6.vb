@@ -10,7 +10,7 @@ Partial Public Class frmStatsDisplayGame
 
         Dim CntRun, TmpRun, CntToss, TmpToss, LongRun As Short
         Dim AvgRun As Single, PlayCnt, PlayerCnt, LastPlay, TmpPlayer, RushTD As Short
-        Dim HomeRun(10), VisRun(10) As Short
+        Dim VisRun(10), HomeRun(10) As Short
         Dim TmpStr, TmpStr2 As String
         Dim CurPlayer As Short
 
@@ -25,24 +25,24 @@ Partial Public Class frmStatsDisplayGame
             Try
                 PlayCnt = PlayCnt + 1
                 If (Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "BALLCARRIER").InnerText.Trim) <> 0) And (Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "PLAY").InnerText.Trim) <> 999) Then
-                    ' Carrier numbers 1 to 100 go to HomeRun and 101 to 200 to VisRun; any other
+                    ' Carrier numbers 1 to 100 go to VisRun and 101 to 200 to HomeRun; any other
                     ' number is left out of both tables.
                     If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "BALLCARRIER").InnerText.Trim) <= 100 Then
                         ' Slots 1 to 10 fill in order of first appearance, zero marking a free
                         ' slot, so rows print in that order. An eleventh distinct runner finds no
                         ' free slot and is dropped.
                         For PlayerCnt = 1 To 10
-                            If HomeRun(PlayerCnt) = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "BALLCARRIER").InnerText.Trim Then Exit For
-                            If HomeRun(PlayerCnt) = 0 Then
-                                HomeRun(PlayerCnt) = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "BALLCARRIER").InnerText.Trim
+                            If VisRun(PlayerCnt) = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "BALLCARRIER").InnerText.Trim Then Exit For
+                            If VisRun(PlayerCnt) = 0 Then
+                                VisRun(PlayerCnt) = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "BALLCARRIER").InnerText.Trim
                                 Exit For
                             End If
                         Next PlayerCnt
                     ElseIf Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "BALLCARRIER").InnerText.Trim) <= 200 Then
                         For PlayerCnt = 1 To 10
-                            If VisRun(PlayerCnt) = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "BALLCARRIER").InnerText.Trim Then Exit For
-                            If VisRun(PlayerCnt) = 0 Then
-                                VisRun(PlayerCnt) = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "BALLCARRIER").InnerText.Trim
+                            If HomeRun(PlayerCnt) = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "BALLCARRIER").InnerText.Trim Then Exit For
+                            If HomeRun(PlayerCnt) = 0 Then
+                                HomeRun(PlayerCnt) = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "BALLCARRIER").InnerText.Trim
                                 Exit For
                             End If
                         Next PlayerCnt
@@ -67,7 +67,7 @@ Partial Public Class frmStatsDisplayGame
             TmpStr = TmpStr & "Runner" & Space(30 - Len("Runner")) & "Att" & Space(7 - Len("Att")) & "Yds" & Space(7 - Len("Yds")) & "Lng" & Space(7 - Len("Lng")) & "TDs" & Space(7 - Len("TDs")) & "Avg" & Space(7 - Len("Avg")) & vbCrLf
 
             For PlayerCnt = 1 To 10
-                If CurPlayer = 1 Then TmpPlayer = HomeRun(PlayerCnt) Else TmpPlayer = VisRun(PlayerCnt)
+                If CurPlayer = 1 Then TmpPlayer = VisRun(PlayerCnt) Else TmpPlayer = HomeRun(PlayerCnt)
                 PlayCnt = 0
                 ' Each listed player rescans every play from 1 to LastPlay.
                 If TmpPlayer <> 0 Then
@@ -135,7 +135,7 @@ Partial Public Class frmStatsDisplayGame
 
         Dim CntRun, TmpRun, CntToss, TmpToss, LongRun As Short
         Dim AvgRun As Single, PlayCnt, PlayerCnt, LastPlay, TmpPlayer, RushTD As Short
-        Dim HomeRun(10), VisRun(10) As Short
+        Dim VisRun(10), HomeRun(10) As Short
         Dim TmpStr, TmpStr2 As String
         Dim CurPlayer As Short
 
@@ -156,17 +156,17 @@ Partial Public Class frmStatsDisplayGame
                 And Not xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "PASSRESULT").InnerText.Trim = "int" Then
                     If Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "RECEIVER").InnerText.Trim) <= 100 Then
                         For PlayerCnt = 1 To 10
-                            If HomeRun(PlayerCnt) = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "RECEIVER").InnerText.Trim Then Exit For
-                            If HomeRun(PlayerCnt) = 0 Then
-                                HomeRun(PlayerCnt) = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "RECEIVER").InnerText.Trim
+                            If VisRun(PlayerCnt) = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "RECEIVER").InnerText.Trim Then Exit For
+                            If VisRun(PlayerCnt) = 0 Then
+                                VisRun(PlayerCnt) = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "RECEIVER").InnerText.Trim
                                 Exit For
                             End If
                         Next PlayerCnt
                     ElseIf Val(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "RECEIVER").InnerText.Trim) <= 200 Then
                         For PlayerCnt = 1 To 10
-                            If VisRun(PlayerCnt) = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "RECEIVER").InnerText.Trim Then Exit For
-                            If VisRun(PlayerCnt) = 0 Then
-                                VisRun(PlayerCnt) = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "RECEIVER").InnerText.Trim
+                            If HomeRun(PlayerCnt) = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "RECEIVER").InnerText.Trim Then Exit For
+                            If HomeRun(PlayerCnt) = 0 Then
+                                HomeRun(PlayerCnt) = xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & PlayCnt & "]" & "/" & "RECEIVER").InnerText.Trim
                                 Exit For
                             End If
                         Next PlayerCnt
@@ -191,7 +191,7 @@ Partial Public Class frmStatsDisplayGame
             TmpStr = TmpStr & "Receiver" & Space(30 - Len("Receiver")) & "Rec" & Space(7 - Len("Rec")) & "Yds" & Space(7 - Len("Yds")) & "Lng" & Space(7 - Len("Lng")) & "TDs" & Space(7 - Len("TDs")) & "Avg" & Space(7 - Len("Avg")) & vbCrLf
 
             For PlayerCnt = 1 To 10
-                If CurPlayer = 1 Then TmpPlayer = HomeRun(PlayerCnt) Else TmpPlayer = VisRun(PlayerCnt)
+                If CurPlayer = 1 Then TmpPlayer = VisRun(PlayerCnt) Else TmpPlayer = HomeRun(PlayerCnt)
                 PlayCnt = 0
                 If TmpPlayer <> 0 Then
                     Do
