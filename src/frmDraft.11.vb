@@ -180,8 +180,8 @@ Partial Public Class frmDraft
             "color='" & ColorHex & "'>Pro</th> <th><font color='" & ColorHex & "'>Salary(K)</th></tr>"
 
         ' The pass number sets the order of the sections. Pass 4 has no Case, so it writes no
-        ' heading and, with both filters empty, lists players whose Position1 is blank right after
-        ' the centers.
+        ' heading and, with TPos empty, lists players whose Position1 is blank right after the
+        ' centers. An empty TPos2 matches no one.
         For c = 1 To 16
             TPos = ""
             TPos2 = ""
@@ -265,7 +265,7 @@ Partial Public Class frmDraft
 
                     FileGet(PlayerNum, Player, Team.Players(s))
 
-                    If RTrim(Player.Position1) = TPos Or RTrim(Player.Position1) = TPos2 Then
+                    If RTrim(Player.Position1) = TPos Or (TPos2 <> "" And RTrim(Player.Position1) = TPos2) Then
 
                         ' When LeagueCurrentRecord is outside 1 to 5, G keeps the previous row's
                         ' salary.

@@ -216,22 +216,22 @@ EndLoopTop:
             End If
             FileGet(TeamBritero.TeamNum, TeamBritero.Team, i)
 
-            ' Each player on team i is set back to "A", and every slot is cleared before the
-            ' imported roster fills it.
+            ' Each player on team i is set back to "A", unless an earlier team of this import has
+            ' claimed him ("N"), and every slot is cleared before the imported roster fills it.
             For j = 1 To 100
                 If TeamBritero.Team.Players(j) Then
                     FileGet(PlayerBritero2006.PlayerNum, PlayerBritero2006.Player, TeamBritero.Team.Players(j))
                         Select Case LeagueBritero.LeagueCurrentRecord
                             Case 1
-                                Player.League1Status = "A"
+                                If Trim(Player.League1Status) <> "N" Then Player.League1Status = "A"
                             Case 2
-                                Player.League2Status = "A"
+                                If Trim(Player.League2Status) <> "N" Then Player.League2Status = "A"
                             Case 3
-                                Player.League3Status = "A"
+                                If Trim(Player.League3Status) <> "N" Then Player.League3Status = "A"
                             Case 4
-                                Player.League4Status = "A"
+                                If Trim(Player.League4Status) <> "N" Then Player.League4Status = "A"
                             Case 5
-                                Player.League5Status = "A"
+                                If Trim(Player.League5Status) <> "N" Then Player.League5Status = "A"
                         End Select
                     FilePut(PlayerBritero2006.PlayerNum, PlayerBritero2006.Player, TeamBritero.Team.Players(j))
                 End If

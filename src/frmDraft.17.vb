@@ -420,6 +420,7 @@ Partial Public Class frmDraft
 
             FilePut(IEPlatoonNum, IEPlatoon, k)
         Next k
+        FileClose(IEPlatoonNum)
 
         Me.Cursor = Cursors.Default
         MsgBox("Export Complete")

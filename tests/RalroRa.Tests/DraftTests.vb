@@ -200,6 +200,12 @@ Public Class DraftTests
     Public Sub ExportsTextCsvHtmlAndXmlFiles()
         Dim Main As Form1 = StartForm1()
         WhileShown(Of frmDraft)(Main.mnuDraft, Sub(f)
+                                                  ' A player with no position is listed once in the depth chart.
+                                                  f.List2.SelectedIndex = 0
+                                                  WhileShown(Of frmPlayerEditor)(f.btnEdit, Sub(d)
+                                                                                               d.txtPosition1.Text = ""
+                                                                                               d.btnSave.PerformClick()
+                                                                                           End Sub)
                                                   For Each Item As MenuItem In {f.mnuTextRoster, f.mnuTextRostersAll, f.mnuTextRookiesAlphabetical, f.mnuTextRookiesPosition,
                                                                                 f.mnuTextRookiesDraft, f.mnuTextRookiesDraftComma, f.mnuTextFileRookiesWRankings, f.mnuCSVRoster,
                                                                                 f.mnuCSVRosterAll, f.mnuHTMLRosterTeam, f.mnuDepthChartTeam, f.mnuDepthChartAll,
@@ -218,6 +224,7 @@ Public Class DraftTests
         Assert.Contains(Bear.LastName.Trim & " " & Bear.FirstName.Trim, Written("ROST1CHI.HTM"))
         Assert.Contains("<PLAYERDATA>", Written("ROST1CHI.XML"))
         Assert.Contains("Depth", Written("DPTH1CHI.HTM"))
+        Assert.Single(Text.RegularExpressions.Regex.Matches(Written("DPTH1CHI.HTM"), ">" & Bear.LastName & "</td><td><font [^>]*>" & Bear.FirstName & "<"))
         Assert.True(Written("DPTH_LG_1.HTM").Length > Written("DPTH1CHI.HTM").Length)
         ' Every player of the file is listed, and the free agents as such.
         Assert.Equal(228 + 1, Written("PLAYERS1.HTM").Split({"<tr>"}, StringSplitOptions.None).Length - 1)
@@ -261,6 +268,15 @@ Public Class DraftTests
                                                   Saved("PLT") = IO.Path.GetFullPath(f.SaveFileDialog1.FileName)
                                                   f.mnuExportTeamsXML.PerformClick()
                                                   Saved("XPL") = IO.Path.GetFullPath(f.SaveFileDialog1.FileName)
+                                                  ' The export is closed once done, for other programs to take.
+                                                  IO.File.Open(Saved("PLT"), IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Close()
+                                                  ' A Bears player traded to the Lions since goes back to the Bears alone.
+                                                  f.List2.SelectedIndex = 0
+                                                  f.cmdTrade.PerformClick()
+                                                  f.cboTrade.SelectedIndex = 1
+                                                  f.OpenFileDialog1.FileName = Saved("PLT")
+                                                  f.mnuImportAllFromPlatoon.PerformClick()
+                                                  Assert.Equal(40, FreeAgents().Count)
                                                   Import(f, f.mnuImportAllFromPlatoon, "PLT")
                                                   Import(f, f.mnuImportAllFromXML, "XPL")
                                                   ' Just this team, through the platoons screen's own file.
