@@ -34,7 +34,7 @@ Partial Public Class frmFBFast
         ' 0 to 9 extra yards added to each base distance, e.g. result "41" gives 40 to 49.
         Variance = Int(Rnd(1) * 10)
         Dim RunbackResult As Integer
-        Dim PTZ As Short
+        Dim PTZ As Short = WindFactor
         Dim xPTZ As Short
         '---> Check to see if $ can give roll back to someone on return team
         GlobalBritero.PTReturner = GlobalBritero.DefenseNumber(9)

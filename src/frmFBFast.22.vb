@@ -315,7 +315,7 @@ Partial Public Class frmFBFast
 
         'adjust for wind blowing either the home or visiting team's way
 
-        Dim FGDISTANCE As Short
+        Dim FGDISTANCE As Short = WindFactor
         Dim WeatherOn As String = xmlstats.SelectSingleNode("/STATSDATA/GAMEOPTIONS/WEATHER").InnerText().Trim
         If WeatherOn = "ON" Then
             If OffensiveTeam = lblHome.text.Trim Then

@@ -1599,14 +1599,14 @@ OkForBallCarrier:
             PlayBritero.PlayCurrentRecord = RunningPackage(B)
         End If
 
-        ' Loads the chosen record into PlayBritero.Pla.
-        FileGet(PlayBritero.PlayNum, PlayBritero.Pla, PlayBritero.PlayCurrentRecord)
         ' Late in a game the offense leads, before fourth down, with more than 3 yards to go and
-        ' outside band 0, PlayCurrentRecord is set to the fixed record 320 after the read above,
-        ' whatever the formation.
+        ' outside band 0, PlayCurrentRecord is set to the fixed record 320, whatever the
+        ' formation.
         If GlobalBritero.Quarter >= 4 And ScoreDiff > 0 And GlobalBritero.TimeRemaining < 50 And GlobalBritero.Down < 4 And GlobalBritero.ToGo > 3 And YardLineIndex <> 0 Then
             PlayBritero.PlayCurrentRecord = 320
         End If
+        ' Loads the chosen record into PlayBritero.Pla.
+        FileGet(PlayBritero.PlayNum, PlayBritero.Pla, PlayBritero.PlayCurrentRecord)
 
         ' Every called play leaves through here. PlayType is cleared so no "F" remains from the
         ' kick test.
