@@ -192,11 +192,13 @@ CONTINUE_INPUT: PlatString2 = Player.Uniform.Trim & " " & Player.FirstName.Trim 
 
                         End Select
 
+                        ' List2 gets both the offensive and the defensive snap sets, separated by
+                        ' " - ", whatever the position.
                         For J As Short = 0 To 7
                             If Player.PFFStats2(J) = 0 Then
-                                PlatString = PlatString & Player.PFFStats2(J).ToString & "~"
+                                PlatString2 = PlatString2 & Player.PFFStats2(J).ToString & "~"
                             Else
-                                PlatString = PlatString & Player.PFFStats2(J).ToString & "(" & Player.PFFStats2(17).ToString & "/" & Player.PFFStats2(18).ToString & ")~"
+                                PlatString2 = PlatString2 & Player.PFFStats2(J).ToString & "(" & Player.PFFStats2(17).ToString & "/" & Player.PFFStats2(18).ToString & ")~"
                             End If
                         Next J
 
@@ -204,9 +206,9 @@ CONTINUE_INPUT: PlatString2 = Player.Uniform.Trim & " " & Player.FirstName.Trim 
 
                         For J As Short = 10 To 15
                             If Player.PFFStats2(J) = 0 Then
-                                PlatString = PlatString & Player.PFFStats2(J).ToString & "~"
+                                PlatString2 = PlatString2 & Player.PFFStats2(J).ToString & "~"
                             Else
-                                PlatString = PlatString & Player.PFFStats2(J).ToString & "(" & Player.PFFStats2(19).ToString & "/" & Player.PFFStats2(20).ToString & "/" & _
+                                PlatString2 = PlatString2 & Player.PFFStats2(J).ToString & "(" & Player.PFFStats2(19).ToString & "/" & Player.PFFStats2(20).ToString & "/" & _
                                 Player.PFFStats2(21).ToString & ")~"
                             End If
 

@@ -146,8 +146,8 @@ Partial Public Class frmPlatoons
             Txt = line & vbCrLf
 
 
-            ' Every column except the last is padded to 25 characters, so a label or entry longer
-            ' than 25 makes Space fail.
+            ' Every column except the last is padded to 25 characters, so a label longer than 25
+            ' makes Space fail. A player entry longer than that is written without padding.
             Txt = Txt & A1 & Space(25 - Len(A1)) & A2 & Space(25 - Len(A2)) & A3 & Space(25 - Len(A3)) & SP & vbCrLf
 
             For j = 0 To 10
@@ -184,7 +184,7 @@ Partial Public Class frmPlatoons
                 End If
 
 
-                Txt = Txt & A1 & Space(25 - Len(A1)) & A2 & Space(25 - Len(A2)) & A3 & Space(25 - Len(A3)) & SP & vbCrLf
+                Txt = Txt & A1 & Space(Math.Max(0, 25 - Len(A1))) & A2 & Space(Math.Max(0, 25 - Len(A2))) & A3 & Space(Math.Max(0, 25 - Len(A3))) & SP & vbCrLf
 
             Next
             ' After the loop the box shows only the last block.

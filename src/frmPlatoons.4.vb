@@ -148,7 +148,7 @@ Partial Public Class frmPlatoons
             Txt = St & vbCrLf
             If Ty < 5 Then
                 ' Each header label must fit in 24 characters, because Space raises an error when
-                ' given a negative count. Player cells at 198 follow the same 24-character rule.
+                ' given a negative count. A longer player cell below is written without padding.
                 Txt = Txt & Str1 & Space(24 - Len(Str1)) & Str2 & Space(24 - Len(Str2)) & Str3 & Space(24 - Len(Str3)) & Str4 & vbCrLf
             End If
             If Ty = 5 Then
@@ -218,7 +218,7 @@ Partial Public Class frmPlatoons
                 If Ty = 5 Then
                     Txt = Txt & Str1 & " , " & Str2 & " " & Str3 & " " & Str4 & vbCrLf
                 Else
-                    Txt = Txt & Str1 & Space(24 - Len(Str1)) & Str2 & Space(24 - Len(Str2)) & Str3 & Space(24 - Len(Str3)) & Str4 & vbCrLf
+                    Txt = Txt & Str1 & Space(Math.Max(0, 24 - Len(Str1))) & Str2 & Space(Math.Max(0, 24 - Len(Str2))) & Str3 & Space(Math.Max(0, 24 - Len(Str3))) & Str4 & vbCrLf
                 End If
             Next ASC
             Text2.Text = Txt

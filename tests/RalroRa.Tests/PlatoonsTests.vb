@@ -223,6 +223,13 @@ Public Class PlatoonsTests
         Dim Numbers As String = ""
         WhileShown(Of frmPlatoons)(Main.mnuPlatoons, Sub(f)
                                                         f.btnAutoFill.PerformClick()
+                                                        ' The quarterback's name is longer than his report column.
+                                                        f.List1.SelectedIndex = 0
+                                                        WhileShown(Of frmPlayerEditor)(f.btnEdit, Sub(d)
+                                                                                                     d.txtFirstName.Text = "Bartholomew"
+                                                                                                     d.txtLastName.Text = "Montgomeryshire"
+                                                                                                     d.btnSave.PerformClick()
+                                                                                                 End Sub)
                                                         Answer = DialogResult.Cancel
                                                         For Each Item As MenuItem In {f.mnuTextPlatoonsNumbers, f.mnuTextPlatoonsPositions, f.mnuTextRosterTeam, f.mnuTextRosterAll}
                                                             Item.PerformClick()
@@ -238,6 +245,7 @@ Public Class PlatoonsTests
                                                     End Sub)
         Main.Close()
         Assert.StartsWith("Bears 07 Platoons", Numbers)
+        Assert.Contains("Bartholomew Montgomeryshire", Numbers)
         Assert.NotEqual(Numbers, Report("PLAT"))
         Assert.Contains("Lions", IO.File.ReadAllText(Folder & "ROST1ALL.TXT"))
     End Sub
