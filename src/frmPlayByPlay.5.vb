@@ -179,6 +179,7 @@ Partial Public Class frmPlayByPlay
         PlaByPla.Contributor = xmlPBP.SelectSingleNode("/PBPDATA/PBP[" & CStr(XMLCurrentPBP) & "]/CONTRIBUTOR").InnerText.Trim
         PlaByPla.ReturnPlayResult = xmlPBP.SelectSingleNode("/PBPDATA/PBP[" & CStr(XMLCurrentPBP) & "]/RETURNPLAYRESULT").InnerText.Trim
         PlaByPla.Style = xmlPBP.SelectSingleNode("/PBPDATA/PBP[" & CStr(XMLCurrentPBP) & "]/STYLE").InnerText.Trim
+        PlaByPla.OutOfBounds = Val(xmlPBP.SelectSingleNode("/PBPDATA/PBP[" & CStr(XMLCurrentPBP) & "]/EXTRA1").InnerText.Trim)
 
         FilePut(PlayByPlayNum, PlaByPla, PlayByPlayCurrentRecord)
 
@@ -217,11 +218,14 @@ Partial Public Class frmPlayByPlay
 
         OpenFileDialog1.Filter = "Gridiron Works Football Play by Play XML Files|*.XPB"
         OpenFileDialog1.InitialDirectory = Application.StartupPath
+        ' A cancelled dialog leaves the file already open as the active one.
+        Dim ActiveFile As String = xmlPBPFile
         xmlPBPFile = "*.XPB"
 
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             xmlPBPFile = OpenFileDialog1.FileName
         Else
+            xmlPBPFile = ActiveFile
             Exit Sub
         End If
 
@@ -264,6 +268,8 @@ Partial Public Class frmPlayByPlay
     Private Sub mnuXMLView_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuXMLView.Click
 
         Dim x As Short, Y As Short
+        ' A failed read leaves the file already open as the active one.
+        Dim ActiveFile As String = xmlPBPFile
         xmlPBPFile = "XMLPBP.XML"
         xmlPBPFile = "http://www.gridironworks.example/Downloads/" & xmlPBPFile
 
@@ -279,6 +285,7 @@ Partial Public Class frmPlayByPlay
             End Using
         Catch ex As Exception
             MsgBox("Error trying to read PBP from web.  Check to make sure you are online.")
+            xmlPBPFile = ActiveFile
             Me.Cursor = Cursors.Default
             Exit Sub
         End Try

@@ -68,6 +68,8 @@ Public Class PlayByPlayTests
                                                              SaveFolder = Application.StartupPath
                                                              f.mnuXMLNew.PerformClick()
                                                              f.btnNext.PerformClick()
+                                                             f.chkOutOfBounds.Checked = True
+                                                             f.SaveToolStripButton.PerformClick()
                                                              f.btnExport.PerformClick()
                                                              ' Exporting it again updates it in place.
                                                              f.btnExport.PerformClick()
@@ -81,6 +83,16 @@ Public Class PlayByPlayTests
                                                              Assert.Equal("3", f.lblXML.Text)
                                                              ' A template already in the file is not merged twice.
                                                              f.btnImport.PerformClick()
+                                                             ' A cancelled Open, and a web view that finds no file, leave this file to Export.
+                                                             Answer = DialogResult.Cancel
+                                                             f.mnuXMLOpen.PerformClick()
+                                                             Answer = DialogResult.Yes
+                                                             f.txtPBP.Text = "BC breaks free."
+                                                             f.SaveToolStripButton.PerformClick()
+                                                             f.btnExport.PerformClick()
+                                                             IO.File.Delete(IO.Path.Combine(Site(), "Downloads", "XMLPBP.XML"))
+                                                             f.mnuXMLView.PerformClick()
+                                                             f.btnExport.PerformClick()
                                                              ' The web's file carries one template the file lacks.
                                                              IO.File.WriteAllText(IO.Path.Combine(Site(), "Downloads", "XMLPBP.XML"), IO.File.ReadAllText(XmlFile).Replace(Template(2).Identifier.Trim, "WEB00000000001"))
                                                              f.mnuXMLView.PerformClick()
@@ -89,12 +101,14 @@ Public Class PlayByPlayTests
                                                              f.btnImport.PerformClick()
                                                          End Sub)
         Main.Close()
-        Assert.Equal({"This record is already in the open XML file. Updating record.", "This record is already in the PBP database."}, MessageTexts)
+        Dim Updating As String = "This record is already in the open XML file. Updating record."
+        Assert.Equal({Updating, "This record is already in the PBP database.", Updating, "Error trying to read PBP from web.  Check to make sure you are online.", Updating}, MessageTexts)
         Dim Written As New Xml.XmlDocument
         Written.Load(XmlFile)
         Assert.Equal(3, Written.SelectNodes("/PBPDATA/PBP").Count)
         Assert.Equal("", Written.SelectSingleNode("/PBPDATA/PBP[3]/WEIRD").InnerText)
+        Assert.Equal("BC breaks free.", Written.SelectSingleNode("/PBPDATA/PBP[3]/PLAYBYPLAYTEXT").InnerText)
         Assert.Equal("WEB00000000001", Template(7).Identifier.Trim)
-        Assert.Equal(Template(2).PlayByPlayText, Template(7).PlayByPlayText)
+        Assert.Equal({Template(2).PlayByPlayText, Template(2).OutOfBounds.ToString}, {Template(7).PlayByPlayText, Template(7).OutOfBounds.ToString})
     End Sub
 End Class
