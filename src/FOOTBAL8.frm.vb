@@ -59,7 +59,7 @@ Partial Public Class frmPlayEditor
             ' VB.Str puts a leading space before a positive number, so Trim is needed to keep the
             ' attribute bare. For example, Str(7) gives " 7", which becomes num='7'.
             TEMP = TEMP & " <PLAY num='" & VB.Str(N).Trim & "'>" & vbCrLf
-            TEMP = TEMP & "  <DESCRIPTION>" & Pla.Description.Trim & "</DESCRIPTION>" & vbCrLf
+            TEMP = TEMP & "  <DESCRIPTION>" & System.Security.SecurityElement.Escape(Pla.Description.Trim) & "</DESCRIPTION>" & vbCrLf
             TEMP = TEMP & "  <PLAYTYPE>" & Pla.PlayType.Trim & "</PLAYTYPE>" & vbCrLf
             TEMP = TEMP & "   <BALLCARRIER>" & vbCrLf
             ' CARRIER elements carry no index, so a reader can only tell which field a value came

@@ -29,6 +29,8 @@ Public Class PlayEditorTests
                                                             Assert.Equal("play2.PNG", f.lblIllustrationPath.Text)
                                                             WhileShown(Of frmDisplayPlay)(f.picIllustration, Sub(d) Assert.NotNull(d.picPlay.Image), "OnDoubleClick")
                                                             f.cmdNext.PerformClick()
+                                                            f.txtDescription.Text = "Ace Slant & Go"
+                                                            f.cmdPrev.PerformClick()
                                                             SaveFolder = Application.StartupPath
                                                             f.mnuXMLPlayFile.PerformClick()
                                                         End Sub)
@@ -38,5 +40,9 @@ Public Class PlayEditorTests
         Dim Written As String = IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "PLAYFILE.XML"))
         Assert.Equal(320, Written.Split({"<PLAY num="}, StringSplitOptions.None).Length - 1)
         Assert.Contains("<DESCRIPTION>Pro Set Dive Left</DESCRIPTION>", Written)
+        ' The file is well-formed XML, whatever a description holds.
+        Dim Document As New Xml.XmlDocument
+        Document.LoadXml(Written)
+        Assert.Equal("Ace Slant & Go", Document.SelectSingleNode("/PLAYDATA/PLAY[2]/DESCRIPTION").InnerText)
     End Sub
 End Class
