@@ -6,30 +6,30 @@ Partial Public Class frmNameImporter
         Dim J As Integer
         For J = 0 To List1.Items.Count - 1
             List1.SetItemChecked(J, True)
-            If chkUniform.Checked = True Then
+            If chkUniform.Checked = True AndAlso List6.Items.Count > J Then
                 List6.SetItemChecked(J, True)
             End If
-            If chkLastName.Checked = True Then
+            If chkLastName.Checked = True AndAlso List4.Items.Count > J Then
                 List4.SetItemChecked(J, True)
             End If
-            If chkFirstName.Checked = True Then
+            If chkFirstName.Checked = True AndAlso List2.Items.Count > J Then
                 List2.SetItemChecked(J, True)
             End If
-            If chkPosition.Checked = True Then
+            If chkPosition.Checked = True AndAlso List3.Items.Count > J Then
                 List3.SetItemChecked(J, True)
             End If
             ' List8 holds the second position, which is filled only when the position column is
             ' read, so it follows chkPosition.
-            If chkPosition.Checked = True Then
+            If chkPosition.Checked = True AndAlso List8.Items.Count > J Then
                 List8.SetItemChecked(J, True)
             End If
-            If chkBirth.Checked = True Then
+            If chkBirth.Checked = True AndAlso List7.Items.Count > J Then
                 List7.SetItemChecked(J, True)
             End If
-            If chkNFL.Checked = True Then
+            If chkNFL.Checked = True AndAlso List5.Items.Count > J Then
                 List5.SetItemChecked(J, True)
             End If
-            If chkInjury.Checked = True Then
+            If chkInjury.Checked = True AndAlso List9.Items.Count > J Then
                 List9.SetItemChecked(J, True)
             End If
         Next J
@@ -44,14 +44,14 @@ Partial Public Class frmNameImporter
         For J = 0 To List1.Items.Count - 1
             ' Only the columns that were read have items, as in Select All.
             List1.SetItemChecked(J, False)
-            If chkFirstName.Checked = True Then List2.SetItemChecked(J, False)
-            If chkPosition.Checked = True Then List3.SetItemChecked(J, False)
-            If chkLastName.Checked = True Then List4.SetItemChecked(J, False)
-            If chkNFL.Checked = True Then List5.SetItemChecked(J, False)
-            If chkUniform.Checked = True Then List6.SetItemChecked(J, False)
-            If chkBirth.Checked = True Then List7.SetItemChecked(J, False)
-            If chkPosition.Checked = True Then List8.SetItemChecked(J, False)
-            If chkInjury.Checked = True Then List9.SetItemChecked(J, False)
+            If chkFirstName.Checked = True AndAlso List2.Items.Count > J Then List2.SetItemChecked(J, False)
+            If chkPosition.Checked = True AndAlso List3.Items.Count > J Then List3.SetItemChecked(J, False)
+            If chkLastName.Checked = True AndAlso List4.Items.Count > J Then List4.SetItemChecked(J, False)
+            If chkNFL.Checked = True AndAlso List5.Items.Count > J Then List5.SetItemChecked(J, False)
+            If chkUniform.Checked = True AndAlso List6.Items.Count > J Then List6.SetItemChecked(J, False)
+            If chkBirth.Checked = True AndAlso List7.Items.Count > J Then List7.SetItemChecked(J, False)
+            If chkPosition.Checked = True AndAlso List8.Items.Count > J Then List8.SetItemChecked(J, False)
+            If chkInjury.Checked = True AndAlso List9.Items.Count > J Then List9.SetItemChecked(J, False)
         Next J
     End Sub
 
@@ -70,38 +70,39 @@ Partial Public Class frmNameImporter
         For J = 0 To List1.Items.Count - 1
             ' Index J names the same player in every list, because OpenCSVShort adds one item per
             ' row to each list whose column is checked. A list for an unchecked column stays
-            ' empty, so it must only be read when its checkbox is on.
+            ' empty, also when its box is ticked after loading, so it is only read when its
+            ' checkbox is on and it holds the row.
             If List1.GetItemChecked(J) = True Then
-                If chkLastName.Checked = True Then
+                If chkLastName.Checked = True AndAlso List4.Items.Count > J Then
                     Player.LastName = CType(List4.Items(J), String)
                 Else
                     Player.LastName = " "
                 End If
-                If chkFirstName.Checked = True Then
+                If chkFirstName.Checked = True AndAlso List2.Items.Count > J Then
                     Player.FirstName = CType(List2.Items(J), String)
                 Else
                     Player.FirstName = " "
                 End If
-                If chkPosition.Checked = True Then
+                If chkPosition.Checked = True AndAlso List3.Items.Count > J Then
                     Player.Position1 = CType(List3.Items(J), String)
                     Player.Position2 = CType(List8.Items(J), String)
                 Else
                     Player.Position1 = " "
                     Player.Position2 = " "
                 End If
-                If chkNFL.Checked = True Then
+                If chkNFL.Checked = True AndAlso List5.Items.Count > J Then
                     Player.NFLTeam = CType(List5.Items(J), String)
                 Else
                     Player.NFLTeam = " "
                 End If
                 Player.Position3 = " "
-                If chkBirth.Checked = True Then
+                If chkBirth.Checked = True AndAlso List7.Items.Count > J Then
                     Player.Age = CType(List7.Items(J), String)
                 Else
                     Player.Age = " "
                 End If
                 Player.Injury = " "
-                If chkInjury.Checked = True Then
+                If chkInjury.Checked = True AndAlso List9.Items.Count > J Then
                     Player.Injury = CType(List9.Items(J), String)
                 Else
                     Player.Injury = " "
@@ -198,7 +199,7 @@ Partial Public Class frmNameImporter
                 Player.CardLink = " "
                 Player.CodeNumber = " "
                 Player.Nickname = " "
-                If chkUniform.Checked = True Then
+                If chkUniform.Checked = True AndAlso List6.Items.Count > J Then
                     Player.Uniform = CType(List6.Items(J), String)
                 Else
                     Player.Uniform = " "
@@ -226,24 +227,24 @@ Partial Public Class frmNameImporter
     ''' <summary>
     ''' ItemCheck fires before the check state changes, so GetItemChecked still returns the old
     ''' state. False here means the row is being checked now. The row acted on is the selected row,
-    ''' not e.Index.
+    ''' not e.Index. Lists of columns that were not loaded are empty and are left alone.
     ''' </summary>
     Private Sub List1_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles List1.ItemCheck
         If List1.SelectedIndex = -1 Then Exit Sub
         If List1.GetItemChecked(List1.SelectedIndex) = False Then
-            List2.SetItemChecked(List1.SelectedIndex, True)
-            List3.SetItemChecked(List1.SelectedIndex, True)
-            List4.SetItemChecked(List1.SelectedIndex, True)
-            List5.SetItemChecked(List1.SelectedIndex, True)
-            List6.SetItemChecked(List1.SelectedIndex, True)
-            List7.SetItemChecked(List1.SelectedIndex, True)
+            If List2.Items.Count > List1.SelectedIndex Then List2.SetItemChecked(List1.SelectedIndex, True)
+            If List3.Items.Count > List1.SelectedIndex Then List3.SetItemChecked(List1.SelectedIndex, True)
+            If List4.Items.Count > List1.SelectedIndex Then List4.SetItemChecked(List1.SelectedIndex, True)
+            If List5.Items.Count > List1.SelectedIndex Then List5.SetItemChecked(List1.SelectedIndex, True)
+            If List6.Items.Count > List1.SelectedIndex Then List6.SetItemChecked(List1.SelectedIndex, True)
+            If List7.Items.Count > List1.SelectedIndex Then List7.SetItemChecked(List1.SelectedIndex, True)
         Else
-            List2.SetItemChecked(List1.SelectedIndex, False)
-            List3.SetItemChecked(List1.SelectedIndex, False)
-            List4.SetItemChecked(List1.SelectedIndex, False)
-            List5.SetItemChecked(List1.SelectedIndex, False)
-            List6.SetItemChecked(List1.SelectedIndex, False)
-            List7.SetItemChecked(List1.SelectedIndex, False)
+            If List2.Items.Count > List1.SelectedIndex Then List2.SetItemChecked(List1.SelectedIndex, False)
+            If List3.Items.Count > List1.SelectedIndex Then List3.SetItemChecked(List1.SelectedIndex, False)
+            If List4.Items.Count > List1.SelectedIndex Then List4.SetItemChecked(List1.SelectedIndex, False)
+            If List5.Items.Count > List1.SelectedIndex Then List5.SetItemChecked(List1.SelectedIndex, False)
+            If List6.Items.Count > List1.SelectedIndex Then List6.SetItemChecked(List1.SelectedIndex, False)
+            If List7.Items.Count > List1.SelectedIndex Then List7.SetItemChecked(List1.SelectedIndex, False)
         End If
     End Sub
 
@@ -388,10 +389,11 @@ Partial Public Class frmNameImporter
                     ' Injury is never read from this CSV layout, so the transfer must not take
                     ' values from List9.
                     chkInjury.Checked = False
-                    ' The display line pads the fields to widths of 4, 16, 16, 5 and 5 characters.
+                    ' The display line pads the fields to widths of 4, 16, 16, 5 and 5 characters; a
+                    ' longer field is shown whole, without padding.
                     ' A variable for an unchecked column keeps its starting value "", so it adds
                     ' only padding.
-                    List1.Items.Add(SSUniform & Space(4 - Len(SSUniform)) & SS1Last & Space(16 - Len(SS1Last)) & SS1First & Space(16 - Len(SS1First)) & SSPosition & Space(5 - Len(SSPosition)) & SSNFLTeam & Space(5 - Len(SSNFLTeam)) & Str(Val(txtSeason.Text) - Val(SSAge)))
+                    List1.Items.Add(SSUniform & Space(Math.Max(0, 4 - Len(SSUniform))) & SS1Last & Space(Math.Max(0, 16 - Len(SS1Last))) & SS1First & Space(Math.Max(0, 16 - Len(SS1First))) & SSPosition & Space(Math.Max(0, 5 - Len(SSPosition))) & SSNFLTeam & Space(Math.Max(0, 5 - Len(SSNFLTeam))) & Str(Val(txtSeason.Text) - Val(SSAge)))
                 Loop
             Catch
                 MsgBox("The CSV file you have selected is either corrupt or is not set up in the proper format.  Check the help file for more information.  Error occurred on line " & J.ToString)

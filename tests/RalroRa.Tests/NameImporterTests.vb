@@ -40,6 +40,34 @@ Public Class NameImporterTests
     End Sub
 
     <Fact>
+    Public Sub KeepsTheRowsInStepWithLongNamesAndColumnsLeftOut()
+        Dim Main As Form1 = StartForm1()
+        Dim Names As String = IO.Path.Combine(IO.Path.GetFullPath(FilePath.Replace("\", "/")), "NAMES.CSV")
+        ' No birth year column, and a last name longer than the list's column.
+        IO.File.WriteAllText(Names, "12,Allen,Chris,QB,CHI" & vbCrLf & "33,Brooksworthington-Smythe,Derek,RB,DET" & vbCrLf)
+        WhileShown(Of frmNameImporter)(Main.mnuNameImporter, Sub(f)
+                                                                 For Each Box As CheckBox In {f.chkUniform, f.chkLastName, f.chkFirstName, f.chkPosition, f.chkNFL}
+                                                                     Box.Checked = True
+                                                                 Next
+                                                                 f.chkBirth.Checked = False
+                                                                 OpenName = Names
+                                                                 f.mnuOpenCSVShort.PerformClick()
+                                                                 Assert.Equal(2, f.List1.Items.Count)
+                                                                 ' Checking a row checks it in the columns read; a box ticked now reads nothing.
+                                                                 f.List1.SelectedIndex = 1
+                                                                 f.List1.SetItemChecked(1, True)
+                                                                 Assert.True(f.List4.GetItemChecked(1))
+                                                                 f.chkBirth.Checked = True
+                                                                 f.mnuSelectAll.PerformClick()
+                                                                 f.mnuTransfer.PerformClick()
+                                                             End Sub)
+        Main.Close()
+        Assert.DoesNotContain(MessageTexts, Function(m) m.StartsWith("The CSV file"))
+        Dim Brooks As PlayerInfo2 = ReadRecord(Of PlayerInfo2)(PlayerFile, 230)
+        Assert.Equal({"Brooksworthington-Sm", "RB", "DET", ""}, {Brooks.LastName.Trim, Brooks.Position1.Trim, Brooks.NFLTeam.Trim, Brooks.Age.Trim(" "c, ChrW(0))})
+    End Sub
+
+    <Fact>
     Public Sub ImportsAUniversalStatsFileAddingUnknownPlayersUnderTheirOwnIds()
         Dim Main As Form1 = StartForm1()
         Dim Quarterback As PlayerInfo2 = ReadRecord(Of PlayerInfo2)(PlayerFile, ReadRecord(Of NTeamInfo)(TeamFile, 1).Players(1))
