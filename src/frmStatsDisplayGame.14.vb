@@ -175,7 +175,7 @@ Partial Public Class frmStatsDisplayGame
                             ' Punt return touchdowns are listed under the team not in possession,
                             ' matching the tally, where a recorded PUNTER sends the 6 points to
                             ' the other side. Kickoff returns stay with the team in possession.
-                            DataX = New String() {HTMLTable, "<tr><td>&nbsp;", Trim(lblVisit.Text), "  ", PlayerNames(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/PUNTER").InnerText.Trim()), " ", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/PTRETURNRESULT").InnerText.Trim(), " Punt Return ", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/TIME").InnerText.Trim(), "</td></tr>" + vbCrLf}
+                            DataX = New String() {HTMLTable, "<tr><td>&nbsp;", Trim(lblVisit.Text), "  ", PlayerNames(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/PTRETURNER").InnerText.Trim()), " ", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/PTRETURNRESULT").InnerText.Trim(), " Punt Return ", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/TIME").InnerText.Trim(), "</td></tr>" + vbCrLf}
                             HTMLTable = String.Concat(DataX)
                         End If
                     Else
@@ -190,7 +190,7 @@ Partial Public Class frmStatsDisplayGame
                             DataX = New String() {HTMLTable, "<tr><td>&nbsp;", Trim(lblVisit.Text), "  ", PlayerNames(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/KORETURNER").InnerText.Trim()), " ", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/KORETURNRESULT").InnerText.Trim(), " Kickoff Return ", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/TIME").InnerText.Trim(), "</td></tr>" + vbCrLf}
                             HTMLTable = String.Concat(DataX)
                         ElseIf PlayType = "U" Then
-                            DataX = New String() {HTMLTable, "<tr><td>&nbsp;", Trim(lblHome.Text), "  ", PlayerNames(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/PUNTER").InnerText.Trim()), " ", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/PTRETURNRESULT").InnerText.Trim(), " Punt Return ", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/TIME").InnerText.Trim(), "</td></tr>" + vbCrLf}
+                            DataX = New String() {HTMLTable, "<tr><td>&nbsp;", Trim(lblHome.Text), "  ", PlayerNames(xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/PTRETURNER").InnerText.Trim()), " ", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/PTRETURNRESULT").InnerText.Trim(), " Punt Return ", xmlStats.SelectSingleNode("/STATSDATA/PLAYDATA[" & I & "]/TIME").InnerText.Trim(), "</td></tr>" + vbCrLf}
                             HTMLTable = String.Concat(DataX)
 
                         End If

@@ -52,6 +52,13 @@ Public Class StatsTests
     Public Sub WritesTheBoxScoreAndLogPages()
         Dim Main As Form1 = StartForm1()
         OpenName = PlayedGame(Main)
+        ' A punt returned for a touchdown is scored to its returner.
+        Dim Game As New Xml.XmlDocument
+        Game.Load(OpenName)
+        Dim Punt As Xml.XmlNode = Game.SelectSingleNode("/STATSDATA/PLAYDATA[PLAYTYPE='U' and PTRETURNER > 0]")
+        Punt.SelectSingleNode("FIRSTDOWN").InnerText = "TD"
+        Punt.SelectSingleNode("TURNOVER").InnerText = ""
+        Game.Save(OpenName)
         Dim Page As String = IO.Path.Combine(Application.StartupPath, "tmp.htm")
         If IO.File.Exists(Page) Then IO.File.Delete(Page)
         Dim Box As String = ""
@@ -64,6 +71,8 @@ Public Class StatsTests
         ' Both pages name the teams in their title; the log is the later one.
         Assert.StartsWith("<html>", Box)
         Assert.Contains("<title>Lions ", Box)
+        Dim Returner As Xml.XmlNode = Game.SelectSingleNode("/STATSDATA/PLAYERDATA/PLAYER[" & Punt.SelectSingleNode("PTRETURNER").InnerText & "]")
+        Assert.Contains(Returner.SelectSingleNode("FIRST_NAME").InnerText & "." & Returner.SelectSingleNode("LAST_NAME").InnerText & " " & Punt.SelectSingleNode("PTRETURNRESULT").InnerText & " Punt Return", Box)
         Dim Log As String = IO.File.ReadAllText(Page)
         Assert.NotEqual(Box, Log)
         Assert.Contains("Eagles", Log)
