@@ -107,8 +107,7 @@ Partial Public Class frmGameOptions
                             SchedNew.PlayIt(myl) = 0
                             FilePut(SchedNewNum, SchedNew, X)
                             ' Only the first eligible slot of the first eligible record is used.
-                            ' If no slot qualifies, StatsFile stays empty and the XmlTextWriter
-                            ' constructor throws on the empty path.
+                            ' If no slot qualifies, StatsFile stays empty and no game is made.
                             GoTo GetItDone
                         End If
                     Next myl
@@ -144,6 +143,11 @@ Partial Public Class frmGameOptions
 
         End If
 GetItDone:
+        If StatsFile = "" Then
+            MsgBox("All games scheduled have been played.")
+            TypeOfGame = "CANCEL"
+            Exit Sub
+        End If
 
         ' CheckPathExists is a Boolean, so comparing it with the path string is never true and the
         ' Else branch always runs. CreateSubdirectory leaves an existing Games folder as it is.

@@ -117,8 +117,20 @@ Public Class GameTests
         Dim Main As Form1 = StartForm1()
         AnswerGameOptions(Sub(o) o.btnOK.PerformClick())
         WhileShown(Of frmFBFast)(Main.mnuPlaySchedule, Sub(f) f.btnStart.PerformClick())
+        ' With none left, the schedule says so again and makes no game.
+        Dim Refused As Exception = Nothing
+        AnswerGameOptions(Sub(o)
+                              Try
+                                  o.btnOK.PerformClick()
+                              Catch ex As Exception
+                                  Refused = ex
+                                  o.btnCancel.PerformClick()
+                              End Try
+                          End Sub)
+        Main.mnuPlaySchedule.PerformClick()
         Main.Close()
-        Assert.Equal("All games scheduled have been played.", MessageTexts.Last())
+        Assert.Null(Refused)
+        Assert.Equal(2, MessageTexts.Where(Function(m) m = "All games scheduled have been played.").Count())
         ' The first two Sundays are up to the play-through date; the third is left.
         Dim Played() As Short = {1, 8, 15}.Select(Function(r) ReadRecord(Of SchedNewInfo)(SchedNewFile, r).PlayIt(1)).ToArray()
         Assert.Equal({0S, 0S, 1S}, Played)
