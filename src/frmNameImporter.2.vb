@@ -36,7 +36,7 @@ Partial Public Class frmNameImporter
     End Sub
 
     ''' <summary>
-    ''' Every list is cleared row by row, whether or not its column was loaded. The loop is bounded
+    ''' Every list whose column is ticked and was loaded is cleared row by row. The loop is bounded
     ''' by List1's count, which matches each list that was filled.
     ''' </summary>
     Private Sub mnuSelectNone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSelectNone.Click
